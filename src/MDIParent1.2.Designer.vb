@@ -1,0 +1,49 @@
+Partial Class MDIParent1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Ajuda_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents IndiceAjuda_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BuscaAjuda_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SobreAplicativo_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Help_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents Print1_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Contas_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents Produtos_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Sair_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Arquivo_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents Comanda_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TransfereConta_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Ferramentas_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolBar_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusBar_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelecaoGarcomFoto_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ComandaContas_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Contribuinte_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Cadastros_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CadastroContas_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CadastroProdutos_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CadastroGarcons_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Administração_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CadastroUsuarios_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CadastroPapeis_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PermissoesMenu_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Garcons_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ComandaGarcom_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents CadastroGrupos_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CadastroLocais_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CadastroObsPedidos_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TransfereItem_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Relatorios_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Registro_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

@@ -1,0 +1,56 @@
+Partial Class MDIParent1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Atualizacao_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Estoque_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CopiaDeSegurança_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ReparaBancoDeDados_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Calculadora_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents TrocaUsuario_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Conteudo_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImageList_Produtos As System.Windows.Forms.ImageList
+    Friend WithEvents DadosConexao_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Configuracoes_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents UnidadeMedidas_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AgendamentoBackup_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents AlteraSenha_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PermissoesAtividades_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents ContaCorrente_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StatusStrip As System.Windows.Forms.StatusStrip
+    Friend WithEvents ToolStripProgressBar1 As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents ToolStripStatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabelDate As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabelTime As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabelCapsLock As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ToolStripStatusLabelNumLock As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents AvisoVencimentoLabel As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Print2_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ItensDeCaixa_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ComandaContas_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ImageList_FotoGarcons As System.Windows.Forms.ImageList
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel4 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel5 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel6 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel7 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel13 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel8 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel9 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel10 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel11 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripLabel12 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents Computadores_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NoMonitor_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Relatorio_AcumuladoNoCaixa_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents RetiradaDeCaixa_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SuprimentoDeCaixa_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class

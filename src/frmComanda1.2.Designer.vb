@@ -1,0 +1,65 @@
+Partial Class frmComanda1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PesquisaProdutos_Button As System.Windows.Forms.Button
+    Friend WithEvents CodigoProduto_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CodigoProduto_Label As System.Windows.Forms.Label
+    Friend WithEvents Produto_Label As System.Windows.Forms.Label
+    Friend WithEvents PesquisaProduto_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Quantidade_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Quantidade_Label As System.Windows.Forms.Label
+    Friend WithEvents Preco_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents VScrollBar1 As System.Windows.Forms.VScrollBar
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents TxServ_Label As System.Windows.Forms.Label
+    Friend WithEvents Produtos_ListView As System.Windows.Forms.ListView
+    Friend WithEvents Valor_Label As System.Windows.Forms.Label
+    Friend WithEvents Porcento_Label As System.Windows.Forms.Label
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Cancelar_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Excluir_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripLabel3 As System.Windows.Forms.ToolStripLabel
+
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Refrescar_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Resumo_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Imprimir_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Transferir_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents EncerrarConta_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Ajuda_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Sair_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Incluir_Button As System.Windows.Forms.Button
+    Friend WithEvents Salvar_ToolStripButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents Sair_Button As System.Windows.Forms.Button
+    Friend WithEvents Comanda_ListView As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ValorProduto_Label As System.Windows.Forms.Label
+    Friend WithEvents Unid_Label As System.Windows.Forms.Label
+    Friend WithEvents Label_Unidade As System.Windows.Forms.Label
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents SomaConta_Label As System.Windows.Forms.Label
+    Friend WithEvents Label_Soma As System.Windows.Forms.Label
+    Friend WithEvents Label_Total As System.Windows.Forms.Label
+    Friend WithEvents TotalConta_Label As System.Windows.Forms.Label
+    Friend WithEvents TotalServico_Label As System.Windows.Forms.Label
+    Friend WithEvents Label_Servico As System.Windows.Forms.Label
+    Friend WithEvents Teclado_Panel As System.Windows.Forms.Panel
+    Friend WithEvents Hide_Button As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmQuadroSensivelToque
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents FlowLayoutPanel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents FlowLayoutPanel2 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents FlowLayoutPanel3 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents FlowLayoutPanel4 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents Titulo_Label As System.Windows.Forms.Label
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents Mais_Button As System.Windows.Forms.Button
+    Friend WithEvents Quantidade_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Garcom_Label As System.Windows.Forms.Label
+    Friend WithEvents Produto_Label As System.Windows.Forms.Label
+    Friend WithEvents Mesa_Label As System.Windows.Forms.Label
+    Friend WithEvents Menos_Button As System.Windows.Forms.Button
+    Friend WithEvents Add_Lista_Button As System.Windows.Forms.Button
+    Friend WithEvents Comandar_Button As System.Windows.Forms.Button
+    Friend WithEvents ListView1 As System.Windows.Forms.ListView
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Cancelar_Button As System.Windows.Forms.Button
+    Friend WithEvents Salvar_Button As System.Windows.Forms.Button
+    Friend WithEvents Excluir_Button As System.Windows.Forms.Button
+    Friend WithEvents Obs_Button As System.Windows.Forms.Button
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Obs_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Obs_Label As System.Windows.Forms.Label
+    Friend WithEvents Teclado_Panel As System.Windows.Forms.Panel
+    Friend WithEvents Ponto As System.Windows.Forms.Label
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents Config_quadro1_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Config_Q_Contas_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Config_Q_grupos_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Config_Q_produtos_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents Config_Button As System.Windows.Forms.Button
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents f_bt_1 As System.Windows.Forms.TextBox
+    Friend WithEvents h_bt_1 As System.Windows.Forms.TextBox
+    Friend WithEvents w_bt_1 As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents f_bt_2 As System.Windows.Forms.TextBox
+    Friend WithEvents h_bt_2 As System.Windows.Forms.TextBox
+    Friend WithEvents w_bt_2 As System.Windows.Forms.TextBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents Cancelar_Config As System.Windows.Forms.Button
+    Friend WithEvents Aplicar_Config As System.Windows.Forms.Button
+    Friend WithEvents f_bt_3 As System.Windows.Forms.TextBox
+    Friend WithEvents h_bt_3 As System.Windows.Forms.TextBox
+    Friend WithEvents w_bt_3 As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+End Class
