@@ -36,4 +36,11 @@ Public Class Conexao
         End Try
         Return Estado = ConnectionState.Open
     End Function
+
+    ''' <summary>
+    ''' Reabre a conexão criada por AbreConexaoBancoDados quando ela estiver fechada.
+    ''' </summary>
+    Public Shared Sub OpenConection(ByRef oCnOleDB As System.Data.OleDb.OleDbConnection)
+        If oCnOleDB.State <> ConnectionState.Open Then oCnOleDB.Open()
+    End Sub
 End Class

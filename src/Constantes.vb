@@ -235,6 +235,49 @@ Module Constantes
         EmissaoCupomConta = 99
     End Enum
 
+    ''' <summary>
+    ''' Origem com que frmEncerramentoConta é aberto: o mi_Origem do frmComanda1 (FormOrigem) ou a
+    ''' manutenção de conta corrente.
+    ''' </summary>
+    Public Enum OrigemFechamentoConta
+        FechamentoConta = FormOrigem.OperadorDireto
+        FluxoCaixa = FormOrigem.QuadroSelCliente
+        ContaCorrente = FormOrigem.ContaCorrente
+    End Enum
+
+    ''' <summary>
+    ''' A mesma origem vista por EncerramentoConta: entrega (taxa de entrega no lugar da taxa de
+    ''' serviço), conta de cliente e recebimento de conta corrente (só o saldo do caixa).
+    ''' </summary>
+    Public Enum eOrigemAtualizaContas
+        OrigemFinalizaEntregaNoBar = FormOrigem.QuadroSelCliente
+        OrigemFinalizaMotoBoy = FormOrigem.QuadroDelivery
+        OrigemRelContasParaReceber = FormOrigem.ContaCorrente
+    End Enum
+
+    ''' <summary>
+    ''' Posições do vetor bHasChanges de SalvaDados.SalvaDataTable; TP_tot é o tamanho do vetor.
+    ''' </summary>
+    Public Enum EMatriz
+        TP_AutoIncremento = xInsert
+        TP_Update = xUpdate
+        TP_tot = 3
+    End Enum
+
+    ''' <summary>
+    ''' Papel (Id_Papel) dado aos garçons importados da versão anterior.
+    ''' </summary>
+    Public Enum EPapel
+        FIXO = 4
+    End Enum
+
+    ''' <summary>
+    ''' Tipos de licença gravados no registro (FatorTipo); a demonstração é o tipo 0.
+    ''' </summary>
+    Public Enum Tipo_Licenca
+        cDemo = 0
+    End Enum
+
 #End Region
 
 #Region "CONSTANTES DATA"
@@ -516,7 +559,7 @@ Module m_Inicial
         End If
 
         With objReg
-            .LeDadosConexao()
+            .DadosConexao()
             gsPastaBancoDados = .Pasta_BancoDados
         End With
 

@@ -100,7 +100,7 @@ Public Class Oper_Conta
 'LÓGICA DO DELIVERY
     '- Este método imprime o cupom do delivery.
     Public Shared Function CupomContaDelivery(ByVal Id_Conta As Integer, ByVal NomeConta As String, _
-                           ByRef TaxaEntrega As Decimal, ByRef NumeroCupom As Integer) As DialogResult
+                           ByRef TaxaEntrega As Decimal, ByRef NumeroCupom As Integer) As System.Windows.Forms.DialogResult
 
         ' On OK, TaxaEntrega returns the fee chosen in the dialog. On cancel it is unchanged
         ' and nothing prints.

@@ -357,7 +357,7 @@ Public Class Oper_Diversas
         Dim iDia As Integer, iMes As Integer, iAno As Integer
 
         iMes = Month(dData)
-        iDia = Day(dData)
+        iDia = DateAndTime.Day(dData)
         iAno = Year(dData)
 
         ' The order is always month/day/year, whatever the culture, with no zero padding. Month 3,

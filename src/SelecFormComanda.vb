@@ -75,11 +75,11 @@ Public Class SelecFormComanda
 
     '-------------------------------------------------------------------------
     '5. Obtendo valores adicionais (Taxa de Serviço, taxa de entrega...)
-    ' Caso a Ordem de Dados seja Delivery (4) ou Cliente (5)
+    ' Caso a Ordem de Dados seja Delivery (5) ou Cliente (4)
     '-------------------------------------------------------------------------
-    If i_Origem = eOrigin.Delivery _
-      OrElse i_Origem = eOrigin.Client _
-      OrElse i_Origem = eOrigin.GarcomClientes Then
+    If i_Origem = FormOrigem.QuadroDelivery _
+      OrElse i_Origem = FormOrigem.QuadroSelCliente _
+      OrElse i_Origem = FormOrigem.QuadroGarcomCliente Then
 
       sNomeConta = lvItem.SubItems(eSubItem2.xNome).Text
 
@@ -94,12 +94,12 @@ Public Class SelecFormComanda
 
           Select Case i_Origem
 
-            Case eOrigin.Delivery, eOrigin.GarcomClientes
+            Case FormOrigem.QuadroSelCliente, FormOrigem.QuadroGarcomCliente
               fTxServ = Converte.CToSng( _
                         Oper_Dados.GetFirstColumn(cmd, _
                                                   "SELECT TaxaServico FROM Clientes WHERE Id_Cliente = @Id_Conta", _
                                                   fTxServ))
-            Case eOrigin.Client
+            Case FormOrigem.QuadroDelivery
               TxEnt = Converte.CToDec( _
                       Oper_Dados.GetFirstColumn(cmd, _
                                                 "SELECT TaxaEntrega FROM Clientes WHERE Id_Cliente = @Id_Conta", _
@@ -129,9 +129,9 @@ Public Class SelecFormComanda
     oFrmComanda1.FecharFormularioAposEncerramento = True
     oFrmComanda1.Tag = iIdConta
 
-    If i_Origem <> eOrigin.Delivery _
-      AndAlso i_Origem <> eOrigin.Client _
-      AndAlso i_Origem <> eOrigin.GarcomClientes Then
+    If i_Origem <> FormOrigem.QuadroDelivery _
+      AndAlso i_Origem <> FormOrigem.QuadroSelCliente _
+      AndAlso i_Origem <> FormOrigem.QuadroGarcomCliente Then
 
       oFrmComanda1.TaxaServiço = CType(lvItem.SubItems(eSubItem.xTxServ).Text, Single)
     End If
@@ -149,9 +149,9 @@ Public Class SelecFormComanda
     '7. Se Ordem de Dados for entre Garçom/Clientes e Delivery/Clientes
     ' então fazer alterações
     '---------------------------------------------------------------------------
-    If i_Origem = eOrigin.Delivery _
-      OrElse i_Origem = eOrigin.Client _
-      OrElse i_Origem = eOrigin.GarcomClientes Then
+    If i_Origem = FormOrigem.QuadroDelivery _
+      OrElse i_Origem = FormOrigem.QuadroSelCliente _
+      OrElse i_Origem = FormOrigem.QuadroGarcomCliente Then
 
       oFrmComanda1.TaxaServiço = fTxServ
       oFrmComanda1.TaxaEntrega = TxEnt
@@ -185,8 +185,8 @@ Public Class SelecFormComanda
       Next
     End If
 
-    If i_Origem = eOrigin.SelectAccount AndAlso Id_Conta > 200000 Then
-      i_Origem = eOrigin.Delivery
+    If i_Origem = FormOrigem.QuadroSelNumGarcConta AndAlso Id_Conta > 200000 Then
+      i_Origem = FormOrigem.QuadroDelivery
     End If
 
     '-----------------------------------
@@ -227,23 +227,23 @@ Public Class SelecFormComanda
 
     Select Case iOrigem
 
-      Case eOrigin.Account, eOrigin.Defined
+      Case FormOrigem.OperadorDireto, FormOrigem.QuadroSelGarcomNum
         frmQuadroContas.Enabled = bVal
 
-      Case eOrigin.ListAllAccounts
+      Case FormOrigem.QuadroSelGarcomFoto
         frmQuadroContas.Enabled = bVal
         frmQuadroGarcom.Enabled = bVal
 
-      Case eOrigin.GarcomContas
+      Case FormOrigem.QuadroSelMisto
         frmQuadroGarcomContas.Enabled = bVal
 
-      Case eOrigin.Client, eOrigin.Delivery
+      Case FormOrigem.QuadroSelCliente, FormOrigem.QuadroDelivery
         frmQuadroClientes.Enabled = bVal
 
-      Case eOrigin.SelectAccount
+      Case FormOrigem.QuadroSelNumGarcConta
         frmSelecNumGarcomConta.Enabled = bVal
 
-      Case eOrigin.GarcomClientes
+      Case FormOrigem.QuadroGarcomCliente
         frmQuadroGarcomClientes.Enabled = bVal
 
     End Select
@@ -254,16 +254,16 @@ Public Class SelecFormComanda
 
     Select Case iOrigem
 
-      Case eOrigin.Account, eOrigin.Defined, eOrigin.ListAllAccounts
-        frmQuadroContas.RefrescaContas(eOrigin.ListAllAccounts)
+      Case FormOrigem.OperadorDireto, FormOrigem.QuadroSelGarcomNum, FormOrigem.QuadroSelGarcomFoto
+        frmQuadroContas.RefrescaContas(FormOrigem.QuadroSelGarcomFoto)
 
-      Case eOrigin.GarcomContas
-        frmQuadroGarcomContas.RefrescaContas(eOrigin.ListAllAccounts)
+      Case FormOrigem.QuadroSelMisto
+        frmQuadroGarcomContas.RefrescaContas(FormOrigem.QuadroSelGarcomFoto)
 
-      Case eOrigin.Client, eOrigin.Delivery
+      Case FormOrigem.QuadroSelCliente, FormOrigem.QuadroDelivery
         frmQuadroClientes.RefrescaContas(False)
 
-      Case eOrigin.GarcomClientes
+      Case FormOrigem.QuadroGarcomCliente
         frmQuadroGarcomClientes.RefrescaContas(False)
 
     End Select

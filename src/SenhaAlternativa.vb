@@ -42,7 +42,8 @@ Public Class SenhaAlternativa
     If dCurDate >= DataUltimoAcesso() Then
       Dim SenhaProv As String = String.Empty
       For i As Int32 = 0 To 1
-        SenhaProv = CalculaSenhaAlternativa.SenhaAlternativa(dCurDate, SenhaMestra)
+        ' The code shows no multiplier for this call; 11 is the one the other caller (LicençaOk) uses.
+        SenhaProv = CalculaSenhaAlternativa.SenhaAlternativa(dCurDate, SenhaMestra, 11)
         If SenhaProv = Senha Then
           bRet = True
           Exit For

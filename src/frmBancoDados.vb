@@ -68,7 +68,7 @@ Public Class frmBancoDados
             'SALVA PARÂMETROS POR GARANTIA
             Call MDIParent1.SalvaConfigurações()
             'CONECTA COM O NOVO BANCO DE DADOS
-            Call Me.dadosCnx.AbreConexao()
+            Call Me.dadosCnx.DadosConexao()
             'CARREGA OS DADOS DA EMPRESA
             Call MDIParent1.LerDadosParametros(0)
             Call MDIParent1.LerDadosContribuinte()

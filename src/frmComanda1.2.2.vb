@@ -311,7 +311,7 @@ Partial Public Class frmComanda1
         'CUPOM DA CONTA
         If CToDec(SomaConta_Label.Text) > 0 Then
             Select Case mi_Origem
-                Case eSOURCE.DeliveryComanda
+                Case FormOrigem.QuadroDelivery
                     CupomContaDelivery()
                 Case Else
                     CupomContaNormal()
@@ -326,9 +326,9 @@ Partial Public Class frmComanda1
             AjustarBotaoEncerrarConta()
             'Refresh no form que chamou:
             Select Case mi_Origem
-                Case eSOURCE.DeliveryComanda, eSOURCE.LocalComanda
+                Case FormOrigem.QuadroDelivery, FormOrigem.QuadroSelCliente
                     frmQuadroClientes.RefrescaContas(False)
-                Case eSOURCE.GarcomComanda
+                Case FormOrigem.QuadroGarcomCliente
                     frmQuadroGarcomClientes.RefrescaContas(False)
                 Case Else
                     frmQuadroContas.RefrescaContas(2)
@@ -481,7 +481,7 @@ Partial Public Class frmComanda1
 
         ' Delivery and local tabs can never be transferred, whatever maPermissao(4) says.
         Select Case mi_Origem
-            Case eSOURCE.DeliveryComanda, eSOURCE.LocalComanda
+            Case FormOrigem.QuadroDelivery, FormOrigem.QuadroSelCliente
                 'Não pode transferir
                 Transferir_ToolStripButton.Enabled = False
         End Select

@@ -165,29 +165,29 @@ Partial Public Class frmComanda1
     'travar form de seleção de comanda
     If mbTravarForm = True Then
       Select Case mi_Origem
-        Case frmSelecMesaComanda1.eQuadros.euqMesa,
-             frmSelecMesaComanda1.eQuadros.euqMesalmediata
+        Case FormOrigem.OperadorDireto,
+             FormOrigem.QuadroSelGarcomNum
 
           frmQuadroContas.Enabled = False
 
-        Case frmSelecMesaComanda1.eQuadros.euqGarçom
+        Case FormOrigem.QuadroSelGarcomFoto
           frmQuadroContas.Enabled = False
           frmQuadroGarcom.Enabled = False
 
-        Case frmSelecMesaComanda1.eQuadros.euqGarcomConta
+        Case FormOrigem.QuadroSelMisto
           frmQuadroGarcomContas.Enabled = False
 
-        Case frmSelecMesaComanda1.eQuadros.euqCliente 'formulario gerencia clientes
+        Case FormOrigem.QuadroSelCliente 'formulario gerencia clientes
           frmQuadroClientes.Enabled = False
 
-        Case frmSelecMesaComanda1.eQuadros.euqClienteEntrega 'formulário Entrega via Telefone
+        Case FormOrigem.QuadroDelivery 'formulário Entrega via Telefone
           frmQuadroClientes.Enabled = False
 
-        Case frmSelecMesaComanda1.eQuadros.euqImediataBalcao
+        Case FormOrigem.QuadroSelNumGarcConta
 
           frmSelecNumGarcomConta.Enabled = False
 
-        Case frmSelecMesaComanda1.eQuadros.euqGarcomCliente
+        Case FormOrigem.QuadroGarcomCliente
           frmQuadroGarcomClientes.Enabled = False
 
 
@@ -195,7 +195,7 @@ Partial Public Class frmComanda1
     End If
 
     Select Case mi_Origem
-      Case frmSelecMesaComanda1.eQuadros.euqClienteEntrega 'formulário Entrega
+      Case FormOrigem.QuadroDelivery 'formulário Entrega
 
         Label_Servico.Text = My.Resources.F20_TIT_ENTREGA
         ToolTip1.SetToolTip(TotalServico_Label, My.Resources.F20_TOOLTIP_TOTAL_SERVICO)
@@ -420,9 +420,9 @@ Partial Public Class frmComanda1
     Dim sTitulo As String = My.Resources.F20_TXT_FORMULARIO_1 + Space(3) + msNomeConta
 
     Select Case mi_Origem
-      Case frmSelecMesaComanda1.eQuadros.euqCliente, frmSelecMesaComanda1.eQuadros.euqGarcomCliente
+      Case FormOrigem.QuadroSelCliente, FormOrigem.QuadroGarcomCliente
         sTitulo += Space(5) + My.Resources.F20_TXT_FORMULARIO_2
-      Case frmSelecMesaComanda1.eQuadros.euqClienteEntrega
+      Case FormOrigem.QuadroDelivery
         sTitulo += Space(5) + My.Resources.F20_TXT_FORMULARIO_3
     End Select
 

@@ -30,6 +30,14 @@ Partial Public Class frmComanda1
         xPreco
     End Enum
 
+    ' Posições do vetor aHabilita de ConfiguraBarraFerramentas.
+    Private Enum eBARRA
+        SALVAR
+        REFRESCAR
+        AJUDA
+        ENVIAPEDIDOS
+    End Enum
+
 #End Region
 
 #Region "Componentes de Ajuda Rapida"

@@ -579,7 +579,7 @@ Friend Class frmContaCorrente
         Dim FormEnc As New frmEncerramentoConta
 
         'Origem da chamada ao formEncerramentoConta
-        FormEnc.Origem = frmEncerramentoConta.enumTipoEncerramentoConta.IsFrmContaCorrente
+        FormEnc.Origem = OrigemFechamentoConta.ContaCorrente
 
         FormEnc.NomeConta = Nome_label.Text
         FormEnc.TotalReceber = TotalReceber

@@ -361,7 +361,7 @@ Public Class frmLancEntradaEstoque
             If DataTableHasChanges(m_DataTable, DataRowState.Added) Then
                 Dim dtInsert As New DataTable
                 dtInsert = m_DataTable.GetChanges(DataRowState.Added)
-                m_DataAdapter.InsertCommand = ComandBuilder(m_Cn, dtInsert, kNomeTabela, TableAction.Inserir, oPrimaryKey, oPrimaryKey)
+                m_DataAdapter.InsertCommand = ComandBuilder(m_Cn, dtInsert, kNomeTabela, xInsert, oPrimaryKey, oPrimaryKey)
                 m_DataAdapter.Update(dtInsert)
                 AtualizaSaldoEstoque(m_Cn, dtInsert, dtInsert, DataRowState.Added)
                 dtInsert.Dispose()
@@ -376,7 +376,7 @@ Public Class frmLancEntradaEstoque
                 ' can bring back the values as they were before the edit. AtualizaSaldoEstoque
                 ' gets both tables, new and old.
                 dtOrigUpdate = dtUpdate.Copy
-                m_DataAdapter.UpdateCommand = ComandBuilder(m_Cn, dtUpdate, kNomeTabela, TableAction.Alterar, oPrimaryKey, oPrimaryKey)
+                m_DataAdapter.UpdateCommand = ComandBuilder(m_Cn, dtUpdate, kNomeTabela, xUpdate, oPrimaryKey, oPrimaryKey)
                 m_DataAdapter.Update(dtUpdate)
                 dtOrigUpdate.RejectChanges()
                 AtualizaSaldoEstoque(m_Cn, dtUpdate, dtOrigUpdate, DataRowState.Modified)
@@ -390,7 +390,7 @@ Public Class frmLancEntradaEstoque
                 ' Deleted rows can't be read directly. This copy is turned back into readable rows
                 ' by RejectChanges, so AtualizaSaldoEstoque can see the quantity that was removed.
                 dtOrigDelete = dtDelete.Copy
-                m_DataAdapter.DeleteCommand = ComandBuilder(m_Cn, dtDelete, kNomeTabela, TableAction.Excluir, oPrimaryKey, oPrimaryKey)
+                m_DataAdapter.DeleteCommand = ComandBuilder(m_Cn, dtDelete, kNomeTabela, xDelete, oPrimaryKey, oPrimaryKey)
                 m_DataAdapter.Update(dtDelete)
                 dtOrigDelete.RejectChanges()
                 AtualizaSaldoEstoque(m_Cn, dtDelete, dtOrigDelete, DataRowState.Deleted)

@@ -50,8 +50,8 @@ Public Class frmQuadroContas
             ' back at the position and size held in maDimensaoForm instead of the last one Windows
             ' remembers.
             If m.WParam = New IntPtr(&HF120) Then
-                Me.Location = New Point(maDimensaoForm(Oper_Conventions.ePosicao.xLeft), maDimensaoForm(Oper_Conventions.ePosicao.xTop))
-                Me.Size = New Size(maDimensaoForm(Oper_Conventions.ePosicao.xWidth), maDimensaoForm(Oper_Conventions.ePosicao.xHeigth))
+                Me.Location = New Point(maDimensaoForm(PropFrm.xLeft), maDimensaoForm(PropFrm.xTop))
+                Me.Size = New Size(maDimensaoForm(PropFrm.xWidth), maDimensaoForm(PropFrm.xHeight))
             End If
         End If
 
@@ -309,19 +309,19 @@ Public Class frmQuadroContas
 
     Private Sub ConfigPermissoes(ByRef cn As OleDbConnection)
         Dim bPermissoes(8) As Boolean
-        ReservaPermissao.GetPermissao(bPermissoes)
+        ReservaPermissao.GetPermissao(bPermissoes, 3)
 
         ' 11 Reserva Pode Emitir Cupom
-        Me.Imprimir_ToolStripMenuItem.Enabled = bPermissoes(ReservaPermissao.ePermissao.xCupom)
+        Me.Imprimir_ToolStripMenuItem.Enabled = bPermissoes(AtivCmd.ImprimirCupom)
         ' 01 Reserva Pode Transferir Conta Mae
-        Me.TransfereConta_ToolStripMenuItem.Enabled = bPermissoes(ReservaPermissao.ePermissao.xConta)
+        Me.TransfereConta_ToolStripMenuItem.Enabled = bPermissoes(AtivCmd.TransferirConta)
 
         Dim bCad(3) As Boolean
-        LerPermissaoCadastro(cn, m_Inicial.gidNivel, m_Inicial.gidPapel, Cte_TTelas.xQuadroContas, bCad)
-        Me.NomeConta_ToolStripMenuItem.Enabled = bCad(Permissao.eOpcao.xNomeCta)
+        LerPermissaoCadastro(cn, m_Inicial.gidNivel, m_Inicial.gidPapel, enAtividade.Manutencao_geral_cadastro_de_contas, bCad)
+        Me.NomeConta_ToolStripMenuItem.Enabled = bCad(xUpdate)
         ' The text box follows the same right as the menu item, so the name can't be edited
         ' without it.
-        Me.NomeConta_ToolStripTextBox.Enabled = bCad(Permissao.eOpcao.xNomeCta)
+        Me.NomeConta_ToolStripTextBox.Enabled = bCad(xUpdate)
     End Sub
 
     Private Sub Resumo_ToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Resumo_ToolStripMenuItem.Click

@@ -9,6 +9,16 @@ Public Class frmQuadroDesativadas
     ''' SalvaConfigForm, so both must keep this order.
     ''' </summary>
     Private maDimensaoForm() As Integer = {20, 50, 550, 850}
+    Private mbHouveAtivacao As Boolean = False
+
+    ''' <summary>
+    ''' True depois que alguma conta foi reativada neste formulário.
+    ''' </summary>
+    Public ReadOnly Property HouveAtivacao() As Boolean
+        Get
+            Return mbHouveAtivacao
+        End Get
+    End Property
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         'http://support.microsoft.com/kb/880375/pt-br
@@ -240,7 +250,7 @@ Public Class frmQuadroDesativadas
     Private Sub ConfigPermissoes(ByRef cn As OleDbConnection)
 
         Dim bPermissoes() As Boolean = New Boolean(8) {}
-        GetPermissao(bPermissoes)
+        GetPermissao(bPermissoes, 3)
 
         'Permissao de Papeis e recuperação de Dados
         Dim bCadastro(3) As Boolean
@@ -263,7 +273,7 @@ Public Class frmQuadroDesativadas
                 Dim sSql As String = "UPDATE Contas SET Desativada = 0 WHERE Id_Conta = @Id_Conta"
 
                 m_Cn.Open()
-                ExecutaSQL(m_Cn, sSql, "@Id_Conta", id_conta)
+                If ExecutaSQL(m_Cn, sSql, "@Id_Conta", id_conta) > 0 Then mbHouveAtivacao = True
 
                 m_Cn.Close()
             Catch ex As Exception

@@ -423,7 +423,7 @@ Public Class frmQuadroGarcomContas
         ' Nine flags: index 6 enables printing and index 4 enables transfer.
         Dim VetPermissoes() As Boolean = New Boolean(0 To 8) {}
 
-        ReservaPermissao.GetPermissao(VetPermissoes, m_Inicial.gidNivel, m_Inicial.gidPapel, 3, Constantes.eTipoAba.Papel)
+        ReservaPermissao.GetPermissao(VetPermissoes, 3)
 
         Imprimir_ToolStripMenuItem.Enabled = VetPermissoes(6)
         TransfereConta_ToolStripMenuItem.Enabled = VetPermissoes(4)     ' transferir

@@ -46,7 +46,7 @@ Partial Public Class frmQuadroSensivelToque
 
         ConfigForm.LerConfigForm(Me, ma_DimensaoForm, True, True, False, Nothing, False)
 
-        If AbreConexaoDB(m_cn, True, Nothing) Then
+        If AbreConexaoBancoDados(m_cn, True, Nothing) Then
 
             Dim Dr As OleDbDataReader
             Dim strsql As String

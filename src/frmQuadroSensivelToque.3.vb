@@ -324,7 +324,7 @@ Partial Public Class frmQuadroSensivelToque
     End Sub
 
     Private Sub ComandarProdutos()
-        If AbreConexaoDB(m_cn, True, Nothing) Then
+        If AbreConexaoBancoDados(m_cn, True, Nothing) Then
             Comandar_Button.Enabled = False
             Dim codproduto As Integer = 0
             Dim pqtd, pvlr As Decimal

@@ -53,7 +53,7 @@ Partial Public Class frmQuadroSensivelToque
 
         'Retorna a string de configuraçăo que está na tabela de parametros ..
         Conexao.OpenConection(m_cn)
-        vlr = Oper_Dados.GetFirstColumn(m_cn, "Select ConfigTelaSenToque From parametros Where id = 1").ToString()
+        vlr = Oper_Dados.GetFirstColumn(m_cn, "Select ConfigTelaSenToque From parametros Where id = 1", "").ToString()
         m_cn.Close()
 
         'Alterado 13/07/10 : Se o valor retornado estiver vazio, entăo atribuir para tela vlr padrăo..
@@ -127,8 +127,8 @@ Partial Public Class frmQuadroSensivelToque
                                ByRef iwidth As Integer, _
                                ByRef iheight As Integer, _
                                ByRef ifont As Integer, _
-                               ByRef iini As Integer, _
-                               ByRef ifim As Integer)
+                               Optional ByRef iini As Integer = 0, _
+                               Optional ByRef ifim As Integer = 0)
 
         iini = 0
         ifim = 0

@@ -83,22 +83,7 @@ Partial Public Class frmQuadroSensivelToque
 
     Private m_cn As OleDbConnection
 
-    Private mi_cod_conta As Int32
-    Private mi_cod_grupo As Int32
-    Private mi_cod_produto As Int32
-    Private ms_nome_conta As String
-    Private ms_nome_grupo As String
-    Private ms_nome_produto As String
-    Private md_preco_produto As Decimal
     Private ms_unidade_produto As String
-    Private mb_obspedido As Boolean
-    ''' <summary>
-    ''' Comparing this Double with the Decimal quantity widens the quantity to Double, so the check
-    ''' runs in binary floating point.
-    ''' </summary>
-    Private md_estoque As Double
-    Private mb_seincidetxserv As Boolean
-    Private mb_ImpedirLancSemEstoque As Boolean
 
 
     ''' <summary>
@@ -110,11 +95,5 @@ Partial Public Class frmQuadroSensivelToque
     Private font_size_btn_prod As Int32
     Private w_img_prod As Int32
     Private h_img_prod As Int32
-    ''' <summary>
-    ''' A ListViewItem can sit in only one ListView at a time; adding this same instance again
-    ''' without removing it first throws ArgumentException.
-    ''' </summary>
-    Private lv_item As ListViewItem
-    Private mb_caixa_alta As Boolean  'm= membro da classe
 
 End Class

@@ -104,7 +104,7 @@ Public Class frmSelecNumGarcomConta
         If Not GarcomExiste(CodigoGarcom_TextBox.Text) Then Exit Sub
         If Not ContaExiste(CodigoConta_TextBox.Text) Then Exit Sub
         ' Uses the ids, names and fees left by the two successful lookups just above.
-        SelecFormComanda.SelecionaFormSimples(mIdConta, mNomeConta, mIdGarcom, mNomeGarcom, mTaxaServico, mTaxaEntrega, ContaSimples_StatusConta.Digitada, mbShowMultiplasComandas)
+        SelecFormComanda.SelecionaFormSimples(mIdConta, mNomeConta, mIdGarcom, mNomeGarcom, mTaxaServico, mTaxaEntrega, FormOrigem.QuadroSelNumGarcConta, mbShowMultiplasComandas)
     End Sub
     ' Validação do Garçom
     Private Function GarcomExiste(ByVal CodigoGarcom As String, Optional showmsg As Boolean = True) As Boolean

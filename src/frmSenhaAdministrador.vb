@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 
 ''' <summary>
-''' Dialog that checks the typed password against the user record with Id_Usuario 1. ConexaoOleDB
+''' Dialog that checks the typed password against the user record with Id_Usuario (1 unless set). ConexaoOleDB
 ''' must be set before the form loads, because Load reads through that connection.
 ''' </summary>
 Public Class frmSenhaAdministrador
@@ -15,12 +15,19 @@ Public Class frmSenhaAdministrador
     Private m_Senha As String = String.Empty
     Private m_Controle As String = String.Empty
     Private m_IdPapel As Integer = 0
+    Private m_IdUsuario As Integer = 1
 
     '
     ' Propriedade(s)
     Public WriteOnly Property ConexaoOleDB() As OleDbConnection
         Set(ByVal value As OleDbConnection)
             m_cn = value
+        End Set
+    End Property
+
+    Public WriteOnly Property Id_Usuario() As Integer
+        Set(ByVal value As Integer)
+            m_IdUsuario = value
         End Set
     End Property
 
@@ -51,7 +58,7 @@ Public Class frmSenhaAdministrador
             Using cmd As OleDbCommand = New OleDbCommand
                 cmd.Connection = m_cn
 
-                cmd.Parameters.AddWithValue("@Id_Usuario", 1)
+                cmd.Parameters.AddWithValue("@Id_Usuario", m_IdUsuario)
 
                 Dim drUsuario As OleDbDataReader = Oper_Dados.GetDataReader(cmd, sql)
 

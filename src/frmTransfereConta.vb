@@ -82,7 +82,7 @@ Public Class frmTransfereConta
 
 
     Private Function PermitidoTransferirConta() As Boolean
-        Return maPermissao(ABA_ATUAL)
+        Return maPermissao(AtivCmd.TransferirConta)
     End Function
 
 

@@ -93,7 +93,7 @@ Public Class frmTransfereItens
 
     Private Function PermitidoTransferirItem() As Boolean
 
-        PermitidoTransferirItem = maPermissao(P_PERMITIDO_TRANSF_ITENS)
+        PermitidoTransferirItem = maPermissao(AtivCmd.TransferirItem)
 
     End Function
 

@@ -4935,5 +4935,33 @@ Namespace My.Resources
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
+
+        Friend ReadOnly Property garconete() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("garconete", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property mesa_red() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("mesa_red", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property mesa_verde() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("mesa_verde", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property seta_esquerda() As System.Drawing.Bitmap
+            Get
+                Dim obj As Object = ResourceManager.GetObject("seta_esquerda", resourceCulture)
+                Return CType(obj, System.Drawing.Bitmap)
+            End Get
+        End Property
     End Module
 End Namespace
