@@ -501,6 +501,10 @@ Module m_Inicial
     ''' </summary>
     Sub Main()
         gsPastaTrabalho = PASTA_TRABALHO
+        ' Onde não há letras de unidade (Mono no Linux) a pasta de trabalho fica na pasta de dados do usuário.
+        If Path.VolumeSeparatorChar = Path.DirectorySeparatorChar Then
+            gsPastaTrabalho = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData), "Comanda")
+        End If
 
         gs_language = Cultura.GetCurrentUICulture()
 

@@ -1,0 +1,490 @@
+-- Schema of the main database (DB_Comanda.MDB) at VersaoBanco 34, for the templates db_matrizcmd-pt/es/en.mdb.
+-- Off Windows these .mdb files are SQLite files read through the Jet stand-in (stubs/Jet), which maps the
+-- declared types below to the CLR types Jet gives (shared/analysis/db.md §4.2):
+--   INTEGER PRIMARY KEY AUTOINCREMENT = AutoNumber, INT = Long, SMALLINT = Integer, TINYINT = Byte,
+--   BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0 = Yes/No (-1/0, never NULL), CURRENCY = Currency,
+--   REAL = Single, DOUBLE = Double, DATETIME = Date/Time (text 'yyyy-MM-dd HH:mm:ss'),
+--   TEXT(n) / LONGTEXT = Text / Memo, compared without case as Jet does.
+-- Numbers default to 0 as Access gives new Number and Currency fields.
+-- The seed rows are in seed-<language>.sql.
+
+-- Columns of the version steps (AjustaVersaoBancoDados): v3 ExigirSenhaExcluirProd; v6 DesativarCtaNoEncerramento;
+-- v8 CorQuadroCta to ImgCtaFechar; v12 LiberarWidthForm, PrintModoVB6; v14 CtrMigracaoVersao; v15 LimiteDesativarCtas;
+-- v16 ShowMsgPedidoNaoEnviado, AlterarNomeCtaDesativada, NomeCtaDesativada; v18 Idioma; v25 ExigirSenhaAlterarProd;
+-- v28 AcumularPedidos; v32 ModeloPedido; v34 TempoRefrescarComanda. ConfigTelaSenToque is the touch board's layout
+-- ('' = the default one), OpcaoB2/OpcaoB7 are old settings read only by steps 12 and 14.
+CREATE TABLE Parametros (
+  Id INT NOT NULL PRIMARY KEY,
+  VersaoBanco INT DEFAULT 0,
+  NomeBanco TEXT(50) COLLATE NOCASE,
+  AceitarLoginWindows BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  HoraFechamentoCaixa TEXT(8) COLLATE NOCASE,
+  QuantDiasManterCmd INT DEFAULT 0,
+  QuantDiasManterFatur INT DEFAULT 0,
+  QuantDiasManterLancEntrada INT DEFAULT 0,
+  ApresNoRelCredCC BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ModeloCupom INT DEFAULT 0,
+  TxServicoSobreConta BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  TaxaServico REAL DEFAULT 0,
+  OcultarDigCodGarcom BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  TempoRefrescarContas INT DEFAULT 0,
+  TempoQuadroMesasAberto INT DEFAULT 0,
+  TempoFormComandaAberto INT DEFAULT 0,
+  TempoAlertaContaSemMov INT DEFAULT 0,
+  TempoMaxCancPedido INT DEFAULT 0,
+  TempoEnviarPedido INT DEFAULT 0,
+  SimboloMonetario TEXT(5) COLLATE NOCASE,
+  UsarTecladoVirtual BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  EditarTaxaServico BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ListarProdGrupalizado BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ShowMultiplasComandas BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ContaAnalitica BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  NomeEmpresaNoCupom BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  NomeGarcomNoCupom BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  EncerrarCtaSemCupom BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  RecCredCcEmCaixa BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ImpedirLancSemEstoque BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  AlterarTxServTransf BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ApresQuadroContasOA BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ApresResumoReceb BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  UsarCodBarraProd BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  SaltarFocoQuantidade BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  AtualizarSaldoCC BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  CtrleExclRegistrosOld BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  BackupAgendado BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  MensagemCupom LONGTEXT COLLATE NOCASE,
+  MascaraQuantidade TEXT(20) COLLATE NOCASE,
+  LimiteTrocoNegativo CURRENCY DEFAULT 0,
+  AgendaBackup TEXT(8) COLLATE NOCASE,
+  HoraIniBackup TEXT(8) COLLATE NOCASE,
+  HoraFimBackup TEXT(8) COLLATE NOCASE,
+  PastaBackup TEXT(255) COLLATE NOCASE,
+  DataUltBackup DATETIME,
+  OpcaoB2 BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  OpcaoB7 BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ConfigTelaSenToque TEXT(255) COLLATE NOCASE,
+  ExigirSenhaExcluirProd BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  DesativarCtaNoEncerramento BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  CorQuadroCta TEXT(11) COLLATE NOCASE DEFAULT '192;255;255',
+  LarguraImagemCta INT DEFAULT 48,
+  AlturaImagemCta INT DEFAULT 48,
+  ImgCtaFechada TEXT(60) COLLATE NOCASE DEFAULT 'fechada.ico',
+  ImgCtaAberta TEXT(60) COLLATE NOCASE DEFAULT 'aberta.ico',
+  ImgCtaOperacao TEXT(60) COLLATE NOCASE DEFAULT 'operacao.ico',
+  ImgCtaImpressa TEXT(60) COLLATE NOCASE DEFAULT 'impressa.ico',
+  ImgCtaImpressa2 TEXT(60) COLLATE NOCASE DEFAULT 'impressa2.ico',
+  ImgCtaAlerta TEXT(60) COLLATE NOCASE DEFAULT 'alerta.ico',
+  ImgCtaFechar TEXT(60) COLLATE NOCASE DEFAULT 'imprimir.ico',
+  LiberarWidthForm BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  PrintModoVB6 BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  CtrMigracaoVersao BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  LimiteDesativarCtas INT DEFAULT 0,
+  ShowMsgPedidoNaoEnviado BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  AlterarNomeCtaDesativada BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  NomeCtaDesativada TEXT(20) COLLATE NOCASE DEFAULT 'conta ###',
+  Idioma TEXT(10) COLLATE NOCASE DEFAULT 'pt-BR',
+  ExigirSenhaAlterarProd BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  AcumularPedidos BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ModeloPedido INT DEFAULT 0,
+  TempoRefrescarComanda INT DEFAULT 0
+);
+
+-- Clients are numbered above 200000 (seed). Saldo: version step 0.
+CREATE TABLE Clientes (
+  Id_Cliente INTEGER PRIMARY KEY AUTOINCREMENT,
+  Codigo TEXT(15) COLLATE NOCASE,
+  Nome TEXT(40) COLLATE NOCASE,
+  PessoaJuridica BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  CNPJ_CPF TEXT(18) COLLATE NOCASE,
+  CI TEXT(20) COLLATE NOCASE,
+  Endereco TEXT(60) COLLATE NOCASE,
+  Bairro TEXT(25) COLLATE NOCASE,
+  Municipio TEXT(25) COLLATE NOCASE,
+  UF TEXT(2) COLLATE NOCASE,
+  CEP TEXT(9) COLLATE NOCASE,
+  Telefone TEXT(15) COLLATE NOCASE,
+  Celular TEXT(15) COLLATE NOCASE,
+  Email TEXT(50) COLLATE NOCASE,
+  Obs TEXT(60) COLLATE NOCASE,
+  TaxaEntrega CURRENCY DEFAULT 0,
+  TaxaServico REAL DEFAULT 0,
+  DebitarDireto BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  DataUltMov DATETIME,
+  Controle TEXT(1) COLLATE NOCASE,
+  Saldo CURRENCY DEFAULT 0
+);
+
+CREATE TABLE Contas (
+  Id_Conta INT NOT NULL PRIMARY KEY,
+  Nome TEXT(30) COLLATE NOCASE,
+  Ocupante TEXT(40) COLLATE NOCASE,
+  Id_Garcom INT DEFAULT 0,
+  Id_Setor INT DEFAULT 0,
+  TaxaServico REAL DEFAULT 0,
+  Aberta BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Impressa BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  FecharConta BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Desativada BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Ocultar BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Status SMALLINT DEFAULT 0,
+  NumeroCupom INT DEFAULT 0,
+  Total CURRENCY DEFAULT 0,
+  Id_Cliente INT DEFAULT 0,
+  QuantPessoas SMALLINT DEFAULT 0,
+  Adiantamento CURRENCY DEFAULT 0,
+  Desconto REAL DEFAULT 0,
+  ValorDesconto CURRENCY DEFAULT 0,
+  DataIniMov DATETIME,
+  DataUltMov DATETIME,
+  Controle TEXT(1) COLLATE NOCASE,
+  CodigoCliente TEXT(15) COLLATE NOCASE
+);
+
+CREATE TABLE ContaCorrente (
+  Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Id_Cliente INT DEFAULT 0,
+  Data DATETIME,
+  Historico TEXT(50) COLLATE NOCASE,
+  Valor CURRENCY DEFAULT 0,
+  Saldo CURRENCY DEFAULT 0,
+  Controle TEXT(1) COLLATE NOCASE
+);
+
+CREATE TABLE Garcons (
+  Id_Garcom INT NOT NULL PRIMARY KEY,
+  Nome TEXT(40) COLLATE NOCASE,
+  Id_Papel INT DEFAULT 0,
+  Sexo TEXT(1) COLLATE NOCASE,
+  Matricula TEXT(12) COLLATE NOCASE,
+  CI TEXT(25) COLLATE NOCASE,
+  CPF TEXT(14) COLLATE NOCASE,
+  Telefone TEXT(25) COLLATE NOCASE,
+  Foto TEXT(150) COLLATE NOCASE,
+  Senha TEXT(16) COLLATE NOCASE,
+  Id_Device TEXT(8) COLLATE NOCASE,
+  Desativado BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0
+);
+
+-- v23 TemReceita, Receita.
+CREATE TABLE Produtos (
+  Id_Produto INT NOT NULL PRIMARY KEY,
+  Nome TEXT(25) COLLATE NOCASE,
+  Preco CURRENCY DEFAULT 0,
+  Id_Local INT DEFAULT 0,
+  Id_Grupo INT DEFAULT 0,
+  Id_Un INT DEFAULT 0,
+  EnviarPedido BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ObsPedido BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ControlarEstoque BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  IncideTxServico BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Desativado BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Aliquota TEXT(5) COLLATE NOCASE,
+  Icone_Produto TEXT(30) COLLATE NOCASE,
+  CodigoBarra TEXT(13) COLLATE NOCASE,
+  Estoque DOUBLE DEFAULT 0,
+  SaldoAnterior DOUBLE DEFAULT 0,
+  PrecoCusto CURRENCY DEFAULT 0,
+  EstoqueMinimo REAL DEFAULT 0,
+  EstoqueMaximo REAL DEFAULT 0,
+  TemReceita BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Receita LONGTEXT COLLATE NOCASE
+);
+
+-- Items of the open accounts. v4 Impresso; v27 Id_Device, Id_Auxiliar; v30 DataPedido.
+CREATE TABLE Comanda (
+  Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Controle TEXT(1) COLLATE NOCASE,
+  Id_Conta INT DEFAULT 0,
+  Id_Produto INT DEFAULT 0,
+  Quantidade DOUBLE DEFAULT 0,
+  Preco CURRENCY DEFAULT 0,
+  Data DATETIME,
+  Id_Garcom INT DEFAULT 0,
+  NumeroPedido INT DEFAULT 0,
+  TaxaServico REAL DEFAULT 0,
+  Id_Usuario INT DEFAULT 0,
+  Id_Computador INT DEFAULT 0,
+  PedidoPendente BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ObservPedido TEXT(255) COLLATE NOCASE,
+  Impresso BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Id_Device TEXT(8) COLLATE NOCASE DEFAULT '.',
+  Id_Auxiliar TEXT(10) COLLATE NOCASE DEFAULT '.',
+  DataPedido DATETIME
+);
+
+-- Items of the closed accounts.
+CREATE TABLE ComandaFechada (
+  Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Id_Comanda INT DEFAULT 0,
+  Controle TEXT(1) COLLATE NOCASE,
+  Id_Conta INT DEFAULT 0,
+  Id_Produto INT DEFAULT 0,
+  Quantidade DOUBLE DEFAULT 0,
+  Preco CURRENCY DEFAULT 0,
+  Data DATETIME,
+  Id_Garcom INT DEFAULT 0,
+  NumeroPedido INT DEFAULT 0,
+  TaxaServico REAL DEFAULT 0,
+  Id_Usuario INT DEFAULT 0,
+  Id_Computador INT DEFAULT 0,
+  DataEncerramento DATETIME,
+  NumeroCupom INT DEFAULT 0
+);
+
+-- v10 NumeroCupom; v29 Conta.
+CREATE TABLE Faturamento (
+  Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Data DATETIME,
+  Id_Conta INT DEFAULT 0,
+  TotalConta CURRENCY DEFAULT 0,
+  Valor00 CURRENCY DEFAULT 0, Valor01 CURRENCY DEFAULT 0, Valor02 CURRENCY DEFAULT 0, Valor03 CURRENCY DEFAULT 0,
+  Valor04 CURRENCY DEFAULT 0, Valor05 CURRENCY DEFAULT 0, Valor06 CURRENCY DEFAULT 0, Valor07 CURRENCY DEFAULT 0,
+  Valor08 CURRENCY DEFAULT 0, Valor09 CURRENCY DEFAULT 0, Valor10 CURRENCY DEFAULT 0, Valor11 CURRENCY DEFAULT 0,
+  Valor12 CURRENCY DEFAULT 0, Valor13 CURRENCY DEFAULT 0, Valor14 CURRENCY DEFAULT 0, Valor15 CURRENCY DEFAULT 0,
+  Valor16 CURRENCY DEFAULT 0, Valor17 CURRENCY DEFAULT 0, Valor18 CURRENCY DEFAULT 0, Valor19 CURRENCY DEFAULT 0,
+  Valor20 CURRENCY DEFAULT 0,
+  Id_Garcom INT DEFAULT 0,
+  Comissao CURRENCY DEFAULT 0,
+  TaxaEntrega CURRENCY DEFAULT 0,
+  Id_MotoBoy INT DEFAULT 0,
+  Id_Comanda INT DEFAULT 0,
+  NumeroCupom INT DEFAULT 0,
+  Conta TEXT(30) COLLATE NOCASE
+);
+
+CREATE TABLE TaxaServico (
+  Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Data DATETIME,
+  Id_Garcom INT DEFAULT 0,
+  Id_Conta INT DEFAULT 0,
+  Id_Comanda INT DEFAULT 0,
+  Total CURRENCY DEFAULT 0,
+  Valor CURRENCY DEFAULT 0
+);
+
+-- Cash balance: rows 1-32 and 41-72 must exist (seed).
+CREATE TABLE SaldoCaixa (
+  Id INT NOT NULL PRIMARY KEY,
+  UltimaRetirada DATETIME,
+  PrimeiroMovimento DATETIME,
+  UltimoMovimento DATETIME,
+  Soma CURRENCY DEFAULT 0,
+  Valor00 CURRENCY DEFAULT 0, Valor01 CURRENCY DEFAULT 0, Valor02 CURRENCY DEFAULT 0, Valor03 CURRENCY DEFAULT 0,
+  Valor04 CURRENCY DEFAULT 0, Valor05 CURRENCY DEFAULT 0, Valor06 CURRENCY DEFAULT 0, Valor07 CURRENCY DEFAULT 0,
+  Valor08 CURRENCY DEFAULT 0, Valor09 CURRENCY DEFAULT 0, Valor10 CURRENCY DEFAULT 0, Valor11 CURRENCY DEFAULT 0,
+  Valor12 CURRENCY DEFAULT 0, Valor13 CURRENCY DEFAULT 0, Valor14 CURRENCY DEFAULT 0, Valor15 CURRENCY DEFAULT 0,
+  Valor16 CURRENCY DEFAULT 0, Valor17 CURRENCY DEFAULT 0, Valor18 CURRENCY DEFAULT 0, Valor19 CURRENCY DEFAULT 0,
+  Valor20 CURRENCY DEFAULT 0
+);
+
+-- Ways of payment; Id n goes to column Valor<nn> of Faturamento and SaldoCaixa.
+-- v9 Desconto.
+CREATE TABLE ItensCaixa (
+  Id INT NOT NULL PRIMARY KEY,
+  Nome TEXT(30) COLLATE NOCASE,
+  Ordem INT DEFAULT 0,
+  Desativado BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  SomarNoCaixa BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  RetiradaParcial BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Retificador BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ValeTroco BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ContaCorrente BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ExtraConta BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Cod_Cliente TEXT(15) COLLATE NOCASE,
+  Desconto BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0
+);
+
+-- Stock moves (Tipo 1 = entry, 2 = exit).
+CREATE TABLE Lancamentos (
+  Id INTEGER PRIMARY KEY AUTOINCREMENT,
+  Id_Produto INT DEFAULT 0,
+  Data DATETIME,
+  Tipo TINYINT DEFAULT 0,
+  Quantidade DOUBLE DEFAULT 0,
+  Preco CURRENCY DEFAULT 0,
+  Controle TEXT(1) COLLATE NOCASE
+);
+
+-- Printing stations; CAIXA, FICHA and RELATORIOS are found by name.
+-- v24 Id_ReplicarPedido; v31 NaoZerarPedido.
+CREATE TABLE Locais (
+  Id_Local INT NOT NULL PRIMARY KEY,
+  Nome TEXT(30) COLLATE NOCASE,
+  EnviarRelatorio BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  SaltoFinalRelatorio INT DEFAULT 0,
+  TempoCancelarPedido INT DEFAULT 0,
+  OndeEnviarPedido INT DEFAULT 0,
+  Impressora TEXT(255) COLLATE NOCASE,
+  Fonte TEXT(50) COLLATE NOCASE,
+  TamanhoFonte INT DEFAULT 0,
+  NumeroCupom INT DEFAULT 0,
+  NumeroPedido INT DEFAULT 0,
+  NumeroFicha INT DEFAULT 0,
+  NumeracaoZerada1 DATETIME,
+  NumeracaoZerada2 DATETIME,
+  NumeracaoZerada3 DATETIME,
+  DataUltRelatorio DATETIME,
+  Id_ReplicarPedido INT DEFAULT 0,
+  NaoZerarPedido BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0
+);
+
+-- Printer settings of a station on one computer (Id_Terminal = Computadores.Id).
+-- v5 CaracterSaltoLinha to PapelLeft; v6 PapelBottom; v10 ModoImpressao; v11 FontStyle, GraphicsUnit.
+CREATE TABLE LocalTerminal (
+  Id_Terminal INT NOT NULL,
+  Id_Local INT NOT NULL,
+  Impressora TEXT(255) COLLATE NOCASE,
+  Fonte TEXT(50) COLLATE NOCASE,
+  TamanhoFonte INT DEFAULT 0,
+  AcionarGaveta BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  ComandoGaveta TEXT(50) COLLATE NOCASE,
+  CaracterSaltoLinha TEXT(1) COLLATE NOCASE DEFAULT ' ',
+  NomePapel TEXT(40) COLLATE NOCASE DEFAULT 'Custom Paper Size',
+  LarguraPapel INT DEFAULT 80,
+  AlturaPapel INT DEFAULT 9487,
+  PapelTop INT DEFAULT 0,
+  PapelLeft INT DEFAULT 0,
+  PapelBottom INT DEFAULT 0,
+  ModoImpressao BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  FontStyle INT DEFAULT 0,
+  GraphicsUnit INT DEFAULT 3,
+  PRIMARY KEY (Id_Terminal, Id_Local)
+);
+
+-- v20 data_alt; v30 gerente.
+CREATE TABLE Dispositivos (
+  id_device TEXT(8) COLLATE NOCASE NOT NULL PRIMARY KEY,
+  ordem SMALLINT DEFAULT 0,
+  descrição TEXT(40) COLLATE NOCASE,
+  id_garçom INT DEFAULT 0,
+  bloqueado BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  opcaob1 BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  opcaogarçom SMALLINT DEFAULT 0,
+  controle INT DEFAULT 0,
+  data_alt DATETIME,
+  gerente BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0
+);
+
+-- v26 Aliquota.
+CREATE TABLE Grupos (
+  Id_Grupo INT NOT NULL PRIMARY KEY,
+  Grupo TEXT(30) COLLATE NOCASE,
+  Icone_Grupo TEXT(30) COLLATE NOCASE,
+  EnviarPedidoGrupo BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Aliquota TEXT(5) COLLATE NOCASE DEFAULT ''
+);
+
+CREATE TABLE Obs_Pedidos (
+  Id_Obs INT NOT NULL PRIMARY KEY,
+  Id_Grupo INT DEFAULT 0,
+  Obs TEXT(50) COLLATE NOCASE
+);
+
+CREATE TABLE Unidade_Medidas (
+  Id_Un INT NOT NULL PRIMARY KEY,
+  Unidade TEXT(6) COLLATE NOCASE,
+  Descricao TEXT(30) COLLATE NOCASE
+);
+
+-- v7 Id_Garcom.
+CREATE TABLE Usuarios (
+  Id_Usuario INT NOT NULL PRIMARY KEY,
+  Usuario TEXT(40) COLLATE NOCASE,
+  Login TEXT(40) COLLATE NOCASE,
+  Senha TEXT(100) COLLATE NOCASE,
+  Controle TEXT(50) COLLATE NOCASE,
+  Id_Papel INT DEFAULT 0,
+  ToolBar BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  StatusBar BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  Id_Garcom INT DEFAULT 0
+);
+
+CREATE TABLE Papeis (
+  Id_Papel INT NOT NULL PRIMARY KEY,
+  Papel TEXT(30) COLLATE NOCASE,
+  Nivel SMALLINT DEFAULT 0
+);
+
+CREATE TABLE Permissao_Menu (
+  Id_Papel INT NOT NULL,
+  Id_Objeto INT NOT NULL,
+  Menu BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  existe BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  PRIMARY KEY (Id_Papel, Id_Objeto)
+);
+
+CREATE TABLE Permissao_Atividade (
+  Id_Papel INT NOT NULL,
+  Id_Permissao INT NOT NULL,
+  Permitido BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0,
+  PRIMARY KEY (Id_Papel, Id_Permissao)
+);
+
+CREATE TABLE Permissao_Texto (
+  Id_Permissao INT NOT NULL PRIMARY KEY,
+  Descricao TEXT(60) COLLATE NOCASE,
+  Desativado BIT NOT NULL ON CONFLICT REPLACE DEFAULT 0
+);
+
+CREATE TABLE Computadores (
+  Id INT NOT NULL PRIMARY KEY,
+  Descricao TEXT(50) COLLATE NOCASE
+);
+
+-- The company (single row Id 1).
+CREATE TABLE Contribuinte (
+  Id INT NOT NULL PRIMARY KEY,
+  Nome TEXT(100) COLLATE NOCASE,
+  Fantasia TEXT(60) COLLATE NOCASE,
+  CNPJ TEXT(14) COLLATE NOCASE,
+  CPF TEXT(11) COLLATE NOCASE,
+  I_Est TEXT(14) COLLATE NOCASE,
+  I_Mun TEXT(15) COLLATE NOCASE,
+  Endereco TEXT(100) COLLATE NOCASE,
+  Numero TEXT(10) COLLATE NOCASE,
+  Complemento TEXT(30) COLLATE NOCASE,
+  Bairro TEXT(40) COLLATE NOCASE,
+  Municipio TEXT(40) COLLATE NOCASE,
+  UF TEXT(2) COLLATE NOCASE,
+  CEP TEXT(8) COLLATE NOCASE,
+  Telefone TEXT(15) COLLATE NOCASE,
+  Celular TEXT(15) COLLATE NOCASE,
+  Email TEXT(50) COLLATE NOCASE,
+  cod_mun INT DEFAULT 0
+);
+
+CREATE TABLE MotoBoys (
+  Id INT NOT NULL PRIMARY KEY,
+  Nome TEXT(40) COLLATE NOCASE,
+  CI TEXT(20) COLLATE NOCASE,
+  Endereco TEXT(60) COLLATE NOCASE,
+  Bairro TEXT(25) COLLATE NOCASE,
+  Municipio TEXT(25) COLLATE NOCASE,
+  UF TEXT(2) COLLATE NOCASE,
+  CEP TEXT(9) COLLATE NOCASE,
+  Telefone TEXT(15) COLLATE NOCASE,
+  TelefoneMovel TEXT(15) COLLATE NOCASE
+);
+
+-- Report scratch tables (Id is the report run, not unique). v13 PrecoCusto, ValorCusto.
+CREATE TABLE AuxRel01 (
+  Id INT DEFAULT 0,
+  Data DATETIME,
+  Nome TEXT(40) COLLATE NOCASE,
+  Id_Produto INT DEFAULT 0,
+  Unidade TEXT(10) COLLATE NOCASE,
+  Quantidade DOUBLE DEFAULT 0,
+  Preco CURRENCY DEFAULT 0,
+  Valor CURRENCY DEFAULT 0,
+  PrecoCusto CURRENCY DEFAULT 0,
+  ValorCusto CURRENCY DEFAULT 0
+);
+
+CREATE TABLE AuxRel02 (
+  Id INT DEFAULT 0,
+  Data DATETIME,
+  Valor01 CURRENCY, Valor02 CURRENCY, Valor03 CURRENCY, Valor04 CURRENCY, Valor05 CURRENCY,
+  Valor06 CURRENCY, Valor07 CURRENCY, Valor08 CURRENCY, Valor09 CURRENCY, Valor10 CURRENCY,
+  Valor11 CURRENCY, Valor12 CURRENCY, Valor13 CURRENCY, Valor14 CURRENCY, Valor15 CURRENCY,
+  Valor16 CURRENCY, Valor17 CURRENCY, Valor18 CURRENCY, Valor19 CURRENCY, Valor20 CURRENCY
+);

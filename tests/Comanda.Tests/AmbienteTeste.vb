@@ -1,0 +1,46 @@
+Imports System.Globalization
+Imports System.IO
+Imports System.Reflection
+Imports System.Threading
+Imports Microsoft.VisualBasic.ApplicationServices
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' A fresh working folder for a test: the program's own start path (m_Inicial.Main and
+''' LerDadosConexaoDB) deploys the settings and the database template into it, as on a first start.
+''' </summary>
+Public Class AmbienteTeste
+
+    Shared Sub New()
+        ' Under the test host the entry assembly is the host's: My.Application.Info is pointed at
+        ' Comanda.exe, as when the program runs by itself (its data files sit beside it).
+        Dim campo As FieldInfo = GetType(ApplicationBase).GetFields(BindingFlags.NonPublic Or BindingFlags.Instance).
+            Single(Function(c) c.FieldType Is GetType(AssemblyInfo))
+        campo.SetValue(Global.Comanda.My.MyProject.Application, New AssemblyInfo(GetType(MDIParent1).Assembly))
+    End Sub
+
+    Public Shared Function Novo() As String
+        Dim pasta As String = Path.Combine(Path.GetTempPath(), "comanda-testes", Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(pasta)
+        Environment.SetEnvironmentVariable("XDG_DATA_HOME", pasta)
+        Thread.CurrentThread.CurrentUICulture = New CultureInfo("pt-BR")
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
+        Tela.Mensagens.Clear()
+        m_Inicial.Main()
+        Tela.Responde(Sub() m_Inicial.LerDadosConexaoDB())
+        Tela.Mensagens.Clear()
+        Return m_Inicial.gsPastaTrabalho
+    End Function
+
+    ''' <summary>
+    ''' An open connection to the working database. Typed Object: the test assembly sees two
+    ''' System.Data.OleDb (the framework's and the program's stand-in), so tests never name it.
+    ''' </summary>
+    Public Shared Function Conexao() As Object
+        Dim cn As Object = Nothing
+        Assert.True(Global.Comanda.Conexao.AbreConexaoBancoDados(cn, False, Nothing))
+        Return cn
+    End Function
+
+End Class
