@@ -542,9 +542,10 @@ Module m_Inicial
 
 #Region "Novas Configs- Copia AppConfig.xml para a pasta do trabalho"
         ' A saved MDIParent1 width serves as the marker. While it is unset ("0"), the AppConfig
-        ' file is copied into the working folder.
+        ' file is copied into the working folder when it is not there yet; the width is saved only
+        ' once the window was moved or resized, so an existing copy (with "instalado") is kept.
         Dim AuxIndefinido As Boolean = CBool(AppConfigTrab.LerAppConfig(CHV_CONFIG_FORM, "MDIParent1.Width", "0", True, ""))
-        If Not AuxIndefinido Then objReg.CopiaArqAppConf(gsPastaTrabalho, True)
+        If Not AuxIndefinido Then objReg.CopiaArqAppConf(gsPastaTrabalho, False)
 #End Region
 
         iInstalado = CBool(AppConfigTrab.LerAppConfig(kRegSecaoDB, kKeyDBImplantado, "0", True, ""))

@@ -20,13 +20,18 @@ Public Class AmbienteTeste
         campo.SetValue(Global.Comanda.My.MyProject.Application, New AssemblyInfo(GetType(MDIParent1).Assembly))
     End Sub
 
-    Public Shared Function Novo() As String
+    ''' <summary>An empty data folder (XDG_DATA_HOME) and the pt-BR culture, before any start.</summary>
+    Public Shared Sub PastaVazia()
         Dim pasta As String = Path.Combine(Path.GetTempPath(), "comanda-testes", Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(pasta)
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", pasta)
         Thread.CurrentThread.CurrentUICulture = New CultureInfo("pt-BR")
         Thread.CurrentThread.CurrentCulture = New CultureInfo("pt-BR")
         Tela.Mensagens.Clear()
+    End Sub
+
+    Public Shared Function Novo() As String
+        PastaVazia()
         m_Inicial.Main()
         Tela.Responde(Sub() m_Inicial.LerDadosConexaoDB())
         Tela.Mensagens.Clear()

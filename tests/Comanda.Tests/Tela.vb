@@ -1,18 +1,19 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Answers the program's modal windows while an action runs on the test thread: each modal window
-''' that opens is handed, in order, to the next answer given; message boxes left without an answer
-''' are closed with their first button (OK / Yes). The texts of the message boxes are kept in
-''' Mensagens, so a test can check the program's own message.
+''' Answers the program's modal windows while an action runs on the test thread. Each window that
+''' opens is handed, in order, to the next window answer given; a message box takes the next answer
+''' made with Botao, if that is the next answer, else it is closed with its first button (OK / Yes).
+''' The texts of the message boxes are kept in Mensagens, so a test can check the program's own message.
 ''' </summary>
 Public Class Tela
 
     Public Shared ReadOnly Mensagens As New List(Of String)
+    Private Shared ReadOnly RespostasMensagem As New HashSet(Of Action(Of Form))
 
     Public Shared Sub Responde(ByVal acao As Action, ByVal ParamArray respostas() As Action(Of Form))
-        Dim fila As New Queue(Of Action(Of Form))(respostas)
-        Dim vistos As New HashSet(Of Form)
+        Dim fila As New List(Of Action(Of Form))(respostas)
+        Dim vistos As New HashSet(Of Form), novos As New HashSet(Of Form)
         Dim erro As Exception = Nothing
         Using relogio As New Timer With {.Interval = 50}
             AddHandler relogio.Tick,
@@ -20,17 +21,25 @@ Public Class Tela
                     ' A window shown again (the same login dialog after a refusal) is answered again.
                     vistos.RemoveWhere(Function(f) Not f.Visible)
                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
-                        If f.Modal AndAlso f.Visible AndAlso vistos.Add(f) Then
+                        ' A window is answered on the tick after it appears, when its Load has run.
+                        If Not (f.Modal AndAlso f.Visible) OrElse vistos.Contains(f) Then Continue For
+                        If novos.Add(f) Then Continue For
+                        novos.Remove(f)
+                        If vistos.Add(f) Then
                             Dim texto As String = TextoMensagem(f)
                             If texto IsNot Nothing Then Mensagens.Add(texto)
                             Try
-                                If fila.Count > 0 Then
-                                    fila.Dequeue()(f)
-                                ElseIf texto IsNot Nothing Then
-                                    f.DialogResult = PrimeiroBotao(f)
+                                Dim resposta As Action(Of Form) = Nothing
+                                If texto Is Nothing Then
+                                    resposta = fila.FirstOrDefault(Function(r) Not RespostasMensagem.Contains(r))
+                                    If resposta Is Nothing Then Throw New InvalidOperationException("Janela sem resposta no teste: " & f.Name)
+                                ElseIf fila.Count > 0 AndAlso RespostasMensagem.Contains(fila(0)) Then
+                                    resposta = fila(0)
                                 Else
-                                    Throw New InvalidOperationException("Janela sem resposta no teste: " & f.Name)
+                                    resposta = Botao(PrimeiroBotao(f))
                                 End If
+                                fila.Remove(resposta)
+                                resposta(f)
                             Catch ex As Exception
                                 erro = ex
                                 f.DialogResult = Windows.Forms.DialogResult.Cancel
@@ -42,12 +51,14 @@ Public Class Tela
             acao()
             relogio.Stop()
         End Using
-        If erro IsNot Nothing Then Throw New Exception("Resposta a uma janela falhou", erro)
+        If erro IsNot Nothing Then Throw New Exception("Resposta a uma janela falhou; mensagens: " & String.Join(" | ", Mensagens), erro)
     End Sub
 
-    ''' <summary>Answers a message box with the given result.</summary>
+    ''' <summary>An answer for a message box: closes it with the given result.</summary>
     Public Shared Function Botao(ByVal resultado As Windows.Forms.DialogResult) As Action(Of Form)
-        Return Sub(f) f.DialogResult = resultado
+        Dim resposta As Action(Of Form) = Sub(f) f.DialogResult = resultado
+        RespostasMensagem.Add(resposta)
+        Return resposta
     End Function
 
     ''' <summary>The text of a message box (Mono's MessageBoxForm), Nothing for other windows.</summary>
