@@ -482,6 +482,10 @@ Public Class RelatoriosA4
                 oData.Merge(dt2)
                 dt2.Dispose()
             End If
+            ' With no opening balance the rows before the period are dropped all the same.
+            For Each linha As DataRow In oData.Select("Data < " & DataSql(DataInicio, False, "#"))
+                oData.Rows.Remove(linha)
+            Next
 
         End If
 

@@ -69,6 +69,8 @@ Public Class frmCadastroDispositivos
             ' Clearing first makes the grid regenerate its columns from the new table before
             ' ConfiguraDataGridView adjusts them.
             DataGridView1.DataSource = Nothing
+            ' The id_device column added by ConfiguraDataGridView is not generated, so it stays unless cleared.
+            DataGridView1.Columns.Clear()
             DataGridView1.DataSource = BindingSource1
             ConfiguraDataGridView()
 
@@ -101,6 +103,8 @@ Public Class frmCadastroDispositivos
                 .PrimaryKey = New DataColumn() {.Columns("id_device")}
                 .Columns("bloqueado").DefaultValue = False
                 .Columns("opcaogarçom").DefaultValue = 0
+                ' Mono cannot show an empty (DBNull) flag in Gerente_CheckBox when the new row becomes current.
+                .Columns("opcaob1").DefaultValue = False
             End With
 
         Catch ex As Exception
@@ -307,6 +311,8 @@ Public Class frmCadastroDispositivos
         mbAddNewItem = True 'informa que haverá inclusão
         AtivaBotoes(True)
         BindingSource1.AddNew()
+        ' Mono's BindingSource.AddNew leaves Position where it was; .NET moves it to the new row.
+        BindingSource1.Position = BindingSource1.Count - 1
         ' Set after AddNew so the suggestion lands in the new row instead of overwriting the
         ' current one.
         ordem.Text = intOrdem.ToString
@@ -319,6 +325,8 @@ Public Class frmCadastroDispositivos
             Me.Validate()
             Try
                 DataGridView1.EndEdit()
+                ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
+                For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
                 BindingSource1.EndEdit()
                 SalvaDataSet()
             Catch ex As Exception

@@ -443,6 +443,8 @@ Public Class frmCadastroItensCaixa
             ' commits the control values into the row. Without both, the last edit would be
             ' missing from HasChanges.
             Me.Validate()
+            ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
+            For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
             Me.BindingSource1.EndEdit()
             '
             SalvaDataSet()
@@ -456,6 +458,8 @@ Public Class frmCadastroItensCaixa
     Private Sub Desativado_CheckBox_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Desativado_CheckBox.Validating
         ' The record with Id 1 can never be marked disabled. The box is unticked, but validation
         ' is not cancelled, so focus still moves on.
+        ' Mono validates every control when the form closes, also with no record loaded.
+        If Me.BindingSource1.Position < 0 Then Exit Sub
         If CToInt(Me.m_DataSet.Tables(0).Rows(Me.BindingSource1.Position).Item(kCampoPrmKey), 0) = 1 AndAlso Me.Desativado_CheckBox.Checked Then
             MessageBox.Show(My.Resources.F13_MSG_DESATIVAR_ITEM_DINHEIRO, My.Resources.F13_TIT_DESATIVAR_ITEM, MessageBoxButtons.OK)
             Me.Desativado_CheckBox.Checked = False

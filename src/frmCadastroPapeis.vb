@@ -164,6 +164,8 @@ Public Class frmCadastroPapeis
    ''' </summary>
    Private Sub BindingNavigatorAddNewItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorAddNewItem.Click
       BindingSource1.AddNew()
+      ' Mono's BindingSource.AddNew leaves Position where it was; .NET moves it to the new row.
+      BindingSource1.Position = BindingSource1.Count - 1
       ' The id cell is editable only until the next save or cancel sets it back.
       DataGridView1.Columns(0).ReadOnly = False
       DataGridView1.Rows(Me.BindingSource1.Position).Cells(0).Value = ProximoCodigo(oCnOleDB, kNomeTabela, kCampoPrmKey)

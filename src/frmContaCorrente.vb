@@ -566,11 +566,12 @@ Friend Class frmContaCorrente
 
     Private Function SaldoCliente() As Decimal
         If Me.ListView1.Items.Count = 0 Then Return 0
-        ' Strips the D and C markers of the balance column before converting. With no entries the
-        ' balance is 0.
+        ' The balance column shows the amount without sign, marked D (owed) or C (credit); C is
+        ' read back as negative, as the balance is stored. With no entries the balance is 0.
         Dim sTextoSaldo = Me.ListView1.Items.Item(Me.ListView1.Items.Count - 1).SubItems(4).Text
+        Dim iSinal As Integer = If(sTextoSaldo.Contains("C"), -1, 1)
         sTextoSaldo = sTextoSaldo.Replace("D", String.Empty).Replace("C", String.Empty).Trim()
-        Return Converte.CToDec(sTextoSaldo)
+        Return iSinal * Converte.CToDec(sTextoSaldo)
     End Function
 
     Private Function ReceberValorNoCaixa(ByVal TotalReceber As Decimal) As Boolean

@@ -71,6 +71,9 @@ Public Class frmDadosContribuinte
             CPF.Mask = ""
             CEP.Mask = ""
         End If
+        ' Mono clears the text and resets TextMaskFormat whenever Mask is set: format and bound value are put back.
+        For Each m As MaskedTextBox In {CNPJ, CPF, CEP} : m.TextMaskFormat = MaskFormat.ExcludePromptAndLiterals : If m.DataBindings.Count > 0 Then m.DataBindings(0).ReadValue()
+        Next
 
 
     End Sub
@@ -340,6 +343,8 @@ Public Class frmDadosContribuinte
         Try
             Me.TabControl1.SelectedIndex = 0
             Me.BindingSource1.AddNew()
+            ' Mono's BindingSource.AddNew leaves Position where it was; .NET moves it to the new row.
+            Me.BindingSource1.Position = Me.BindingSource1.Count - 1
             mbAddNewItem = True
             Me.Codigo.ReadOnly = False
             ' A new record gets Id 1 because loading and saving only ever address row 1.
@@ -356,6 +361,8 @@ Public Class frmDadosContribuinte
             ' Validate runs Nome_Validating first, and EndEdit commits to the row before
             ' SalvaDataSet checks HasChanges.
             Validate()
+            ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
+            For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
             Me.BindingSource1.EndEdit()
             SalvaDataSet()
             Me.Codigo.ReadOnly = True

@@ -261,6 +261,8 @@ Public Class frmTabelaGrade
         Next
 
         BindingSource1.AddNew()
+        ' Mono's BindingSource.AddNew leaves Position where it was; .NET moves it to the new row.
+        BindingSource1.Position = BindingSource1.Count - 1
         DataGridView1.Focus()
 
     End Sub
@@ -312,7 +314,7 @@ Public Class frmTabelaGrade
                 End If
                 'Verifica se é a tabela Unidade_Medidas para não deletar o id 0
                 If msTabela.Equals("Unidade_Medidas") Then
-                    If Converte.CToInt(m_DataSet.Tables(0).Rows(Me.BindingSource1.Position)("Id"), 0) = 0 Then
+                    If Converte.CToInt(m_DataSet.Tables(0).Rows(Me.BindingSource1.Position)("Id_Un"), 0) = 0 Then
                         MessageBox.Show(My.Resources.F45_MSG_NAO_POSSIVEL_EXCLUIR_ID_0_TAB_UNID, My.Resources.F45_TIT_EXCLUSAO_NEGADA)
                         Exit Sub
                     End If
@@ -373,6 +375,8 @@ Public Class frmTabelaGrade
             Finally
                 m_Cn.Close()
             End Try
+            ' An added row keeps pkAux empty, so its later edit or delete matched no record: reread.
+            BindingNavigatorRefresca.PerformClick()
         End If
     End Sub
 
@@ -393,52 +397,53 @@ Public Class frmTabelaGrade
         ' table's names here must match the columns returned by StrSql.
         On Error Resume Next
         With Me.DataGridView1
+            ' Mono finds grid columns by name only in the exact case: the names are written as the SELECTs give them.
             Select Case Tabela
 
                 Case "Unidade_Medidas"
-                    .Columns("id_un").Width = 65
-                    .Columns("id_un").HeaderText = "id un."
-                    .Columns("unidade").Width = 70
-                    .Columns("unidade").HeaderText = My.Resources.F46_TIT_UNIDADE.ToLower
-                    .Columns("descricao").Width = 370
-                    .Columns("descricao").HeaderText = My.Resources.ALL_TIT_DESCRICAO.ToLower
+                    .Columns("Id_Un").Width = 65
+                    .Columns("Id_Un").HeaderText = "id un."
+                    .Columns("Unidade").Width = 70
+                    .Columns("Unidade").HeaderText = My.Resources.F46_TIT_UNIDADE.ToLower
+                    .Columns("Descricao").Width = 370
+                    .Columns("Descricao").HeaderText = My.Resources.ALL_TIT_DESCRICAO.ToLower
 
                 Case "Computadores"
-                    .Columns("id").Width = 75
-                    .Columns("descricao").Width = 430
-                    .Columns("descricao").HeaderText = My.Resources.ALL_TIT_DESCRICAO.ToLower
+                    .Columns("Id").Width = 75
+                    .Columns("Descricao").Width = 430
+                    .Columns("Descricao").HeaderText = My.Resources.ALL_TIT_DESCRICAO.ToLower
 
                 Case "Produtos"
-                    .Columns("id_produto").Width = 80
-                    .Columns("id_produto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-                    .Columns("id_produto").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
-                    .Columns("id_produto").ReadOnly = True
-                    .Columns("id_produto").HeaderText = My.Resources.ALL_TIT_CODIGO
-                    .Columns("nome").Width = 330
-                    .Columns("nome").HeaderText = My.Resources.ALL_TIT_NOME
-                    .Columns("unidade").Width = 60
-                    .Columns("unidade").ReadOnly = True
-                    .Columns("unidade").HeaderText = My.Resources.F46_TIT_UNIDADE
-                    .Columns("estoque").Width = 90
-                    .Columns("estoque").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-                    .Columns("estoque").DefaultCellStyle.Format = mMascaraQuantidade
-                    .Columns("estoque").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
-                    .Columns("estoque").HeaderText = My.Resources.F46_TIT_ESTOQUE
-                    .Columns("precocusto").Width = 100
-                    .Columns("precocusto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-                    .Columns("precocusto").DefaultCellStyle.Format = "###,###,##0.00"
-                    .Columns("precocusto").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
-                    .Columns("precocusto").HeaderText = My.Resources.F28_TIT_PRECO_CUSTO
-                    .Columns("estoqueminimo").Width = 90
-                    .Columns("estoqueminimo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-                    .Columns("estoqueminimo").DefaultCellStyle.Format = mMascaraQuantidade
-                    .Columns("estoqueminimo").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
-                    .Columns("estoqueminimo").HeaderText = My.Resources.F46_TIT_ESTOQUE_MINIMO
-                    .Columns("estoquemaximo").Width = 90
-                    .Columns("estoquemaximo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-                    .Columns("estoquemaximo").DefaultCellStyle.Format = mMascaraQuantidade
-                    .Columns("estoquemaximo").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
-                    .Columns("estoquemaximo").HeaderText = My.Resources.F46_TIT_ESTOQUE_MAXIMO
+                    .Columns("Id_Produto").Width = 80
+                    .Columns("Id_Produto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                    .Columns("Id_Produto").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
+                    .Columns("Id_Produto").ReadOnly = True
+                    .Columns("Id_Produto").HeaderText = My.Resources.ALL_TIT_CODIGO
+                    .Columns("Nome").Width = 330
+                    .Columns("Nome").HeaderText = My.Resources.ALL_TIT_NOME
+                    .Columns("Unidade").Width = 60
+                    .Columns("Unidade").ReadOnly = True
+                    .Columns("Unidade").HeaderText = My.Resources.F46_TIT_UNIDADE
+                    .Columns("Estoque").Width = 90
+                    .Columns("Estoque").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                    .Columns("Estoque").DefaultCellStyle.Format = mMascaraQuantidade
+                    .Columns("Estoque").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
+                    .Columns("Estoque").HeaderText = My.Resources.F46_TIT_ESTOQUE
+                    .Columns("PrecoCusto").Width = 100
+                    .Columns("PrecoCusto").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                    .Columns("PrecoCusto").DefaultCellStyle.Format = "###,###,##0.00"
+                    .Columns("PrecoCusto").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
+                    .Columns("PrecoCusto").HeaderText = My.Resources.F28_TIT_PRECO_CUSTO
+                    .Columns("EstoqueMinimo").Width = 90
+                    .Columns("EstoqueMinimo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                    .Columns("EstoqueMinimo").DefaultCellStyle.Format = mMascaraQuantidade
+                    .Columns("EstoqueMinimo").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
+                    .Columns("EstoqueMinimo").HeaderText = My.Resources.F46_TIT_ESTOQUE_MINIMO
+                    .Columns("EstoqueMaximo").Width = 90
+                    .Columns("EstoqueMaximo").DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
+                    .Columns("EstoqueMaximo").DefaultCellStyle.Format = mMascaraQuantidade
+                    .Columns("EstoqueMaximo").HeaderCell.Style.Alignment = DataGridViewContentAlignment.MiddleRight
+                    .Columns("EstoqueMaximo").HeaderText = My.Resources.F46_TIT_ESTOQUE_MAXIMO
             End Select
 
             'Tratamento das colunas

@@ -1,0 +1,352 @@
+Imports System.Reflection
+
+''' <summary>
+''' J33, J41, J55, J67–J72, J85: the registration screens of the administration menu, driven through
+''' their own buttons and handlers as the menu opens them; and the lookup window (frmConsultaDiversos).
+''' </summary>
+Public Class CadastrosBTests
+
+    <Fact>
+    Public Sub ItensCaixa_inclui_altera_e_exclui_um_item()
+        Novo()
+        Dim f As New frmCadastroItensCaixa
+        f.Show()
+        Tela.Responde(Sub()
+                          f.BindingNavigatorAddNewItem.PerformClick()
+                          f.Nome_TextBox.Text = "Ticket"
+                          f.BindingNavigatorSaveItem.PerformClick()
+                      End Sub)
+        Assert.Equal("Ticket|7|True", Linha("SELECT Nome, Ordem, SomarNoCaixa FROM ItensCaixa WHERE Id = 7"))
+        Assert.Equal("Ticket", f.ListView1.Items(6).Text)
+
+        Tela.Responde(Sub()
+                          Escolhe(f.ListView1, "Ticket")
+                          f.ValeTroco_CheckBox.Checked = True
+                          f.BindingNavigatorSaveItem.PerformClick()
+                      End Sub)
+        Assert.Equal("True", Linha("SELECT ValeTroco FROM ItensCaixa WHERE Id = 7"))
+
+        Tela.Responde(Sub()
+                          Escolhe(f.ListView1, "Ticket")
+                          f.BindingNavigatorDeleteItem.PerformClick()
+                      End Sub, Tela.Botao(DialogResult.Yes))
+        Assert.Equal("0", Linha("SELECT COUNT(*) FROM ItensCaixa WHERE Id = 7"))
+        Assert.Equal(6, f.ListView1.Items.Count)
+        Fecha(f)
+    End Sub
+
+    <Fact>
+    Public Sub Contribuinte_grava_so_os_digitos_e_recusa_CNPJ_invalido()
+        Novo()
+        Dim f As New frmDadosContribuinte
+        f.Show()
+        Tela.Responde(Sub()
+                          f.CNPJ.Text = "11222333000180"
+                          Dispara(f.CNPJ, "OnLeave")
+                          f.CNPJ.Text = "11222333000181"
+                          Dispara(f.CNPJ, "OnLeave")
+                          f.Fantasia.Text = "Bar do Teste"
+                          f.CEP.Text = "01310100"
+                          f.BindingNavigatorSaveItem.PerformClick()
+                      End Sub)
+        Assert.Equal({"CNPJ Inválido!"}, Tela.Mensagens.ToArray)
+        Assert.Equal("Bar do Teste|11222333000181||01310100", Linha("SELECT Fantasia, CNPJ, CPF, CEP FROM Contribuinte WHERE Id = 1"))
+        Fecha(f)
+        f = New frmDadosContribuinte
+        f.Show()
+        Assert.Equal("11222333000181", f.CNPJ.Text)
+        Fecha(f)
+    End Sub
+
+    <Fact>
+    Public Sub Unidades_uma_unidade_incluida_e_alterada_na_mesma_janela_e_excluida()
+        Novo()
+        Dim f As frmTabelaGrade = Grade("Unidade_Medidas", String.Format("SELECT {0}, {0} As {1}, Unidade, Descricao FROM Unidade_Medidas ORDER BY {0}", "Id_Un", "pkAux"), {"Id_Un"}, {"pkAux"})
+        Dim g As DataGridView = f.DataGridView1
+        Tela.Responde(Sub()
+                          f.BindingNavigatorAddNewItem.PerformClick()
+                          g.CurrentRow.Cells("Id_Un").Value = 9
+                          g.CurrentRow.Cells("Unidade").Value = "CX"
+                          g.CurrentRow.Cells("Descricao").Value = "Caixa"
+                          f.BindingNavigatorSaveItem.PerformClick()
+                          Posiciona(f, 9)
+                          g.CurrentRow.Cells("Descricao").Value = "Caixa grande"
+                          f.BindingNavigatorSaveItem.PerformClick()
+                      End Sub)
+        Assert.Empty(Tela.Mensagens)
+        Assert.Equal("CX|Caixa grande", Linha("SELECT Unidade, Descricao FROM Unidade_Medidas WHERE Id_Un = 9"))
+
+        Tela.Responde(Sub()
+                          Posiciona(f, 9)
+                          f.BindingNavigatorDeleteItem.PerformClick()
+                          f.BindingNavigatorSaveItem.PerformClick()
+                          Posiciona(f, 0)
+                          f.BindingNavigatorDeleteItem.PerformClick()
+                      End Sub, Tela.Botao(DialogResult.Yes), Tela.Botao(DialogResult.Yes))
+        Assert.Equal("0", Linha("SELECT COUNT(*) FROM Unidade_Medidas WHERE Id_Un = 9"))
+        Assert.Equal(Global.Comanda.My.Resources.Resources.F45_MSG_NAO_POSSIVEL_EXCLUIR_ID_0_TAB_UNID, Tela.Mensagens.Last)
+        Fecha(f)
+    End Sub
+
+    <Fact>
+    Public Sub Computadores_inclui_e_o_primeiro_nao_se_exclui()
+        Novo()
+        Dim f As frmTabelaGrade = Grade("Computadores", "SELECT Id, Descricao FROM Computadores ORDER BY Id", {"Id"}, Nothing)
+        Tela.Responde(Sub()
+                          f.BindingNavigatorAddNewItem.PerformClick()
+                          f.DataGridView1.CurrentRow.Cells("Id").Value = 2
+                          f.DataGridView1.CurrentRow.Cells("Descricao").Value = "Caixa 2"
+                          f.BindingNavigatorSaveItem.PerformClick()
+                          Posiciona(f, 1)
+                          f.BindingNavigatorDeleteItem.PerformClick()
+                      End Sub, Tela.Botao(DialogResult.Yes))
+        Assert.Equal("Caixa 2", Linha("SELECT Descricao FROM Computadores WHERE Id = 2"))
+        Assert.Equal("1", Linha("SELECT COUNT(*) FROM Computadores WHERE Id = 1"))
+        Assert.Equal(Global.Comanda.My.Resources.Resources.F45_MSG_NAO_POSSIVEL_EXCLUIR_ID_1_TAB_COMP, Tela.Mensagens.Last)
+        Fecha(f)
+    End Sub
+
+    <Fact>
+    Public Sub Saldos_de_estoque_gravam_o_saldo_alterado()
+        Novo()
+        Executa("INSERT INTO Produtos (Id_Produto, Nome, Id_Un, ControlarEstoque, Estoque) VALUES (1, 'Cerveja', 0, -1, 12)")
+        Executa("INSERT INTO Produtos (Id_Produto, Nome, Id_Un, ControlarEstoque, Estoque) VALUES (2, 'Porção', 0, 0, 0)")
+        Dim f As frmTabelaGrade = Grade("Produtos", "SELECT p.Id_Produto, p.Nome, u.Unidade, p.Estoque, p.PrecoCusto, p.EstoqueMinimo, p.EstoqueMaximo " &
+                                        "FROM Produtos AS p INNER JOIN Unidade_Medidas AS u ON u.Id_Un = p.Id_Un WHERE p.ControlarEstoque ORDER BY p.Nome;", {"Id_Produto"}, Nothing)
+        Assert.Equal(1, f.DataGridView1.Rows.Count)
+        Assert.Equal(Global.Comanda.My.Resources.Resources.F46_TIT_ESTOQUE_MINIMO, f.DataGridView1.Columns("EstoqueMinimo").HeaderText)
+        Tela.Responde(Sub()
+                          f.DataGridView1.CurrentRow.Cells("Estoque").Value = 30
+                          f.BindingNavigatorSaveItem.PerformClick()
+                      End Sub)
+        Assert.Equal("30", Linha("SELECT Estoque FROM Produtos WHERE Id_Produto = 1"))
+        Fecha(f)
+    End Sub
+
+    <Fact>
+    Public Sub Usuario_novo_entra_com_a_senha_cadastrada()
+        Novo()
+        Dim f As New frmCadastroUsuarios
+        f.Show()
+        Tela.Responde(Sub()
+                          f.BindingNavigatorAddNewItem.PerformClick()
+                          f.Usuario.Text = "Maria Silva"
+                          f.Login.Text = "maria"
+                          f.Senha1.Text = "1234"
+                          f.Senha2.Text = "1234"
+                          f.BindingNavigatorSaveItem.PerformClick()
+                      End Sub)
+        Assert.Empty(Tela.Mensagens)
+        Fecha(f)
+
+        Dim login As New Login With {.Origem = 1}
+        Dim aceito As Boolean
+        Tela.Responde(Sub() aceito = login.Confere(), Sub(janela) Entra(janela, "maria", "1234"))
+        Assert.True(aceito)
+        Assert.Equal(3, login.Id_Usuario)
+        Assert.Equal(4, login.Id_Papel)
+    End Sub
+
+    <Fact>
+    Public Sub Papeis_o_novo_papel_recebe_o_codigo_e_o_primeiro_fica_intacto()
+        Novo()
+        Dim f As New frmCadastroPapeis
+        f.Show()
+        Application.DoEvents()
+        Tela.Responde(Sub()
+                          f.BindingNavigatorAddNewItem.PerformClick()
+                          f.DataGridView1.CurrentRow.Cells(1).Value = "Entregador"
+                          f.DataGridView1.CurrentRow.Cells(2).Value = 3
+                          f.BindingNavigatorSaveItem.PerformClick()
+                      End Sub)
+        Assert.Equal("Entregador|3", Linha("SELECT Papel, Nivel FROM Papeis WHERE Id_Papel = 5"))
+        Assert.Equal("Administrador|0", Linha("SELECT Papel, Nivel FROM Papeis WHERE Id_Papel = 1"))
+        Fecha(f)
+    End Sub
+
+    <Fact>
+    Public Sub Item_de_menu_bloqueado_a_um_papel_fica_desativado_no_proximo_login()
+        Novo()
+        NovoUsuario(3, "maria", "1234", 4)
+        Dim menu As New MDIParent1
+        Dim f As New frmPermissaoMenu
+        f.MenuStrip = menu.MenuStrip
+        f.Show()
+        Application.DoEvents()
+        Tela.Responde(Sub()
+                          Dim papel As TreeNode = f.TreeView1.Nodes.Cast(Of TreeNode).Single(Function(n) CInt(n.Tag) = 4)
+                          Dim item As TreeNode = Descendentes(papel).Single(Function(n) CInt(n.Tag) = CInt(menu.Contribuinte_ToolStripMenuItem.Tag))
+                          Dispara(f.TreeView1, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(item, MouseButtons.Right, 1, 0, 0))
+                          f.Salvar_Button.PerformClick()
+                      End Sub)
+        Assert.Equal(Global.Comanda.My.Resources.Resources.F32_MSG_ALTERACOES_SALVAS, Tela.Mensagens.Single)
+        Fecha(f)
+        menu.Dispose()
+
+        Dim janela As MDIParent1 = Inicia("maria", "1234")
+        Assert.False(janela.Contribuinte_ToolStripMenuItem.Enabled)
+        Assert.True(janela.SuprimentoDeCaixa_ToolStripMenuItem.Enabled)
+        janela.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Atividade_negada_a_um_papel_vale_no_proximo_login()
+        Novo()
+        NovoUsuario(3, "maria", "1234", 4)
+        Dim f As New frmPermissaoAtividade
+        f.Show()
+        Application.DoEvents()
+        Tela.Responde(Sub()
+                          Dim papel As TreeNode = f.TreeView1.Nodes.Cast(Of TreeNode).Single(Function(n) CInt(n.Tag) = 4)
+                          Dim incluirConta As TreeNode = papel.Nodes.Cast(Of TreeNode).Single(Function(n) CInt(n.Tag) = 1111)
+                          Dispara(f.TreeView1, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(incluirConta, MouseButtons.Right, 1, 0, 0))
+                          f.Salvar_Button.PerformClick()
+                      End Sub)
+        Fecha(f)
+
+        Dim login As New Login With {.Origem = 1}
+        Tela.Responde(Sub() Assert.True(login.Confere()), Sub(janela) Entra(janela, "maria", "1234"))
+        Dim direitos(3) As Boolean
+        Permissao.LerPermissaoCadastro(Nothing, login.Id_Nivel, login.Id_Papel, 1110, direitos)
+        Assert.Equal({False, True, True, True}, direitos)
+    End Sub
+
+    <Fact>
+    Public Sub Dispositivos_o_segundo_entra_como_novo_e_a_grade_nao_repete_colunas()
+        Novo()
+        Executa("INSERT INTO Garcons (Id_Garcom, Nome, Id_Papel, Desativado) VALUES (1, 'Carlos', 4, 0)")
+        Dim f As New frmCadastroDispositivos
+        f.Show()
+        Application.DoEvents()
+        Tela.Responde(Sub()
+                          For Each d In {"TAB01", "TAB02"}
+                              f.BindingNavigatorAddNewItem.PerformClick()
+                              f.id_device.Text = d
+                              f.descrição.Text = "Tablet " & d
+                              f.ComboBox1.SelectedIndex = 0
+                              f.BindingNavigatorSaveItem.PerformClick()
+                          Next
+                      End Sub)
+        Assert.Empty(Tela.Mensagens)
+        Assert.Equal("TAB01|1|TAB02|2", Linha("SELECT GROUP_CONCAT(id_device || '|' || ordem, '|') FROM (SELECT * FROM Dispositivos ORDER BY ordem)"))
+        Assert.Equal(1, f.DataGridView1.Columns.Cast(Of DataGridViewColumn).Count(Function(c) c.DataPropertyName = "id_device"))
+        Fecha(f)
+    End Sub
+
+    <Fact>
+    Public Sub Consulta_ordena_pela_coluna_clicada_e_devolve_a_linha_escolhida()
+        Novo()
+        Executa("INSERT INTO Garcons (Id_Garcom, Nome, Id_Papel, Desativado) VALUES (1, 'Carlos', 4, 0)")
+        Executa("INSERT INTO Garcons (Id_Garcom, Nome, Id_Papel, Desativado) VALUES (2, 'Bruna', 4, 0)")
+        Executa("INSERT INTO Garcons (Id_Garcom, Nome, Id_Papel, Desativado) VALUES (10, 'Ana', 4, 0)")
+        Dim pesquisa As New PesquisaGarcom
+        Dim ordem As New List(Of String)
+        Tela.Responde(Sub() Assert.True(pesquisa.AbrePesquisa()),
+                      Sub(janela)
+                          Dim c As frmConsultaDiversos = CType(janela, frmConsultaDiversos)
+                          For Each vez In {1, 2}
+                              Dispara(c.ListView1, "OnColumnClick", New ColumnClickEventArgs(1))
+                              ordem.Add(String.Join(",", c.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text)))
+                          Next
+                          c.Pesquisa_TextBox.Text = "bru"
+                          c.OK_Button.PerformClick()
+                      End Sub)
+        Assert.Equal({"1,2,10", "10,2,1"}, ordem.ToArray)
+        Assert.Equal(2, pesquisa.Id_Garçom)
+        Assert.Equal("Bruna", pesquisa.NomeGarçom)
+    End Sub
+
+    ' ---------------------------------------------------------------------------------------------
+
+    ''' <summary>A fresh database, with the administrator logged in as MDIParent1 leaves it.</summary>
+    Private Shared Sub Novo()
+        AmbienteTeste.Novo()
+        m_Inicial.gidUsuario = 1 : m_Inicial.gidPapel = 1 : m_Inicial.gidNivel = 0
+    End Sub
+
+    ''' <summary>The frmTabelaGrade set up as the Administração/Estoque menu handlers do.</summary>
+    Private Shared Function Grade(ByVal tabela As String, ByVal sql As String, ByVal chave() As Object, ByVal aux() As Object) As frmTabelaGrade
+        Dim f As New frmTabelaGrade With {.Tabela = tabela, .StrSql = sql, .oChavePrimaria = chave}
+        If aux IsNot Nothing Then f.oChavePrimariaAuxiliar = aux
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>Makes the grid row whose first column holds the key the current one, as a click on it does.</summary>
+    Private Shared Sub Posiciona(ByVal f As frmTabelaGrade, ByVal chave As Integer)
+        Dim linha As DataGridViewRow = f.DataGridView1.Rows.Cast(Of DataGridViewRow).Single(Function(r) CInt(r.Cells(0).Value) = chave)
+        f.DataGridView1.CurrentCell = linha.Cells(linha.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible).ColumnIndex)
+    End Sub
+
+    ''' <summary>Selects the list item with that text and clicks it, which loads the record.</summary>
+    Private Shared Sub Escolhe(ByVal lista As ListView, ByVal texto As String)
+        lista.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = texto).Selected = True
+        Dispara(lista, "OnClick")
+    End Sub
+
+    Private Shared Sub Fecha(ByVal f As Form)
+        Tela.Responde(Sub() f.Close(), Tela.Botao(DialogResult.No))
+    End Sub
+
+    ''' <summary>Raises a protected On… event method of a control, as the user's action does.</summary>
+    Private Shared Sub Dispara(ByVal c As Control, ByVal metodo As String, Optional ByVal e As EventArgs = Nothing)
+        Dim m As MethodInfo = c.GetType.GetMethods(BindingFlags.NonPublic Or BindingFlags.Instance).First(Function(x) x.Name = metodo AndAlso x.GetParameters.Length = 1)
+        m.Invoke(c, {If(e, EventArgs.Empty)})
+    End Sub
+
+    Private Shared Iterator Function Descendentes(ByVal no As TreeNode) As IEnumerable(Of TreeNode)
+        For Each filho As TreeNode In no.Nodes
+            Yield filho
+            For Each neto In Descendentes(filho)
+                Yield neto
+            Next
+        Next
+    End Function
+
+    Private Shared Sub NovoUsuario(ByVal id As Integer, ByVal login As String, ByVal senha As String, ByVal papel As Integer)
+        Executa(String.Format("INSERT INTO Usuarios (Id_Usuario, Usuario, Login, Senha, Controle, Id_Papel) VALUES ({0}, '{1}', '{1}', '{2}', '{3}', {4})",
+                              id, login, New Encryptação().Encrypta(senha, login), GeraControle.GetControle(login, senha, papel, 25), papel))
+    End Sub
+
+    Private Shared Sub Executa(ByVal sql As String)
+        Dim cn = AmbienteTeste.Conexao()
+        Assert.Equal(1, Oper_Dados.ExecutaSQL(cn, sql))
+        cn.Close()
+    End Sub
+
+    ''' <summary>The first row of a query, its columns joined by "|".</summary>
+    Private Shared Function Linha(ByVal sql As String) As String
+        Dim cn = AmbienteTeste.Conexao()
+        Dim dt As DataTable = Oper_Dados.GetDataTable(cn, sql)
+        cn.Close()
+        Return String.Join("|", dt.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v)))
+    End Function
+
+    Private Shared Sub Entra(ByVal f As Form, ByVal usuario As String, ByVal senha As String)
+        Tela.Controle(Of TextBox)(f, "LoginUsuario").Text = usuario
+        Tela.Controle(Of TextBox)(f, "SenhaUsuario").Text = senha
+        Tela.Controle(Of Button)(f, "OK").PerformClick()
+    End Sub
+
+    ''' <summary>Shows the main window as the program does and logs in.</summary>
+    Private Shared Function Inicia(ByVal usuario As String, ByVal senha As String) As MDIParent1
+        Dim janela As MDIParent1 = Global.Comanda.My.MyProject.Forms.MDIParent1
+        Dim logado As Boolean = False
+        Tela.Responde(Sub()
+                          janela.Show()
+                          Dim limite As Date = Now.AddSeconds(30)
+                          Do Until logado OrElse Now > limite
+                              Application.DoEvents()
+                          Loop
+                      End Sub,
+                      Sub(f)
+                          Entra(f, usuario, senha)
+                          logado = True
+                      End Sub)
+        Assert.True(logado)
+        Application.DoEvents()
+        Return janela
+    End Function
+
+End Class
