@@ -17,9 +17,14 @@ Public Class ActiveLock17
     Private mUltimaData As Date = Date.MinValue
     Private ReadOnly mReg As New RegistroAplicativo
 
+    ''' <summary>
+    ''' Dar o nome (o que o início do aplicativo faz, em RegistroAplicativo.CopiaRegistrosAppConfig)
+    ''' grava a data inicial na primeira execução: os dias de demonstração contam dela.
+    ''' </summary>
     Public WriteOnly Property SoftwareName() As String
         Set(ByVal value As String)
             msSoftwareName = value
+            If LerData("initialdate", Date.MinValue) = Date.MinValue Then GravaData("initialdate", Today)
         End Set
     End Property
 

@@ -453,6 +453,7 @@ Partial Public Class MDIParent1
             .Text = .Text & Space(1) & My.Application.Info.Title
             .Cancelar_Button.Text = My.Resources.F02_CANCELAR
             resDialog = .ShowDialog(Me)
+            .Dispose()
         End With
 
         ' Only Yes re-checks the licence. A failed check ends the application; a passed one

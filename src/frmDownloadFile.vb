@@ -108,6 +108,9 @@ Public Class frmDownloadFile
                 MessageBox.Show(msg, "download file")
             End If
         Else
+            ' WebClient leaves the file it created empty when the download fails; an empty language
+            ' library would later count as present (ArquivoIdiomaExiste), so it goes.
+            System.IO.File.Delete(txtPath)
             Me.DialogResult = DialogResult.No
 
         End If
