@@ -83,7 +83,7 @@ Public Class CargaImagem
                             Try
                                 If Not ImageList1.Images.ContainsKey(ID_Imagem) Then
                                     ImageList1.Images.Add( _
-                                            ID_Imagem, Image.FromFile(strImage))
+                                            ID_Imagem, Image.FromFile(strImage.Replace("\"c, IO.Path.DirectorySeparatorChar)))
                                 End If
                             Catch ex As Exception
                                 'nop, 
@@ -134,7 +134,7 @@ Public Class CargaImagem
                         ' The old image under the key is removed first so the file replaces it.
                         ' When the file is missing, the image already in the list stays.
                         ImageList1.Images.RemoveByKey(Itens(i))
-                        ImageList1.Images.Add(Itens(i), Image.FromFile(arq))
+                        ImageList1.Images.Add(Itens(i), Image.FromFile(arq.Replace("\"c, IO.Path.DirectorySeparatorChar)))
                     End If
                 Next i
                 T = True

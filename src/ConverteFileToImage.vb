@@ -32,7 +32,7 @@ Public Class ConverteFileToImage
                         file = pasta & fileName
                         If System.IO.File.Exists(file) Then
 
-                            image = Image.FromFile(file)
+                            image = Image.FromFile(file.Replace("\"c, IO.Path.DirectorySeparatorChar))
                         End If
                         ' An existing folder ends the search even if the file is not in it. The
                         ' database folder is tried only when the subfolder is absent.
