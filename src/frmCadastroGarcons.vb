@@ -316,6 +316,8 @@ Public Class frmCadastroGarcons
                 ' values.
                 PesquisaTextBox.Focus()
                 Me.Validate()
+                ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
+                For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
                 Me.BindingSource1.EndEdit()
                 SalvaDataSet()
             End If
@@ -586,8 +588,9 @@ Public Class frmCadastroGarcons
                     If Directory.Exists(Pasta) Then
                         fileName = Pasta + fileName
                         If File.Exists(fileName) Then
-                            ' Image.FromFile keeps the file open until the image is disposed.
-                            Foto_PictureBox.Image = Image.FromFile(fileName)
+                            ' Image.FromFile keeps the file open until the image is disposed. The path
+                            ' gets the system's separator: under Mono the native loader does not map "\".
+                            Foto_PictureBox.Image = Image.FromFile(fileName.Replace("\"c, IO.Path.DirectorySeparatorChar))
                         Else
                             Foto_PictureBox.Image = ImgNoImage
                             ' A missing file clears the stored name as well as showing the
@@ -636,7 +639,7 @@ Public Class frmCadastroGarcons
             fileName = dlg.FileName
 
             Dim pos As Integer
-            pos = fileName.LastIndexOf("\"c)
+            pos = fileName.LastIndexOf(IO.Path.DirectorySeparatorChar)
             ' Only the file name is stored, for example "C:\fotos\foto1.jpg" gives "foto1.jpg".
             ' The file itself goes to imgGarc through TransfereArquivo.
             Me.Foto_TextBox.Text = fileName.Substring(pos + 1)

@@ -162,6 +162,8 @@ Public Class frmCadastroGrupos
         ' After AddNew the new row is current, so Position gives its grid row for the generated
         ' key.
         BindingSource1.AddNew()
+        ' Mono's BindingSource.AddNew leaves Position where it was; .NET moves it to the new row.
+        BindingSource1.Position = BindingSource1.Count - 1
         'coloca o cursor na segunda coluna
         DataGridView1.Columns(IndexCol.id_grupo).ReadOnly = False
         'gerar automaticamente a chave
@@ -249,6 +251,8 @@ Public Class frmCadastroGrupos
                 ' and closed in Finally.
                 oCnOleDB.Open()
                 Call SalvaDados.SalvaDataSet(oCnOleDB, m_DataSet, kNomeTabela, Nothing, Nothing, oPrmKeyAux)
+                ' An added row keeps pkAux empty, so its later edit or delete matched no record: reread.
+                BindingNavigatorRefresca.PerformClick()
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "frmCadastroGrupos.SalvaDataSet")
                 'cancela ajustando o dataset com a fonte de dados

@@ -63,6 +63,10 @@ Public Class frmCadastroLocais
 
                 'Associa os BindingSource aos TextBox
                 AssociarDataBinding()
+                ' Mono's Binding drops the formattingEnabled argument: set here as the bindings ask, so empty
+                ' values pass to and from the rows as on .NET (a new row's empty flag no longer throws).
+                For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.FormattingEnabled = True : Next
+                For Each b As Binding In BindingSource2.CurrencyManager.Bindings : b.FormattingEnabled = True : Next
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
@@ -156,7 +160,7 @@ Public Class frmCadastroLocais
 
     Private Sub LerPermissoes()
         ' Fills maPermissao; m_Cn must be open at this point.
-        LerPermissaoCadastro(m_Cn, gidNivel, gidPapel, 1130, maPermissao)
+        LerPermissaoCadastro(m_Cn, gidNivel, gidPapel, 1150, maPermissao)
     End Sub
 
     ''' <summary>
@@ -425,8 +429,8 @@ Private Sub AssociarDataBinding()
             ' The list position is kept because LerDados rebuilds the list.
             idx = PosicaoListView.GuardaPosicaoListView(Me.ListView1, mbAddNewItem, mbEditItem, Codigo.Text)
             ' Read before LerDados, which replaces the DataSource of LocalReplicar_ComboBox and
-            ' loses its selection. It is put back at the end.
-            Id_ReplicarPedido = CInt(m_dtLoc.Rows(0).Item("Id_ReplicarPedido"))
+            ' loses its selection. It is put back at the end. A deleted row cannot be read (and it throws).
+            If m_dtLoc.Rows(0).RowState <> DataRowState.Deleted Then Id_ReplicarPedido = CInt(m_dtLoc.Rows(0).Item("Id_ReplicarPedido"))
             Try
                 m_Cn.Open()
                 ' Locais is written before LocalTerminal, whose row carries the same Id_Local.
@@ -591,6 +595,8 @@ Private Sub AssociarDataBinding()
         EnviarRelatorio_CheckBox.Checked = False
         TempoCancelarPedido.Text = "5"
         SaltoFinalRelatorio.Text = "7"
+        ' "None" (0): SalvaDataTable reads Id_ReplicarPedido with CInt, which fails on an empty value.
+        LocalReplicar_ComboBox.SelectedValue = 0
         Codigo.ReadOnly = False
 
         FontStyle_ComboBox.SelectedIndex = 1
@@ -600,8 +606,12 @@ Private Sub AssociarDataBinding()
     Private Sub BindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorSaveItem.Click
         Try
             ' Validate runs the Validating checks of the focused control before the edits are
-            ' committed.
+            ' committed. Mono's Validate does nothing: moving the focus off the field raises them there.
+            ListView1.Focus()
             Me.Validate()
+            ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the rows here.
+            For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
+            For Each b As Binding In BindingSource2.CurrencyManager.Bindings : b.WriteValue() : Next
             Me.BindingSource1.EndEdit()
             Me.BindingSource2.EndEdit()
             SalvaDataTable()

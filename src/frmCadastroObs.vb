@@ -135,7 +135,7 @@ Public Class frmCadastroObs
     End Sub
 
     Private Sub LerPermissoes()
-        Permissao.LerPermissaoCadastro(oCnOleDB, m_Inicial.gidNivel, m_Inicial.gidPapel, 1130, maPermissao)
+        Permissao.LerPermissaoCadastro(oCnOleDB, m_Inicial.gidNivel, m_Inicial.gidPapel, 1160, maPermissao)
     End Sub
 
     Private Function AlterarNaoPermitido() As Boolean
@@ -347,7 +347,7 @@ Public Class frmCadastroObs
                     MessageBox.Show(My.Resources.F15_MSG_CODIGO_BRANCO, My.Resources.ALL_TIT_CODIGO, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     e.Cancel = True
                 End If
-            Case "Nome"
+            Case "Observacao"
                 If control.Text.Trim.Length = 0 Then
                     MessageBox.Show(My.Resources.F15_MSG_DESCRICAO_BRANCO, My.Resources.ALL_TIT_DESCRICAO, MessageBoxButtons.OK, MessageBoxIcon.Information)
                     e.Cancel = True
@@ -397,7 +397,11 @@ Public Class frmCadastroObs
 
     Private Sub BindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorSaveItem.Click
         Try
+            ' Mono's Validate does nothing: moving the focus off the field raises its Validating check there.
+            ListView1.Focus()
             Me.Validate()
+            ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
+            For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
             BindingSource1.EndEdit()
 
             'Gravar alterações

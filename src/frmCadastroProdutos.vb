@@ -475,6 +475,8 @@ Partial Public Class frmCadastroProdutos
                 ' row only then; Validate and EndEdit follow in that order.
                 PesquisaTextBox.Focus()
                 Me.Validate()
+                ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
+                For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
                 BindingSource1.EndEdit()
                 SalvaDataTable()
                 m_DataTable.Clear()
@@ -959,9 +961,9 @@ Partial Public Class frmCadastroProdutos
             .CheckPathExists = True
 
             If .ShowDialog = DialogResult.OK Then
-                ' With no backslash, i is -1 and the whole name is kept. "C:\img\cafe.png" gives
-                ' "cafe.png".
-                Dim i As Integer = .FileName.LastIndexOf("\"c)                  'Pega o último \ no caminho da figura
+                ' With no separator, i is -1 and the whole name is kept. "C:\img\cafe.png" gives
+                ' "cafe.png" (the system's separator: "/" under Mono on Linux).
+                Dim i As Integer = .FileName.LastIndexOf(IO.Path.DirectorySeparatorChar)                  'Pega o último \ no caminho da figura
                 Me.Icone_Produto.Text = .FileName.Substring(i + 1)              'Pega o nome do arquivo 
                 ' Only the file name is stored in the record; the file is copied into imgProd
                 ' under the work folder.

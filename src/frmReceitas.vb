@@ -82,6 +82,8 @@ Public Class frmReceitas
 
         ' Set before EndEdit so the checkbox binding writes True into the row that is saved.
         TemReceita.Checked = True
+        ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
+        For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
         BindingSource1.EndEdit()
         SalvaDataSet()
         mbAddNewItem = False
@@ -106,6 +108,8 @@ Public Class frmReceitas
                 ' ReceitaExiste tests for DBNull, so the column is set to DBNull directly rather
                 ' than left as the empty text from the control.
                 m_DataSet.Tables(TABELA).Rows(BindingSource1.Position)("Receita") = DBNull.Value
+                ' The unchecked box is not written to the row without EndEdit: the flag is cleared here too.
+                m_DataSet.Tables(TABELA).Rows(BindingSource1.Position)("TemReceita") = False
                 SalvaDataSet()
                 AtivaBotoes(False)
                 AtribuiValorFixo()

@@ -74,8 +74,13 @@ Public Class Tela
     End Function
 
     Private Shared Function PrimeiroBotao(ByVal f As Form) As Windows.Forms.DialogResult
-        Dim botoes = f.Controls.OfType(Of Button)().Where(Function(b) b.DialogResult <> Windows.Forms.DialogResult.None).OrderBy(Function(b) b.Left).ToList
-        Return If(botoes.Count > 0, botoes(0).DialogResult, Windows.Forms.DialogResult.OK)
+        Dim botoes As MessageBoxButtons = CType(f.GetType.GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), MessageBoxButtons)
+        Select Case botoes
+            Case MessageBoxButtons.YesNo, MessageBoxButtons.YesNoCancel : Return Windows.Forms.DialogResult.Yes
+            Case MessageBoxButtons.RetryCancel : Return Windows.Forms.DialogResult.Retry
+            Case MessageBoxButtons.AbortRetryIgnore : Return Windows.Forms.DialogResult.Abort
+            Case Else : Return Windows.Forms.DialogResult.OK
+        End Select
     End Function
 
 End Class

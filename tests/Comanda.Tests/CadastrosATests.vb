@@ -1,0 +1,303 @@
+Imports System.Reflection
+
+''' <summary>
+''' J07–J13: the registration screens (contas, produtos, receitas, garçons, locais, grupos, observações).
+''' Each screen is opened the way MDIParent1's menu handler opens it, on a fresh database, and driven
+''' through its own buttons; the rows are then read back from the database.
+''' </summary>
+Public Class CadastrosATests
+
+    Private Const Privado As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+
+    Private Shared Function Formularios() As Global.Comanda.My.MyProject.MyForms
+        Return Global.Comanda.My.MyProject.Forms
+    End Function
+
+    ''' <summary>
+    ''' Starts the program on an empty folder and logs in (admin), as a new user does. A test of other
+    ''' rights then sets the session's level and role (gidNivel, gidPapel) as Login does.
+    ''' </summary>
+    Private Shared Function Inicia(Optional ByVal nivel As Integer = 0, Optional ByVal papel As Integer = 1) As MDIParent1
+        AmbienteTeste.PastaVazia()
+        Dim janela As MDIParent1 = Formularios.MDIParent1
+        Dim logado As Boolean = False
+        Tela.Responde(Sub()
+                          janela.Show()
+                          Dim limite As Date = Now.AddSeconds(30)
+                          Do Until logado OrElse Now > limite
+                              Application.DoEvents()
+                          Loop
+                      End Sub,
+                      Sub(f)
+                          Tela.Controle(Of TextBox)(f, "LoginUsuario").Text = "admin"
+                          Tela.Controle(Of TextBox)(f, "SenhaUsuario").Text = "admin"
+                          Tela.Controle(Of Button)(f, "OK").PerformClick()
+                          logado = True
+                      End Sub)
+        Assert.True(logado)
+        Application.DoEvents()
+        Tela.Mensagens.Clear()
+        m_Inicial.gidNivel = nivel
+        m_Inicial.gidPapel = papel
+        Return janela
+    End Function
+
+    ''' <summary>Runs the Cadastros menu item and returns the screen it opened, after its Load and Shown.</summary>
+    Private Shared Function Abre(Of T As Form)(ByVal item As ToolStripMenuItem) As T
+        Tela.Responde(Sub()
+                          item.PerformClick()
+                          Application.DoEvents()
+                      End Sub)
+        Return Application.OpenForms.OfType(Of T).Single
+    End Function
+
+    ''' <summary>Closes the main window and so the screens ("save?" No, "close the open windows?" Yes).</summary>
+    Private Shared Sub Fecha()
+        m_Inicial.gidNivel = 0
+        m_Inicial.gidPapel = 1
+        Tela.Responde(Sub()
+                          Formularios.MDIParent1.Close()
+                          Application.DoEvents()
+                      End Sub, Tela.Botao(DialogResult.Yes), Tela.Botao(DialogResult.No), Tela.Botao(DialogResult.No))
+    End Sub
+
+    ''' <summary>Runs a button of the navigator and answers its message boxes (Yes / OK unless given).</summary>
+    Private Shared Sub Clica(ByVal botao As ToolStripItem, ByVal ParamArray respostas() As Action(Of Form))
+        Tela.Responde(Sub()
+                          botao.PerformClick()
+                          Application.DoEvents()
+                      End Sub, respostas)
+    End Sub
+
+    ''' <summary>Clicks a line of a screen's list as the user does (its ListView1_Click handler).</summary>
+    Private Shared Sub ClicaNaLista(ByVal f As Form, ByVal lista As ListView, ByVal texto As String)
+        Dim item As ListViewItem = lista.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = texto)
+        item.Selected = True
+        Tela.Responde(Sub() f.GetType.GetMethod("ListView1_Click", Privado).Invoke(f, {lista, EventArgs.Empty}))
+    End Sub
+
+    ''' <summary>Answers a text prompt (the VB InputBox): types the text and accepts.</summary>
+    Private Shared Function Digita(ByVal texto As String) As Action(Of Form)
+        Return Sub(f)
+                   Todos(f).OfType(Of TextBox).First.Text = texto
+                   Dim ok As Button = Todos(f).OfType(Of Button).FirstOrDefault(Function(b) b.DialogResult = DialogResult.OK)
+                   If ok IsNot Nothing Then ok.PerformClick() Else f.DialogResult = DialogResult.OK
+               End Sub
+    End Function
+
+    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
+    End Function
+
+    Private Shared Function Sql(ByVal comando As String, ByVal ParamArray parametros() As Object) As Integer
+        Dim cn As Object = AmbienteTeste.Conexao()
+        Try
+            Return Oper_Dados.ExecutaSQL(cn, comando, parametros)
+        Finally
+            cn.Close()
+        End Try
+    End Function
+
+    Private Shared Function Valor(ByVal comando As String, ByVal ParamArray parametros() As Object) As Object
+        Dim cn As Object = AmbienteTeste.Conexao()
+        Try
+            Return Oper_Dados.GetFirstColumn(cn, comando, Nothing, parametros)
+        Finally
+            cn.Close()
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub J07_conta_incluida_com_os_padroes_e_achada_pelo_ocupante()
+        Dim principal As MDIParent1 = Inicia()
+        Dim f As frmCadastroContas = Abre(Of frmCadastroContas)(principal.CadastroContas_ToolStripMenuItem)
+        Try
+            Clica(f.BindingNavigatorAddNewItem)
+            f.Ocupante.Text = "Ana"
+            Clica(f.BindingNavigatorSaveItem)
+            Assert.Equal("Mesa 01|Ana|10", String.Join("|", Valor("SELECT Nome FROM Contas WHERE Id_Conta = @Id", "@Id", 1),
+                                                       Valor("SELECT Ocupante FROM Contas WHERE Id_Conta = @Id", "@Id", 1),
+                                                       Valor("SELECT TaxaServico FROM Contas WHERE Id_Conta = @Id", "@Id", 1)))
+
+            Clica(f.BindingNavigatorBusca, Digita("Ana"))
+            Assert.Equal("1", f.Codigo.Text)
+            Assert.Empty(Tela.Mensagens)
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J08_produto_incluido_aparece_no_filtro_do_seu_grupo()
+        Dim principal As MDIParent1 = Inicia()
+        Sql("INSERT INTO Grupos (Id_Grupo, Grupo) VALUES (@Id, @Grupo)", "@Id", 1, "@Grupo", "Bebidas")
+        Sql("INSERT INTO Grupos (Id_Grupo, Grupo) VALUES (@Id, @Grupo)", "@Id", 2, "@Grupo", "Comidas")
+        Dim f As frmCadastroProdutos = Abre(Of frmCadastroProdutos)(principal.CadastroProdutos_ToolStripMenuItem)
+        Try
+            Clica(f.BindingNavigatorAddNewItem)
+            f.Nome.Text = "Café"
+            f.Preco.Text = "4,50"
+            Clica(f.BindingNavigatorSaveItem)
+            Assert.Equal(4.5D, CDec(Valor("SELECT Preco FROM Produtos WHERE Nome = @Nome", "@Nome", "Café")))
+            Assert.Equal(1, CInt(Valor("SELECT Id_Grupo FROM Produtos WHERE Nome = @Nome", "@Nome", "Café")))
+
+            ' Filter by group: the second group leaves the list empty, the first brings the product back.
+            For Each grupo As Integer In {2, 1}
+                Dim g As Integer = grupo
+                Clica(f.BindingNavigatorFiltro, Sub(d)
+                                                     Tela.Controle(Of ComboBox)(d, "Grupo_ComboBox").SelectedValue = g
+                                                     Tela.Controle(Of Button)(d, "Aceitar_Button").PerformClick()
+                                                 End Sub)
+                Assert.Equal(If(g = 1, New String() {"Café"}, New String() {}), f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray)
+            Next
+            Assert.Empty(Tela.Mensagens)
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J09_receita_gravada_transferida_e_excluida_limpa_a_marca()
+        AmbienteTeste.Novo()
+        Sql("INSERT INTO Produtos (Id_Produto, Nome, Preco) VALUES (@Id, @Nome, @Preco)", "@Id", 1, "@Nome", "Café", "@Preco", 4)
+        Dim cn As Object = AmbienteTeste.Conexao()
+        cn.Close()
+        Dim f As New frmReceitas
+        f.ConexaoDB = cn
+        f.Id_Produto = 1
+        f.NomeProduto = "Café"
+        Tela.Responde(Sub()
+                          f.Show()
+                          Application.DoEvents()
+                      End Sub)
+        Try
+            Clica(f.BindingNavigatorAddNewItem)
+            f.RichTextBox1.Text = "Moer na hora."
+            Clica(f.BindingNavigatorSaveItem)
+            Assert.Equal("Moer na hora.", Valor("SELECT Receita FROM Produtos WHERE Id_Produto = @Id", "@Id", 1))
+            Assert.True(CBool(Valor("SELECT TemReceita FROM Produtos WHERE Id_Produto = @Id", "@Id", 1)))
+
+            Clica(f.TransfereReceitas_ToolStripButton, Tela.Botao(DialogResult.Yes))
+            Assert.EndsWith("foi processada com exito!", Tela.Mensagens.Last)
+            Dim destino As Object = Nothing
+            Assert.True(Conexao.AbreConexaoBancoDados(destino, True, m_Inicial.gsStrConexaoPedidos.Replace("Pedidos.MDB", "Receitas.MDB")))
+            Try
+                Assert.Equal("Moer na hora.", Oper_Dados.GetFirstColumn(destino, "SELECT Receita FROM Receitas WHERE Id_Produto = @Id", Nothing, "@Id", 1))
+            Finally
+                destino.Close()
+            End Try
+
+            ' Deleting the recipe also clears the product's "has a recipe" flag.
+            Clica(f.BindingNavigatorDeleteItem, Tela.Botao(DialogResult.Yes))
+            Assert.Null(Valor("SELECT Receita FROM Produtos WHERE Id_Produto = @Id", "@Id", 1))
+            Assert.False(CBool(Valor("SELECT TemReceita FROM Produtos WHERE Id_Produto = @Id", "@Id", 1)))
+        Finally
+            f.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J10_garcom_incluido_e_excluido_solta_o_usuario()
+        Dim principal As MDIParent1 = Inicia()
+        Dim f As frmCadastroGarcons = Abre(Of frmCadastroGarcons)(principal.CadastroGarcons_ToolStripMenuItem)
+        Try
+            Clica(f.BindingNavigatorAddNewItem)
+            f.Nome.Text = "Rui"
+            Clica(f.BindingNavigatorSaveItem)
+            Assert.Equal("M|4", String.Join("|", Valor("SELECT Sexo FROM Garcons WHERE Nome = @Nome", "@Nome", "Rui"),
+                                            Valor("SELECT Id_Papel FROM Garcons WHERE Nome = @Nome", "@Nome", "Rui")))
+            Dim id As Integer = CInt(Valor("SELECT Id_Garcom FROM Garcons WHERE Nome = @Nome", "@Nome", "Rui"))
+            Sql("UPDATE Usuarios SET Id_Garcom = @Id WHERE Id_Usuario = @Usuario", "@Id", id, "@Usuario", 1)
+
+            ClicaNaLista(f, f.ListView1, "Rui")
+            Clica(f.BindingNavigatorDeleteItem, Tela.Botao(DialogResult.Yes))
+            Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM Garcons WHERE Id_Garcom = @Id", "@Id", id)))
+            Assert.Equal(0, CInt(Valor("SELECT Id_Garcom FROM Usuarios WHERE Id_Usuario = @Usuario", "@Usuario", 1)))
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J11_local_incluido_com_a_impressora_do_computador_e_excluido()
+        Dim principal As MDIParent1 = Inicia()
+        Dim f As frmCadastroLocais = Abre(Of frmCadastroLocais)(principal.CadastroLocais_ToolStripMenuItem)
+        Try
+            Clica(f.BindingNavigatorAddNewItem)
+            Dim id As Integer = CInt(f.Codigo.Text)
+            f.Nome.Text = "Bar"
+            f.Monitor_RadioButton.Checked = True
+            Clica(f.BindingNavigatorSaveItem)
+            Assert.Equal("Bar|1|0", String.Join("|", Valor("SELECT Nome FROM Locais WHERE Id_Local = @Id", "@Id", id),
+                                                Valor("SELECT OndeEnviarPedido FROM Locais WHERE Id_Local = @Id", "@Id", id),
+                                                Valor("SELECT Id_ReplicarPedido FROM Locais WHERE Id_Local = @Id", "@Id", id)))
+            Assert.Equal(314, CInt(Valor("SELECT LarguraPapel FROM LocalTerminal WHERE Id_Terminal = @T AND Id_Local = @Id", "@T", m_Inicial.gidComputador, "@Id", id)))
+
+            ClicaNaLista(f, f.ListView1, "Bar")
+            Clica(f.BindingNavigatorDeleteItem, Tela.Botao(DialogResult.Yes))
+            Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM Locais WHERE Id_Local = @Id", "@Id", id)))
+            Assert.Equal({"Deseja excluir este registro?" & vbCrLf & vbLf & "Bar"}, Tela.Mensagens)
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J12_grupo_incluido_pode_ser_excluido_na_mesma_sessao()
+        Dim principal As MDIParent1 = Inicia()
+        Dim f As frmCadastroGrupos = Abre(Of frmCadastroGrupos)(principal.CadastroGrupos_ToolStripMenuItem)
+        Try
+            Clica(f.BindingNavigatorAddNewItem)
+            f.DataGridView1.Rows(f.BindingSource1.Position).Cells(frmCadastroGrupos.IndexCol.grupo).Value = "Bebidas"
+            Clica(f.BindingNavigatorSaveItem)
+            Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM Grupos WHERE Grupo = @Grupo", "@Grupo", "Bebidas")))
+
+            f.BindingSource1.Position = f.BindingSource1.Find("Grupo", "Bebidas")
+            Clica(f.BindingNavigatorDeleteItem, Tela.Botao(DialogResult.Yes))
+            Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM Grupos WHERE Grupo = @Grupo", "@Grupo", "Bebidas")))
+            Assert.Equal({"Deseja excluir este registro?" & vbCrLf & vbLf & "Bebidas"}, Tela.Mensagens)
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub J13_observacao_em_branco_tem_a_mensagem_do_programa_e_preenchida_e_gravada()
+        Dim principal As MDIParent1 = Inicia()
+        Sql("INSERT INTO Grupos (Id_Grupo, Grupo) VALUES (@Id, @Grupo)", "@Id", 1, "@Grupo", "Bebidas")
+        Dim f As frmCadastroObs = Abre(Of frmCadastroObs)(principal.CadastroObsPedidos_ToolStripMenuItem)
+        Try
+            Clica(f.BindingNavigatorAddNewItem)
+            Clica(f.BindingNavigatorSaveItem)
+            Assert.Contains("A descrição da observação não pode ficar em branco.", Tela.Mensagens)
+
+            Clica(f.BindingNavigatorAddNewItem)
+            f.Observacao.Text = "Sem gelo"
+            f.Grupos_ComboBox.SelectedValue = 1
+            Clica(f.BindingNavigatorSaveItem)
+            Assert.Equal(1, CInt(Valor("SELECT Id_Grupo FROM Obs_Pedidos WHERE Obs = @Obs", "@Obs", "Sem gelo")))
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
+    ''' <summary>Locais and observações read their own permissions (1150, 1160), not the waiters' (1130).</summary>
+    <Fact>
+    Public Sub Locais_e_observacoes_seguem_suas_proprias_permissoes()
+        Dim principal As MDIParent1 = Inicia(nivel:=1, papel:=3)
+        ' The waiters' add right is refused; the places' and observations' are granted.
+        For Each p As Integer() In {New Integer() {1131, 0}, New Integer() {1151, -1}, New Integer() {1161, -1}}
+            Sql("INSERT INTO Permissao_Atividade (Id_Papel, Id_Permissao, Permitido) VALUES (@Papel, @Permissao, @Permitido)",
+                "@Papel", 3, "@Permissao", p(0), "@Permitido", p(1))
+        Next
+        Dim locais As frmCadastroLocais = Abre(Of frmCadastroLocais)(principal.CadastroLocais_ToolStripMenuItem)
+        Dim obs As frmCadastroObs = Abre(Of frmCadastroObs)(principal.CadastroObsPedidos_ToolStripMenuItem)
+        Try
+            Assert.True(locais.BindingNavigatorAddNewItem.Enabled)
+            Assert.True(obs.BindingNavigatorAddNewItem.Enabled)
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
+End Class
