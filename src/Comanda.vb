@@ -489,7 +489,22 @@ Public Class Comanda
                                             ByRef TotalServico_Label As System.Windows.Forms.Label, _
                                             ByRef TotalConta_Label As System.Windows.Forms.Label, _
                                             Optional Servico As Decimal = 0D)
+        Dim dSoma As Decimal = 0
+        Dim dServico As Decimal = 0
+        Dim dValor As Decimal
 
+        ' Each line is rounded as the list shows it; its service is the line's TaxaServico percent.
+        For Each dr As DataRow In dt.Rows
+            dValor = Math.Round(CToDec(dr("Quantidade")) * CToDec(dr("Preco")), 2)
+            dSoma += dValor
+            dServico += Math.Round(dValor * CToDec(dr("TaxaServico")) / 100, 2)
+        Next
+        ' On a delivery tab Servico is the delivery fee, which takes the place of the service.
+        If Servico > 0 Then dServico = Servico
+
+        SomaConta_Label.Text = FormatoMonetario(dSoma, 2)
+        TotalServico_Label.Text = FormatoMonetario(dServico, 2)
+        TotalConta_Label.Text = FormatoMonetario(dSoma + dServico, 2)
     End Sub
 
 

@@ -114,6 +114,115 @@ Public Class Relatorios
                               Optional ByVal TabelaComanda As String = "Comanda",
                               Optional ByVal Id_Comanda As Integer = 0,
                               Optional ByVal DataCupom As Date = Nothing)
+      ' Prints the account bill from TabelaComanda (ComandaFechada with Id_Comanda reprints a closed
+      ' account). A new NumeroCupom is drawn from the cashier's counter only when it arrives as 0. A
+      ' printed bill of an open account stores Impressa, NumeroCupom, Total (with the service) and
+      ' the people count on the account.
+      Dim Impresso, Impressora As String
+      Dim Imprimiu As Boolean = False
+      Dim Tamfont, Salto As Integer
+
+      Impresso = "Generic / Text Only"
+      Impressora = "Courier New"
+      Tamfont = 8
+      Salto = 5
+      If DataCupom = Date.MinValue Then DataCupom = Date.Now
+
+      If SelecionaImpressora(kLocalCaixa, 1, Impresso, Impressora, Tamfont, Salto, 0, NumeroCupom, kRelatCupom) Then
+         Dim cn As OleDbConnection = Nothing
+         Try
+            If Conexao.AbreConexaoBancoDados(cn, True, Nothing) Then
+               Dim bNomeEmpresaNoCupom As Boolean = True
+               Dim bNomeGarcomNoCupom As Boolean = False
+               Dim ContaAnalitica As Boolean = False
+               Dim ModeloCupom As Integer = 0
+               Dim MensagemCupom As String = String.Empty
+               Dim Especificacao As String
+               Dim Dr As OleDbDataReader
+               Dim Dt As DataTable
+               Dim MensCupom As String = String.Empty
+               Dim Total As Decimal = 0
+               Dim Servico As Decimal = 0
+               Dim Valor As Decimal
+               Dim Horas, Minutos As Long
+               Dim ChaveComanda As String = Nothing
+
+               Especificacao = "SELECT ContaAnalitica, NomeEmpresaNoCupom, NomeGarcomNoCupom, ModeloCupom, MensagemCupom FROM Parametros WHERE Id = @Id"
+               Dr = Oper_Dados.GetDataReader(cn, Especificacao, "@Id", 1)
+               If Dr.Read Then
+                  ContaAnalitica = Dr.Item("ContaAnalitica")
+                  bNomeEmpresaNoCupom = Dr.Item("NomeEmpresaNoCupom")
+                  bNomeGarcomNoCupom = Dr.Item("NomeGarcomNoCupom")
+                  ModeloCupom = Converte.CToInt(Dr.Item("ModeloCupom"), 0)
+                  MensagemCupom = Dr.Item("MensagemCupom").ToString.Trim()
+               End If
+               Dr.Close()
+
+               ' The stay time counts only for an open account; a closed one has no start date left.
+               If Id_Comanda = 0 Then TempoPermanencia(cn, DataCupom, Id_Conta, Horas, Minutos)
+               MontaCabecalhoCupom(MensCupom, ModeloCupom, NomeConta, NumeroCupom, Horas, Minutos, bNomeEmpresaNoCupom,
+                                   bNomeGarcomNoCupom, GarcomMaiorIncidencia(Id_Conta, cn), DataCupom)
+
+               ' Itens da Conta: analytic bill lists each row; otherwise summed per product, price
+               ' and service rate. A reprint takes only the rows of that closing (Id_Comanda).
+               Especificacao = "WHERE c.Controle <> '*' AND c.Id_Conta = @Id_Conta "
+               If Id_Comanda > 0 Then
+                  Especificacao &= "AND c.Id_Comanda = @Id_Comanda "
+                  ChaveComanda = "@Id_Comanda"
+               End If
+               If ContaAnalitica Then
+                  Especificacao = "SELECT c.Id_Produto, c.Quantidade, c.Preco, c.TaxaServico, p.Nome " &
+                                  "FROM " & TabelaComanda & " AS c INNER JOIN Produtos AS p ON c.Id_Produto = p.Id_Produto " &
+                                  Especificacao & "ORDER BY c.Id"
+               Else
+                  Especificacao = "SELECT c.Id_Produto, SUM(c.Quantidade) AS Quantidade, c.Preco, c.TaxaServico, p.Nome " &
+                                  "FROM " & TabelaComanda & " AS c INNER JOIN Produtos AS p ON c.Id_Produto = p.Id_Produto " &
+                                  Especificacao & "GROUP BY c.Id_Produto, c.Preco, c.TaxaServico, p.Nome " &
+                                  "ORDER BY c.Id_Produto"
+               End If
+               Dt = Oper_Dados.GetDataTable(cn, Especificacao, "@Id_Conta", Id_Conta, ChaveComanda, Id_Comanda)
+               For Each row As DataRow In Dt.Rows
+                  Valor = Math.Round(Converte.CToDec(row("Quantidade")) * Converte.CToDec(row("Preco")), 2)
+                  MontaDetalheCupom(MensCupom, row, ModeloCupom, Valor)
+                  Total = Total + Valor
+                  Servico = Servico + Math.Round(Valor * Converte.CToDec(row("TaxaServico")) / 100, 2)
+               Next
+               Dt.Dispose()
+               MontaTotalCupom(MensCupom, ModeloCupom, Total, Servico, QuantidadePessoas, MensagemCupom, Adiantamento)
+               SaltaLinha(MensCupom, Salto)
+
+               If m_Inicial.gbPrintModovb6 Then
+                  ' Imprime pelo modo antigo é o método original. Funciona no Windows 7 e anteriores
+                  Imprimiu = PrintVB6.Imprime(MensCupom, Impresso, Impressora, Tamfont, _FontStyle,
+                                              _MargemSuperior, _MargemEsquerda, _ModoImpressao, -4)
+               Else
+                  Imprimiu = Imprime.PrintDocumento(MensCupom, Impresso, Impressora, Tamfont,
+                                                    _NomePapel, _MargemSuperior, _MargemEsquerda, _LarguraPapel,
+                                                    _AlturaPapel, _MargemInferior, _ModoImpressao,
+                                                    _FontStyle, _GraphicsUnit)
+               End If
+
+               ' grava a impressao do cupom (a reimpressão de conta encerrada não mexe na conta atual)
+               If Imprimiu AndAlso Id_Comanda = 0 Then
+                  Especificacao = "UPDATE Contas SET Impressa = True, FecharConta = False, NumeroCupom = @NumeroCupom, Total = @Total, QuantPessoas = @QuantPessoas WHERE Id_Conta = @Id_Conta"
+                  Using ParamCollection As New OleDbCommand
+                     With ParamCollection
+                        .Connection = cn
+                        .Parameters.AddWithValue("@NumeroCupom", NumeroCupom)
+                        .Parameters.Add("@Total", OleDbType.Currency, 8, "Total").Value = Total + Servico
+                        .Parameters.AddWithValue("@QuantPessoas", QuantidadePessoas)
+                        .Parameters.AddWithValue("@Id_Conta", Id_Conta)
+                        Oper_Dados.ExecutaSQL(ParamCollection, Especificacao, True)
+                     End With
+                  End Using
+               End If
+            End If
+         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Relatorios.EmiteCupomConta")
+         Finally
+            cn.Close()
+         End Try
+      End If
    End Sub
 
    ''' <summary>

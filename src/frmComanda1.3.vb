@@ -744,6 +744,23 @@ Partial Public Class frmComanda1
     Private Sub Incluir_Button_Click(sender As Object, e As EventArgs) Handles Incluir_Button.Click
         'REINICIA O TIMER PARA REVERIFICAR A COMANDA
         Call ZeraTimer()
+        'O FOCO SAI DO CAMPO COMO NO CLIQUE (F2): LÊ O PRODUTO E FORMATA O PREÇO ANTES DE CONFERIR
+        Incluir_Button.Focus()
+        If DadosOK() Then
+            m_Cn.Open()
+            If Not (mbImpedirLancSemEstoque AndAlso CBool(mdtProduto.Rows(0)("ControlarEstoque"))) OrElse ExisteEstoque() Then
+                'Marca o inicio de um movimento:
+                If mDtComanda.Rows.Count = 0 Then AnotaHoraInicioMovimento()
+                If IncluiProdutoConta(m_Cn, mi_IdConta, CodigoProduto_TextBox.Text, Quantidade_TextBox.Text, Preco_TextBox.Text, _
+                                      TaxaServico_TextBox.Text, CBool(mdtProduto.Rows(0)("EnviarPedido")), String.Empty, _
+                                      mi_IdGarcom, m_Inicial.gidUsuario) Then
+                    LerComanda(False)
+                    ObservPedidoEnviar(mDtComanda)
+                End If
+            End If
+            m_Cn.Close()
+            ValoresIniciais()
+        End If
     End Sub
 
     ''' <summary>
