@@ -64,6 +64,9 @@ Public Class frmQuadroClientes
         ResizeListView1()
 
         CodigoCliente_ToolStripTextBox.MaxLength = 13
+        ' Mono gives a ToolStripTextBox the width of its text (none while empty) whatever its Size;
+        ' a minimum keeps the code box as wide as laid out, as on Windows.
+        CodigoCliente_ToolStripTextBox.TextBox.MinimumSize = New Size(110, 0)
 
         ' The default waiter is applied only when none has been chosen yet. The id is set even if
         ' no name is found, in which case the name stays empty.
@@ -235,6 +238,11 @@ Public Class frmQuadroClientes
     End Sub
 
     Private Sub ListView1_MouseMove(sender As Object, e As MouseEventArgs) Handles ListView1.MouseMove
+        ' Mono also sends MouseMove to the list under a resting pointer each time the list is rebuilt
+        ' (the refresh timer): only a move to another point counts as use.
+        Static ultimo As Point
+        If e.Location = ultimo Then Exit Sub
+        ultimo = e.Location
         'zera o contador:
         ZeraTimer()
     End Sub

@@ -175,7 +175,16 @@ Public Class frmQuadroContas
         Me.BringToFront()
     End Sub
 
+    ' Mono activates a list item (OneClick) with the right button too, before the context menu opens;
+    ' Windows only with the left one. The right button held on the list is noted from down to up.
+    Private mbBotaoDireito As Boolean
+
+    Private Sub ListView1_MouseDownUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseDown, ListView1.MouseUp
+        mbBotaoDireito = (Control.MouseButtons And MouseButtons.Right) = MouseButtons.Right
+    End Sub
+
     Private Sub ListView1_ItemActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.ItemActivate
+        If mbBotaoDireito Then Exit Sub
         SelecionaOpcaoForm()
         ' Refresh is postponed as well, so the list is not rebuilt right after the user picked a
         ' tab.
@@ -196,6 +205,11 @@ Public Class frmQuadroContas
 
     Private Sub ListView1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseMove
         ' Mouse movement only postpones the inactivity close. It does not delay the 30 s refresh.
+        ' Mono also sends MouseMove to the list under a resting pointer each time the list is rebuilt
+        ' (the refresh timer): only a move to another point counts as use.
+        Static ultimo As Point
+        If e.Location = ultimo Then Exit Sub
+        ultimo = e.Location
         ZeraTimer(3)
     End Sub
 

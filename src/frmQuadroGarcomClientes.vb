@@ -75,6 +75,9 @@ Public Class frmQuadroGarcomClientes
         Call ResizeListView2()
         ' After this the list starts locked, and Timer3 is stopped until a waiter is picked.
         CodigoCliente_ToolStripTextBox.MaxLength = 13
+        ' Mono gives a ToolStripTextBox the width of its text (none while empty) whatever its Size;
+        ' a minimum keeps the code box as wide as laid out, as on Windows.
+        CodigoCliente_ToolStripTextBox.TextBox.MinimumSize = New Size(110, 0)
         '
         Call TravaListView2(False, True)
     End Sub
@@ -347,6 +350,11 @@ Public Class frmQuadroGarcomClientes
         Call ZeraTimer()
     End Sub
     Private Sub ListView2_MouseMove(sender As Object, e As MouseEventArgs) Handles ListView2.MouseMove
+        ' Mono also sends MouseMove to the list under a resting pointer each time the list is rebuilt
+        ' (the refresh timer): only a move to another point counts as use.
+        Static ultimo As Point
+        If e.Location = ultimo Then Exit Sub
+        ultimo = e.Location
         Call ZeraTimer()
     End Sub
     Private Sub CarregaContasClientes(Optional ByVal RenovarDados As Boolean = False)

@@ -399,7 +399,16 @@ Public Class frmQuadroGarcomContas
 
     End Sub
 
+    ' Mono activates a list item (OneClick) with the right button too, before the context menu opens;
+    ' Windows only with the left one. The right button held on the list is noted from down to up.
+    Private mbBotaoDireito As Boolean
+
+    Private Sub ListView2_MouseDownUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ListView2.MouseDown, ListView2.MouseUp
+        mbBotaoDireito = (Control.MouseButtons And MouseButtons.Right) = MouseButtons.Right
+    End Sub
+
     Private Sub ListView2_ItemActivate(sender As Object, e As System.EventArgs) Handles ListView2.ItemActivate
+        If mbBotaoDireito Then Exit Sub
         ZeraTimer()
 
         ' Selecao a PARTIR DO GARÇOM
@@ -416,6 +425,11 @@ Public Class frmQuadroGarcomContas
     ''' Merely hovering over the tab board counts as activity and keeps it unlocked.
     ''' </summary>
     Private Sub ListView2_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ListView2.MouseMove
+        ' Mono also sends MouseMove to the list under a resting pointer each time the list is rebuilt
+        ' (the refresh timer): only a move to another point counts as use.
+        Static ultimo As Point
+        If e.Location = ultimo Then Exit Sub
+        ultimo = e.Location
         ZeraTimer()
     End Sub
 
