@@ -1335,8 +1335,9 @@ Public Class Relatorios
       Tamfont = 8
       Salto = 5
 
-      ' SelecionaImpressora draws a new number into NumeroCupom only when it arrives as 0.
-      If SelecionaImpressora(kLocalCaixa, 1, Impresso, Impressora, Tamfont, Salto, 0, NumeroCupom, kRelatPedidoDeliv) Then
+      ' SelecionaImpressora draws a new number into NumeroCupom only when it arrives as 0, from the
+      ' cashier's cupom counter (origin 4 has no counter of its own and would always give 1).
+      If SelecionaImpressora(kLocalCaixa, 1, Impresso, Impressora, Tamfont, Salto, 0, NumeroCupom, kRelatCupom) Then
          Dim cn As OleDbConnection = Nothing
          Try
             If Conexao.AbreConexaoBancoDados(cn, True, Nothing) Then

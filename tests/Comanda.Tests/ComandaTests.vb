@@ -252,14 +252,16 @@ Public Class ComandaTests
             Inclui(cmd, "1", "2")
             Assert.Equal(Global.Comanda.My.Resources.Resources.F20_TIT_ENTREGA, Tela.Controle(Of Label)(cmd, "Label_Servico").Text)
             Assert.Equal("13,00 7,50 20,50", Totais(cmd))
-            ' The delivery bill dialog offers the same fee (cancelled here: nothing printed).
+            ' The delivery bill dialog offers the same fee; the bill takes the next number of the cashier's counter.
+            Sql("UPDATE Locais SET EnviarRelatorio = -1, NumeroCupom = 5 WHERE Id_Local = 2")
             Dim taxa As String = Nothing
             Tela.Responde(Sub() Botao(cmd, "Imprimir_ToolStripButton").PerformClick(),
                           Sub(f)
                               taxa = Tela.Controle(Of TextBox)(f, "TaxaEntrega_TextBox").Text
-                              Tela.Controle(Of Button)(f, "Cancelar_Button").PerformClick()
+                              Tela.Controle(Of Button)(f, "Aceitar_Button").PerformClick()
                           End Sub)
             Assert.Equal("7,50", taxa)
+            Assert.Equal(6, CInt(Valor("SELECT NumeroCupom FROM Contas WHERE Id_Conta = 200001")))
         Finally
             Fecha()
         End Try
