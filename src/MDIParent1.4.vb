@@ -180,6 +180,9 @@ Partial Public Class MDIParent1
 
         ToolBar_ToolStripMenuItem.Checked = BarraFerramenta
         StatusBar_ToolStripMenuItem.Checked = BarraStatus
+        ' The bars follow the user's saved choice, as the Ferramentas menu items do.
+        ToolStrip.Visible = BarraFerramenta
+        StatusStrip.Visible = BarraStatus
 
         If StatusStrip.Visible Then
             ConfiguraStatusStrip()

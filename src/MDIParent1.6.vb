@@ -84,7 +84,7 @@ Partial Public Class MDIParent1
 
     ''' <summary>
     ''' Runs every second. It reads the clock and the key states again on each tick, so the date
-    ''' also changes after midnight without a restart.
+    ''' also changes after midnight without a restart. Once a minute it runs the scheduled backup.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         Try
@@ -112,6 +112,18 @@ Partial Public Class MDIParent1
             Else
                 Me.ToolStripStatusLabelNumLock.Text = " NumLock OFF "
                 Me.ToolStripStatusLabelNumLock.BackColor = System.Drawing.Color.Transparent
+            End If
+
+            ' The backup schedule (BackupAgendado, at most one copy a day) is checked once a minute.
+            ' The timer stops meanwhile, as the check may show messages.
+            Static UltimaVerificacaoBackup As Date
+            If Now.Subtract(UltimaVerificacaoBackup).TotalMinutes >= 1 Then
+                UltimaVerificacaoBackup = Now
+                Timer1.Stop()
+                Dim oBackup As New BackupAgendado
+                oBackup.PastaBancoDados = m_Inicial.gsPastaBancoDados
+                oBackup.VerificaAgenda()
+                Timer1.Start()
             End If
         Catch ex As Exception
         End Try

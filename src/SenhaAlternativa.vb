@@ -39,7 +39,8 @@ Public Class SenhaAlternativa
     '4. Só ver senhas dos dias posteriores à efetivação da
     '   licença
     '----------------------------------------------------------
-    If dCurDate >= DataUltimoAcesso() Then
+    ' Days are compared: the last access carries its time of day, which Today never reaches.
+    If dCurDate >= DataUltimoAcesso().Date Then
       Dim SenhaProv As String = String.Empty
       For i As Int32 = 0 To 1
         ' The code shows no multiplier for this call; 11 is the one the other caller (LicençaOk) uses.

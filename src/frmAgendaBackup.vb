@@ -145,9 +145,10 @@ Public Class frmAgendaBackup
         lsAgendaBackup &= Math.Abs(CInt(Me.Sexta_CheckBox.Checked)).ToString
         lsAgendaBackup &= Math.Abs(CInt(Me.Sabado_CheckBox.Checked)).ToString
         lsAgendaBackup &= Math.Abs(CInt(Me.Domingo_CheckBox.Checked)).ToString
-        ' Tag is bound to AgendaBackup, so the string must be in Tag before Validate and EndEdit
-        ' write the bound values into the row.
+        ' Tag is bound to AgendaBackup. The text box has already validated when the button took the
+        ' focus, so the new Tag is written into the row here, before EndEdit.
         Me.SalvarBackupEm.Tag = lsAgendaBackup
+        Me.SalvarBackupEm.DataBindings("Tag").WriteValue()
     End Sub 'ConverteDados
 
     Private Sub AgendarCopia_CheckBox_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AgendarCopia_CheckBox.CheckedChanged

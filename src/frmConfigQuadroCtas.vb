@@ -366,7 +366,7 @@ Public Class frmConfigQuadroCtas
                 If System.IO.File.Exists(filename) Then
                     ' Image.FromFile keeps the file open while the image is alive, so that file
                     ' cannot be replaced while it is being shown.
-                    lImagem = Image.FromFile(filename)
+                    lImagem = Image.FromFile(filename.Replace("\"c, IO.Path.DirectorySeparatorChar))
                 Else
                     lImagem = Me.ImagemPicBoxInicial(indice)
                 End If
@@ -443,7 +443,7 @@ Public Class frmConfigQuadroCtas
                         fileName = lsImgPath + fileName
 
                         If System.IO.File.Exists(fileName) Then
-                            lImagem = Image.FromFile(fileName)
+                            lImagem = Image.FromFile(fileName.Replace("\"c, IO.Path.DirectorySeparatorChar))
                             AtribuiImagem(lImagem, indice)
 
                         Else

@@ -22,6 +22,12 @@ Public Class AmbienteTeste
 
     ''' <summary>An empty data folder (XDG_DATA_HOME) and the pt-BR culture, before any start.</summary>
     Public Shared Sub PastaVazia()
+        ' Windows a failed test left open would stay the program's default instances in the next test.
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+            f.Dispose()
+        Next
+        ' The user of a fresh start: a login in an earlier test changed them.
+        m_Inicial.gidUsuario = 1 : m_Inicial.gidPapel = 1 : m_Inicial.gidNivel = 0
         Dim pasta As String = Path.Combine(Path.GetTempPath(), "comanda-testes", Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(pasta)
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", pasta)

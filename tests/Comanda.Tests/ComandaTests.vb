@@ -125,30 +125,6 @@ Public Class ComandaTests
         Evento(cmd, "Comanda_ListView_Click", lista)
     End Sub
 
-    Private Shared Function PdfsAgora() As HashSet(Of String)
-        Dim pasta As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Return New HashSet(Of String)(If(Directory.Exists(pasta), Directory.GetFiles(pasta, "*.pdf"), {}))
-    End Function
-
-    ''' <summary>The text (pdftotext) of the files the PDF print queue wrote since "antes", once one holds "esperado".</summary>
-    Private Shared Function TextoImpresso(ByVal antes As HashSet(Of String), ByVal esperado As String) As String
-        Dim texto As String = String.Empty
-        Dim limite As Date = Now.AddSeconds(60)
-        Do Until texto.Contains(esperado) OrElse Now > limite
-            Application.DoEvents()
-            Threading.Thread.Sleep(200)
-            texto = String.Join(vbLf, PdfsAgora.Except(antes).Select(
-                Function(arquivo)
-                    Using p As Process = Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & arquivo & """ -") With {
-                                                           .UseShellExecute = False, .RedirectStandardOutput = True,
-                                                           .StandardOutputEncoding = Text.Encoding.UTF8})
-                        Return p.StandardOutput.ReadToEnd
-                    End Using
-                End Function))
-        Loop
-        Return texto
-    End Function
-
 #End Region
 
     <Fact>
@@ -220,14 +196,14 @@ Public Class ComandaTests
             Dim cmd As frmComanda1 = AbreConta(1)
             Inclui(cmd, "1", "2")
             Inclui(cmd, "4", "3")
-            Dim antes As HashSet(Of String) = PdfsAgora()
+            Dim antes As HashSet(Of String) = ExternosTests.PdfsAgora()
             Tela.Responde(Sub() Botao(cmd, "Imprimir_ToolStripButton").PerformClick(),
                           Sub(f)
                               Assert.Equal("Mesa 01", Tela.Controle(Of Label)(f, "NomeConta_Label").Text)
                               Tela.Controle(Of TextBox)(f, "QuantidadePessoas_TextBox").Text = "2"
                               Tela.Controle(Of Button)(f, "Aceitar_Button").PerformClick()
                           End Sub)
-            Dim texto As String = TextoImpresso(antes, "Total R$")
+            Dim texto As String = ExternosTests.TextoImpresso(antes, "Total R$")
             Assert.Contains("N.: 0001", texto)
             Assert.Contains("  2 Refrigerante           6,50    13,00", texto)
             Assert.Contains("Serviço.:        1,30", texto)

@@ -77,12 +77,12 @@ Public Class ExternosTests
         Return Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
     End Function
 
-    Private Shared Function PdfsAgora() As HashSet(Of String)
+    Friend Shared Function PdfsAgora() As HashSet(Of String)
         Return New HashSet(Of String)(If(Directory.Exists(PastaPdf), Directory.GetFiles(PastaPdf, "*.pdf"), {}))
     End Function
 
     ''' <summary>The text (pdftotext) of the PDF files the queue wrote since "antes", once one holds "esperado".</summary>
-    Private Shared Function TextoImpresso(ByVal antes As HashSet(Of String), ByVal esperado As String) As String
+    Friend Shared Function TextoImpresso(ByVal antes As HashSet(Of String), ByVal esperado As String) As String
         Dim texto As String = String.Empty
         Espera(Function()
                    texto = String.Join(vbLf, PdfsAgora.Except(antes).Select(AddressOf TextoPdf))
