@@ -510,21 +510,7 @@ Public Class AdminTests
     ''' <summary>Starts the program (a fresh working folder or the current one) and logs in.</summary>
     Private Shared Function Inicia(ByVal pastaNova As Boolean, ByVal usuario As String, ByVal senha As String) As MDIParent1
         If pastaNova Then AmbienteTeste.PastaVazia()
-        Dim janela As MDIParent1 = Global.Comanda.My.MyProject.Forms.MDIParent1
-        Dim logado As Boolean = False
-        Tela.Responde(Sub()
-                          janela.Show()
-                          Dim limite As Date = Now.AddSeconds(30)
-                          Do Until logado OrElse Now > limite
-                              Application.DoEvents()
-                          Loop
-                      End Sub,
-                      Sub(f)
-                          Entra(f, usuario, senha)
-                          logado = True
-                      End Sub)
-        Assert.True(logado)
-        Application.DoEvents()
+        Dim janela As MDIParent1 = AmbienteTeste.Entra(usuario, senha)
         Tela.Mensagens.Clear()
         Return janela
     End Function
@@ -540,13 +526,6 @@ Public Class AdminTests
     ''' <summary>A click on a control (the utilities' labels act as buttons).</summary>
     Private Shared Sub Clica(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", Privado).Invoke(c, New Object() {EventArgs.Empty})
-    End Sub
-
-    ''' <summary>Answers the login dialog the utilities open for the master or provisional password.</summary>
-    Private Shared Sub Entra(ByVal f As Form, ByVal usuario As String, ByVal senha As String)
-        Tela.Controle(Of TextBox)(f, "LoginUsuario").Text = usuario
-        Tela.Controle(Of TextBox)(f, "SenhaUsuario").Text = senha
-        Tela.Controle(Of Button)(f, "OK").PerformClick()
     End Sub
 
     ''' <summary>
@@ -593,30 +572,17 @@ Public Class AdminTests
 
     ''' <summary>The answer to a login dialog, typed once the dialog has finished opening.</summary>
     Private Shared Function Entrada(ByVal usuario As String, ByVal senha As String) As Action(Of Form)
-        Return Sub(f) Depois(f, Sub() Entra(f, usuario, senha))
+        Return Sub(f) Depois(f, Sub() AmbienteTeste.Preenche(f, usuario, senha))
     End Function
 
     Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
 
-    Private Shared Function Sql(ByVal comando As String, ByVal ParamArray parametros() As Object) As Integer
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Try
-            Return Oper_Dados.ExecutaSQL(cn, comando, parametros)
-        Finally
-            cn.Close()
-        End Try
-    End Function
-
+    ''' <summary>A value read back, numbers as Decimal.</summary>
     Private Shared Function Valor(ByVal comando As String) As Object
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Try
-            Dim v As Object = Oper_Dados.GetFirstColumn(cn, comando, Nothing)
-            Return If(TypeOf v Is Double OrElse TypeOf v Is Long OrElse TypeOf v Is Integer OrElse TypeOf v Is Single, CDec(v), v)
-        Finally
-            cn.Close()
-        End Try
+        Dim v As Object = Banco.Valor(comando)
+        Return If(TypeOf v Is Double OrElse TypeOf v Is Long OrElse TypeOf v Is Integer OrElse TypeOf v Is Single, CDec(v), v)
     End Function
 
 #End Region

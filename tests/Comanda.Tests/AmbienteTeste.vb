@@ -44,6 +44,33 @@ Public Class AmbienteTeste
         Return m_Inicial.gsPastaTrabalho
     End Function
 
+    ''' <summary>Shows the main window, as the program's start does, and logs in at its login dialog.</summary>
+    Public Shared Function Entra(Optional ByVal usuario As String = "admin", Optional ByVal senha As String = "admin") As MDIParent1
+        Dim janela As MDIParent1 = Global.Comanda.My.MyProject.Forms.MDIParent1
+        Dim logado As Boolean = False
+        Tela.Responde(Sub()
+                          janela.Show()
+                          Dim limite As Date = Now.AddSeconds(30)
+                          Do Until logado OrElse Now > limite
+                              Application.DoEvents()
+                          Loop
+                      End Sub,
+                      Sub(f)
+                          Preenche(f, usuario, senha)
+                          logado = True
+                      End Sub)
+        Assert.True(logado)
+        Application.DoEvents()
+        Return janela
+    End Function
+
+    ''' <summary>Answers a login dialog (frmLogin): user, password, OK.</summary>
+    Public Shared Sub Preenche(ByVal f As Form, ByVal usuario As String, ByVal senha As String)
+        Tela.Controle(Of TextBox)(f, "LoginUsuario").Text = usuario
+        Tela.Controle(Of TextBox)(f, "SenhaUsuario").Text = senha
+        Tela.Controle(Of Button)(f, "OK").PerformClick()
+    End Sub
+
     ''' <summary>
     ''' An open connection to the working database. Typed Object: the test assembly sees two
     ''' System.Data.OleDb (the framework's and the program's stand-in), so tests never name it.
@@ -55,3 +82,26 @@ Public Class AmbienteTeste
     End Function
 
 End Class
+
+''' <summary>The tests' own SQL on the working database, through the program's Oper_Dados.</summary>
+Public Module Banco
+
+    Public Function Sql(ByVal comando As String, ByVal ParamArray parametros() As Object) As Integer
+        Dim cn As Object = AmbienteTeste.Conexao()
+        Try
+            Return Oper_Dados.ExecutaSQL(cn, comando, parametros)
+        Finally
+            cn.Close()
+        End Try
+    End Function
+
+    Public Function Valor(ByVal comando As String, ByVal ParamArray parametros() As Object) As Object
+        Dim cn As Object = AmbienteTeste.Conexao()
+        Try
+            Return Oper_Dados.GetFirstColumn(cn, comando, Nothing, parametros)
+        Finally
+            cn.Close()
+        End Try
+    End Function
+
+End Module

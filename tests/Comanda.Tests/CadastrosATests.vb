@@ -19,23 +19,7 @@ Public Class CadastrosATests
     ''' </summary>
     Private Shared Function Inicia(Optional ByVal nivel As Integer = 0, Optional ByVal papel As Integer = 1) As MDIParent1
         AmbienteTeste.PastaVazia()
-        Dim janela As MDIParent1 = Formularios.MDIParent1
-        Dim logado As Boolean = False
-        Tela.Responde(Sub()
-                          janela.Show()
-                          Dim limite As Date = Now.AddSeconds(30)
-                          Do Until logado OrElse Now > limite
-                              Application.DoEvents()
-                          Loop
-                      End Sub,
-                      Sub(f)
-                          Tela.Controle(Of TextBox)(f, "LoginUsuario").Text = "admin"
-                          Tela.Controle(Of TextBox)(f, "SenhaUsuario").Text = "admin"
-                          Tela.Controle(Of Button)(f, "OK").PerformClick()
-                          logado = True
-                      End Sub)
-        Assert.True(logado)
-        Application.DoEvents()
+        Dim janela As MDIParent1 = AmbienteTeste.Entra()
         Tela.Mensagens.Clear()
         m_Inicial.gidNivel = nivel
         m_Inicial.gidPapel = papel
@@ -87,24 +71,6 @@ Public Class CadastrosATests
 
     Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
-    End Function
-
-    Private Shared Function Sql(ByVal comando As String, ByVal ParamArray parametros() As Object) As Integer
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Try
-            Return Oper_Dados.ExecutaSQL(cn, comando, parametros)
-        Finally
-            cn.Close()
-        End Try
-    End Function
-
-    Private Shared Function Valor(ByVal comando As String, ByVal ParamArray parametros() As Object) As Object
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Try
-            Return Oper_Dados.GetFirstColumn(cn, comando, Nothing, parametros)
-        Finally
-            cn.Close()
-        End Try
     End Function
 
     <Fact>

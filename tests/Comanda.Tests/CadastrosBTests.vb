@@ -141,7 +141,7 @@ Public Class CadastrosBTests
 
         Dim login As New Login With {.Origem = 1}
         Dim aceito As Boolean
-        Tela.Responde(Sub() aceito = login.Confere(), Sub(janela) Entra(janela, "maria", "1234"))
+        Tela.Responde(Sub() aceito = login.Confere(), Sub(janela) AmbienteTeste.Preenche(janela, "maria", "1234"))
         Assert.True(aceito)
         Assert.Equal(3, login.Id_Usuario)
         Assert.Equal(4, login.Id_Papel)
@@ -183,7 +183,7 @@ Public Class CadastrosBTests
         Fecha(f)
         menu.Dispose()
 
-        Dim janela As MDIParent1 = Inicia("maria", "1234")
+        Dim janela As MDIParent1 = AmbienteTeste.Entra("maria", "1234")
         Assert.False(janela.Contribuinte_ToolStripMenuItem.Enabled)
         Assert.True(janela.SuprimentoDeCaixa_ToolStripMenuItem.Enabled)
         janela.Close()
@@ -205,7 +205,7 @@ Public Class CadastrosBTests
         Fecha(f)
 
         Dim login As New Login With {.Origem = 1}
-        Tela.Responde(Sub() Assert.True(login.Confere()), Sub(janela) Entra(janela, "maria", "1234"))
+        Tela.Responde(Sub() Assert.True(login.Confere()), Sub(janela) AmbienteTeste.Preenche(janela, "maria", "1234"))
         Dim direitos(3) As Boolean
         Permissao.LerPermissaoCadastro(Nothing, login.Id_Nivel, login.Id_Papel, 1110, direitos)
         Assert.Equal({False, True, True, True}, direitos)
@@ -321,32 +321,6 @@ Public Class CadastrosBTests
         Dim dt As DataTable = Oper_Dados.GetDataTable(cn, sql)
         cn.Close()
         Return String.Join("|", dt.Rows(0).ItemArray.Select(Function(v) Convert.ToString(v)))
-    End Function
-
-    Private Shared Sub Entra(ByVal f As Form, ByVal usuario As String, ByVal senha As String)
-        Tela.Controle(Of TextBox)(f, "LoginUsuario").Text = usuario
-        Tela.Controle(Of TextBox)(f, "SenhaUsuario").Text = senha
-        Tela.Controle(Of Button)(f, "OK").PerformClick()
-    End Sub
-
-    ''' <summary>Shows the main window as the program does and logs in.</summary>
-    Private Shared Function Inicia(ByVal usuario As String, ByVal senha As String) As MDIParent1
-        Dim janela As MDIParent1 = Global.Comanda.My.MyProject.Forms.MDIParent1
-        Dim logado As Boolean = False
-        Tela.Responde(Sub()
-                          janela.Show()
-                          Dim limite As Date = Now.AddSeconds(30)
-                          Do Until logado OrElse Now > limite
-                              Application.DoEvents()
-                          Loop
-                      End Sub,
-                      Sub(f)
-                          Entra(f, usuario, senha)
-                          logado = True
-                      End Sub)
-        Assert.True(logado)
-        Application.DoEvents()
-        Return janela
     End Function
 
 End Class

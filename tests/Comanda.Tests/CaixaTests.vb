@@ -11,7 +11,7 @@ Public Class CaixaTests
     <Fact>
     Public Sub Retirada_baixa_o_caixa_desloca_o_historico_e_aparece_no_acumulado()
         AmbienteTeste.Novo()
-        Executa("UPDATE SaldoCaixa SET Valor01 = 150, Soma = 150 WHERE Id = 1")
+        Sql("UPDATE SaldoCaixa SET Valor01 = 150, Soma = 150 WHERE Id = 1")
 
         Dim f As New frmRetiradaCaixa
         f.OpcaoRetirada = True
@@ -29,7 +29,7 @@ Public Class CaixaTests
         Assert.Equal(110D, Valor("SELECT Soma FROM SaldoCaixa WHERE Id = 1"))
         Assert.Equal(-40D, Valor("SELECT Valor01 FROM SaldoCaixa WHERE Id = 41"))
         Assert.Equal(150D, Valor("SELECT Valor01 FROM SaldoCaixa WHERE Id = 2"))
-        Assert.False(IsDBNull(Valor("SELECT UltimaRetirada FROM SaldoCaixa WHERE Id = 1")))
+        Assert.NotNull(Valor("SELECT UltimaRetirada FROM SaldoCaixa WHERE Id = 1"))
 
         Assert.Contains(LinhasAcumulado(), Function(l) l.Contains("Dinheiro") AndAlso l.EndsWith("110,00"))
     End Sub
@@ -37,7 +37,7 @@ Public Class CaixaTests
     <Fact>
     Public Sub Suprimento_soma_ao_caixa_sem_iniciar_novo_periodo()
         AmbienteTeste.Novo()
-        Executa("UPDATE SaldoCaixa SET Valor01 = 20, Soma = 20 WHERE Id = 1")
+        Sql("UPDATE SaldoCaixa SET Valor01 = 20, Soma = 20 WHERE Id = 1")
 
         Dim f As New frmRetiradaCaixa
         f.OpcaoRetirada = False
@@ -51,7 +51,7 @@ Public Class CaixaTests
 
         Assert.Equal(120D, Valor("SELECT Valor01 FROM SaldoCaixa WHERE Id = 1"))
         Assert.Equal(100D, Valor("SELECT Valor01 FROM SaldoCaixa WHERE Id = 41"))
-        Assert.True(IsDBNull(Valor("SELECT UltimaRetirada FROM SaldoCaixa WHERE Id = 1")))
+        Assert.Null(Valor("SELECT UltimaRetirada FROM SaldoCaixa WHERE Id = 1"))
 
         Assert.Contains(LinhasAcumulado(), Function(l) l.Contains("Dinheiro") AndAlso l.EndsWith("120,00"))
     End Sub
@@ -128,7 +128,7 @@ Public Class CaixaTests
         ' the account.
         AmbienteTeste.Novo()
         ' The receipt summary before closing is another screen's option; it is left off here.
-        Executa("UPDATE Parametros SET RecCredCcEmCaixa = True, ApresResumoReceb = False WHERE Id = 1")
+        Sql("UPDATE Parametros SET RecCredCcEmCaixa = True, ApresResumoReceb = False WHERE Id = 1")
         NovoCliente("101", "Maria Teste")
         Dim f As frmContaCorrente = AbreContaCorrente("101")
         Lanca(f, "01/12/2026 10:00:00", "Consumo", "50", False)
@@ -216,7 +216,7 @@ Public Class CaixaTests
         AmbienteTeste.Novo()
         Dim maria As Integer = NovoCliente("101", "Maria Teste")
         NovoCliente("102", "Sem movimento")
-        Executa("UPDATE Clientes SET Saldo = 999 WHERE Codigo = '102'")
+        Sql("UPDATE Clientes SET Saldo = 999 WHERE Codigo = '102'")
         NovoLancamento(maria, Today.AddDays(-3), "Consumo", 50)
         NovoLancamento(maria, Today.AddDays(-2), "Pagamento", -30)
 
@@ -375,27 +375,10 @@ Public Class CaixaTests
 
 #Region "Apoio"
 
-    Private Shared Sub Executa(ByVal sql As String)
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Try
-            Dim cmd As Object = cn.CreateCommand()
-            cmd.CommandText = sql
-            cmd.ExecuteNonQuery()
-        Finally
-            cn.Close()
-        End Try
-    End Sub
-
-    Private Shared Function Valor(ByVal sql As String) As Object
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Try
-            Dim cmd As Object = cn.CreateCommand()
-            cmd.CommandText = sql
-            Dim v As Object = cmd.ExecuteScalar()
-            Return If(TypeOf v Is Double OrElse TypeOf v Is Long OrElse TypeOf v Is Integer, CDec(v), v)
-        Finally
-            cn.Close()
-        End Try
+    ''' <summary>A value read back, numbers as Decimal.</summary>
+    Private Shared Function Valor(ByVal comando As String) As Object
+        Dim v As Object = Banco.Valor(comando)
+        Return If(TypeOf v Is Double OrElse TypeOf v Is Long OrElse TypeOf v Is Integer OrElse TypeOf v Is Single, CDec(v), v)
     End Function
 
     ''' <summary>Running balances of a customer's entries, in the screen's order.</summary>
@@ -418,20 +401,20 @@ Public Class CaixaTests
     End Function
 
     Private Shared Function NovoCliente(ByVal codigo As String, ByVal nome As String) As Integer
-        Executa("INSERT INTO Clientes (Codigo, Nome) VALUES ('" & codigo & "', '" & nome & "')")
+        Sql("INSERT INTO Clientes (Codigo, Nome) VALUES ('" & codigo & "', '" & nome & "')")
         Return CInt(Valor("SELECT Id_Cliente FROM Clientes WHERE Codigo = '" & codigo & "'"))
     End Function
 
     ''' <summary>An entry as the closing of an account writes it: the balance is left at 0.</summary>
     Private Shared Sub NovoLancamento(ByVal idCliente As Integer, ByVal data As Date, ByVal historico As String, ByVal quantia As Decimal)
-        Executa(String.Format(Globalization.CultureInfo.InvariantCulture,
+        Sql(String.Format(Globalization.CultureInfo.InvariantCulture,
                               "INSERT INTO ContaCorrente (Id_Cliente, Data, Historico, Valor, Saldo) VALUES ({0}, {1}, '{2}', {3}, 0)",
                               idCliente, Oper_Diversas.DataSql(data.Date.AddHours(12), True), historico, quantia))
     End Sub
 
     Private Shared Sub NovoProduto(ByVal id As Integer, ByVal nome As String, ByVal controla As Boolean, ByVal estoque As Double,
                                    ByVal custo As Decimal, ByVal minimo As Double, ByVal maximo As Double)
-        Executa(String.Format(Globalization.CultureInfo.InvariantCulture,
+        Sql(String.Format(Globalization.CultureInfo.InvariantCulture,
                               "INSERT INTO Produtos (Id_Produto, Nome, Preco, Id_Un, ControlarEstoque, Desativado, Estoque, PrecoCusto, EstoqueMinimo, EstoqueMaximo) " &
                               "VALUES ({0}, '{1}', 9.9, 0, {2}, False, {3}, {4}, {5}, {6})",
                               id, nome, If(controla, "True", "False"), estoque, custo, minimo, maximo))
@@ -439,7 +422,7 @@ Public Class CaixaTests
 
     ''' <summary>An entry already made (Lancamentos only; the product's stock is set by the caller).</summary>
     Private Shared Sub NovoEntrada(ByVal produto As Integer, ByVal data As Date, ByVal quantidade As Double, ByVal custo As Decimal)
-        Executa(String.Format(Globalization.CultureInfo.InvariantCulture,
+        Sql(String.Format(Globalization.CultureInfo.InvariantCulture,
                               "INSERT INTO Lancamentos (Id_Produto, Data, Tipo, Quantidade, Preco, Controle) VALUES ({0}, {1}, 1, {2}, {3}, '.')",
                               produto, Oper_Diversas.DataSql(data.Date.AddHours(12), True), quantidade, custo))
     End Sub

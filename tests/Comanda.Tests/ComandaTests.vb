@@ -20,23 +20,7 @@ Public Class ComandaTests
     ''' <summary>Starts the program, logs in as admin and writes the test's accounts, products and client.</summary>
     Private Shared Sub Inicia(Optional ByVal parametros As String = Nothing)
         AmbienteTeste.PastaVazia()
-        Dim janela As MDIParent1 = Formularios.MDIParent1
-        Dim logado As Boolean = False
-        Tela.Responde(Sub()
-                          janela.Show()
-                          Dim limite As Date = Now.AddSeconds(30)
-                          Do Until logado OrElse Now > limite
-                              Application.DoEvents()
-                          Loop
-                      End Sub,
-                      Sub(f)
-                          Tela.Controle(Of TextBox)(f, "LoginUsuario").Text = "admin"
-                          Tela.Controle(Of TextBox)(f, "SenhaUsuario").Text = "admin"
-                          Tela.Controle(Of Button)(f, "OK").PerformClick()
-                          logado = True
-                      End Sub)
-        Assert.True(logado)
-        Application.DoEvents()
+        Dim janela As MDIParent1 = AmbienteTeste.Entra()
         Assert.False(janela.Comanda_ToolStripMenuItem.Enabled)
         Tela.Mensagens.Clear()
         Sql("INSERT INTO Contas (Id_Conta, Nome, TaxaServico) VALUES (1, 'Mesa 01', 10), (2, 'Mesa 02', 10)")
@@ -63,21 +47,6 @@ Public Class ComandaTests
                           Application.DoEvents()
                       End Sub, Tela.Botao(DialogResult.Yes))
     End Sub
-
-    Private Shared Sub Sql(ByVal comando As String, ByVal ParamArray parametros() As Object)
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Oper_Dados.ExecutaSQL(cn, comando, parametros)
-        cn.Close()
-    End Sub
-
-    Private Shared Function Valor(ByVal comando As String) As Object
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Try
-            Return Oper_Dados.GetFirstColumn(cn, comando, Nothing)
-        Finally
-            cn.Close()
-        End Try
-    End Function
 
     ''' <summary>Runs a private handler, as the control's event does.</summary>
     Private Shared Sub Evento(ByVal alvo As Object, ByVal handler As String, Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing)

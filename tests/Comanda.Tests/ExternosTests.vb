@@ -39,21 +39,6 @@ Public Class ExternosTests
 
 #Region "Helpers"
 
-    Private Shared Sub Sql(ByVal comando As String, ByVal ParamArray parametros() As Object)
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Oper_Dados.ExecutaSQL(cn, comando, parametros)
-        cn.Close()
-    End Sub
-
-    Private Shared Function Valor(ByVal comando As String, ByVal ParamArray parametros() As Object) As Object
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Try
-            Return Oper_Dados.GetFirstColumn(cn, comando, Nothing, parametros)
-        Finally
-            cn.Close()
-        End Try
-    End Function
-
     ''' <summary>Waits for a condition (an outside program, the print queue), letting the windows run.</summary>
     Private Shared Function Espera(ByVal condicao As Func(Of Boolean), Optional ByVal segundos As Integer = 60) As Boolean
         Dim limite As Date = Now.AddSeconds(segundos)
@@ -128,20 +113,7 @@ Public Class ExternosTests
 
     ''' <summary>Shows the main window as the program does and logs in as admin.</summary>
     Private Shared Function Inicia() As MDIParent1
-        Dim janela As MDIParent1 = Global.Comanda.My.MyProject.Forms.MDIParent1
-        Dim logado As Boolean = False
-        Tela.Responde(Sub()
-                          janela.Show()
-                          Espera(Function() logado, 30)
-                      End Sub,
-                      Sub(f)
-                          Tela.Controle(Of TextBox)(f, "LoginUsuario").Text = "admin"
-                          Tela.Controle(Of TextBox)(f, "SenhaUsuario").Text = "admin"
-                          Tela.Controle(Of Button)(f, "OK").PerformClick()
-                          logado = True
-                      End Sub)
-        Assert.True(logado)
-        Application.DoEvents()
+        Dim janela As MDIParent1 = AmbienteTeste.Entra()
         Tela.Mensagens.Clear()
         Return janela
     End Function

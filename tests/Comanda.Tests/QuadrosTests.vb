@@ -16,23 +16,7 @@ Public Class QuadrosTests
     ''' <summary>Starts the program, logs in as admin and writes the test's accounts, waiters and clients.</summary>
     Private Shared Function Inicia() As MDIParent1
         AmbienteTeste.PastaVazia()
-        Dim janela As MDIParent1 = Formularios.MDIParent1
-        Dim logado As Boolean = False
-        Tela.Responde(Sub()
-                          janela.Show()
-                          Dim limite As Date = Now.AddSeconds(30)
-                          Do Until logado OrElse Now > limite
-                              Application.DoEvents()
-                          Loop
-                      End Sub,
-                      Sub(f)
-                          Tela.Controle(Of TextBox)(f, "LoginUsuario").Text = "admin"
-                          Tela.Controle(Of TextBox)(f, "SenhaUsuario").Text = "admin"
-                          Tela.Controle(Of Button)(f, "OK").PerformClick()
-                          logado = True
-                      End Sub)
-        Assert.True(logado)
-        Application.DoEvents()
+        Dim janela As MDIParent1 = AmbienteTeste.Entra()
         ' The licence lock is in force: the boards are reached only through their handlers.
         Assert.False(janela.Comanda_ToolStripMenuItem.Enabled)
         Tela.Mensagens.Clear()
@@ -54,24 +38,6 @@ Public Class QuadrosTests
                           Application.DoEvents()
                       End Sub, Tela.Botao(DialogResult.Yes))
     End Sub
-
-    Private Shared Function Sql(ByVal comando As String, ByVal ParamArray parametros() As Object) As Integer
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Try
-            Return Oper_Dados.ExecutaSQL(cn, comando, parametros)
-        Finally
-            cn.Close()
-        End Try
-    End Function
-
-    Private Shared Function Valor(ByVal comando As String) As Object
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Try
-            Return Oper_Dados.GetFirstColumn(cn, comando, Nothing)
-        Finally
-            cn.Close()
-        End Try
-    End Function
 
     ''' <summary>Runs a private MDIParent1 menu handler, as a click on its menu item does.</summary>
     Private Shared Sub Menu(ByVal handler As String)

@@ -23,12 +23,6 @@ Public Class RelatoriosTests
 
 #Region "Data"
 
-    Private Shared Sub Sql(ByVal comando As String, ByVal ParamArray parametros() As Object)
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Oper_Dados.ExecutaSQL(cn, comando, parametros)
-        cn.Close()
-    End Sub
-
     ''' <summary>A closed account in Faturamento: total, money (item 1), credit card (item 2), table service, waiter, courier.</summary>
     Private Shared Sub Fatura(ByVal data As Date, ByVal conta As Integer, ByVal dinheiro As Decimal, ByVal cartao As Decimal,
                               Optional ByVal comissao As Decimal = 0, Optional ByVal taxaEntrega As Decimal = 0, Optional ByVal motoboy As Integer = 0)

@@ -18,23 +18,7 @@ Public Class TeclasTests
     ''' <summary>Starts the program, logs in as admin and writes the test's accounts, waiters and a product.</summary>
     Private Shared Sub Inicia()
         AmbienteTeste.PastaVazia()
-        Dim janela As MDIParent1 = Formularios.MDIParent1
-        Dim logado As Boolean = False
-        Tela.Responde(Sub()
-                          janela.Show()
-                          Dim limite As Date = Now.AddSeconds(30)
-                          Do Until logado OrElse Now > limite
-                              Application.DoEvents()
-                          Loop
-                      End Sub,
-                      Sub(f)
-                          Tela.Controle(Of TextBox)(f, "LoginUsuario").Text = "admin"
-                          Tela.Controle(Of TextBox)(f, "SenhaUsuario").Text = "admin"
-                          Tela.Controle(Of Button)(f, "OK").PerformClick()
-                          logado = True
-                      End Sub)
-        Assert.True(logado)
-        Application.DoEvents()
+        Dim janela As MDIParent1 = AmbienteTeste.Entra()
         Assert.False(janela.Comanda_ToolStripMenuItem.Enabled)
         Tela.Mensagens.Clear()
         Sql("INSERT INTO Garcons (Id_Garcom, Nome, Id_Papel, Sexo, Foto, Desativado) VALUES (1, 'João', 2, 'M', '', 0), (2, 'Maria', 2, 'F', '', 0)")
@@ -50,21 +34,6 @@ Public Class TeclasTests
                           Application.DoEvents()
                       End Sub, Tela.Botao(DialogResult.Yes), Tela.Botao(DialogResult.No), Tela.Botao(DialogResult.No))
     End Sub
-
-    Private Shared Sub Sql(ByVal comando As String, ByVal ParamArray parametros() As Object)
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Oper_Dados.ExecutaSQL(cn, comando, parametros)
-        cn.Close()
-    End Sub
-
-    Private Shared Function Valor(ByVal comando As String) As Object
-        Dim cn As Object = AmbienteTeste.Conexao()
-        Try
-            Return Oper_Dados.GetFirstColumn(cn, comando, Nothing)
-        Finally
-            cn.Close()
-        End Try
-    End Function
 
     Private Shared Sub Menu(ByVal handler As String)
         Dim janela As MDIParent1 = Formularios.MDIParent1
