@@ -32,6 +32,18 @@ Public Class Oper_Diversas
     End Function
 
     ''' <summary>
+    ''' Writes each bound control's value into the current row of its source. .NET's EndEdit does this
+    ''' itself; Mono's does not, so a value set in code would not reach the row: called before EndEdit.
+    ''' </summary>
+    Public Shared Sub GravaVinculos(ByVal ParamArray Fontes() As BindingSource)
+        For Each fonte As BindingSource In Fontes
+            For Each b As Binding In fonte.CurrencyManager.Bindings
+                b.WriteValue()
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Inclui Path (barra final) quando não existente ao adicionar nome de arquivo a um path.
     ''' </summary>
     ''' <param name="Caminho">Caminho do arquivo.</param>

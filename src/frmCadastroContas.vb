@@ -458,8 +458,7 @@ Public Class frmCadastroContas
         Try
             Me.Validate()
 
-            ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
-            For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
+            Oper_Diversas.GravaVinculos(BindingSource1)
             BindingSource1.EndEdit()
 
             SalvaDataSet()

@@ -325,8 +325,7 @@ Public Class frmCadastroDispositivos
             Me.Validate()
             Try
                 DataGridView1.EndEdit()
-                ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
-                For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
+                Oper_Diversas.GravaVinculos(BindingSource1)
                 BindingSource1.EndEdit()
                 SalvaDataSet()
             Catch ex As Exception

@@ -316,8 +316,7 @@ Public Class frmCadastroGarcons
                 ' values.
                 PesquisaTextBox.Focus()
                 Me.Validate()
-                ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
-                For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
+                Oper_Diversas.GravaVinculos(BindingSource1)
                 Me.BindingSource1.EndEdit()
                 SalvaDataSet()
             End If

@@ -443,8 +443,7 @@ Public Class frmCadastroItensCaixa
             ' commits the control values into the row. Without both, the last edit would be
             ' missing from HasChanges.
             Me.Validate()
-            ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
-            For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
+            Oper_Diversas.GravaVinculos(BindingSource1)
             Me.BindingSource1.EndEdit()
             '
             SalvaDataSet()

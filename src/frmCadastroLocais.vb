@@ -609,9 +609,7 @@ Private Sub AssociarDataBinding()
             ' committed. Mono's Validate does nothing: moving the focus off the field raises them there.
             ListView1.Focus()
             Me.Validate()
-            ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the rows here.
-            For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
-            For Each b As Binding In BindingSource2.CurrencyManager.Bindings : b.WriteValue() : Next
+            Oper_Diversas.GravaVinculos(BindingSource1, BindingSource2)
             Me.BindingSource1.EndEdit()
             Me.BindingSource2.EndEdit()
             SalvaDataTable()

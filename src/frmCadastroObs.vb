@@ -400,8 +400,7 @@ Public Class frmCadastroObs
             ' Mono's Validate does nothing: moving the focus off the field raises its Validating check there.
             ListView1.Focus()
             Me.Validate()
-            ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
-            For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
+            Oper_Diversas.GravaVinculos(BindingSource1)
             BindingSource1.EndEdit()
 
             'Gravar alterações

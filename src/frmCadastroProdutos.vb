@@ -475,8 +475,7 @@ Partial Public Class frmCadastroProdutos
                 ' row only then; Validate and EndEdit follow in that order.
                 PesquisaTextBox.Focus()
                 Me.Validate()
-                ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
-                For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
+                Oper_Diversas.GravaVinculos(BindingSource1)
                 BindingSource1.EndEdit()
                 SalvaDataTable()
                 m_DataTable.Clear()

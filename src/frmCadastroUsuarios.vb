@@ -290,8 +290,7 @@ Public Class frmCadastroUsuarios
                Case 6 '-- sim
                   If DadosOK() Then
                      Me.Validate()
-                     ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
-                     For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
+                     Oper_Diversas.GravaVinculos(BindingSource1)
                      BindingSource1.EndEdit()
                      Call SalvaDataSet() ' SE TEM ALTERAÇÕES NO REGISTRO SALVA.
 
@@ -477,8 +476,7 @@ Public Class frmCadastroUsuarios
             PesquisaTextBox.Focus() ' muda o cursor para a caixa de texto da Pesquisa de Registro
 
             Me.Validate()
-            ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
-            For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
+            Oper_Diversas.GravaVinculos(BindingSource1)
             BindingSource1.EndEdit()
             Call SalvaDataSet()
 

@@ -361,8 +361,7 @@ Public Class frmDadosContribuinte
             ' Validate runs Nome_Validating first, and EndEdit commits to the row before
             ' SalvaDataSet checks HasChanges.
             Validate()
-            ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
-            For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
+            Oper_Diversas.GravaVinculos(BindingSource1)
             Me.BindingSource1.EndEdit()
             SalvaDataSet()
             Me.Codigo.ReadOnly = True

@@ -82,8 +82,7 @@ Public Class frmReceitas
 
         ' Set before EndEdit so the checkbox binding writes True into the row that is saved.
         TemReceita.Checked = True
-        ' Mono's EndEdit does not pull the bound controls as .NET's does: values set in code reach the row here.
-        For Each b As Binding In BindingSource1.CurrencyManager.Bindings : b.WriteValue() : Next
+        Oper_Diversas.GravaVinculos(BindingSource1)
         BindingSource1.EndEdit()
         SalvaDataSet()
         mbAddNewItem = False
