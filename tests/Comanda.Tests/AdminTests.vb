@@ -7,8 +7,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class AdminTests
 
-    Private Const Privado As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
 #Region "Auditoria (J56)"
 
     <Fact>
@@ -476,7 +474,7 @@ Public Class AdminTests
         Dim janela As MDIParent1 = Inicia(True, "admin", "admin")
         janela.ToolBar_ToolStripMenuItem.PerformClick()
         Assert.False(janela.ToolStrip.Visible)
-        Fecha()
+        Sair()
         Assert.False(CBool(Valor("SELECT ToolBar FROM Usuarios WHERE Id_Usuario = 1")))
         Assert.Equal("admin", AppConfigTrab.LerAppConfig("Outros", "UltimoLoginUser", "", True, ""))
 
@@ -487,7 +485,7 @@ Public Class AdminTests
             Assert.False(janela.ToolStrip.Visible)
             Assert.True(janela.StatusStrip.Visible)
         Finally
-            Fecha()
+            Sair()
         End Try
     End Sub
 
@@ -500,7 +498,7 @@ Public Class AdminTests
             Assert.Equal(2, m_Inicial.gidUsuario)
             Assert.Equal("Logoff " & windows, janela.TrocaUsuario_ToolStripMenuItem.Text)
         Finally
-            Fecha()
+            Sair()
         End Try
     End Sub
 
@@ -516,7 +514,7 @@ Public Class AdminTests
     End Function
 
     ''' <summary>Closes the main window (Arquivo ▸ Sair).</summary>
-    Private Shared Sub Fecha()
+    Private Shared Sub Sair()
         Tela.Responde(Sub()
                           Global.Comanda.My.MyProject.Forms.MDIParent1.Sair_ToolStripMenuItem.PerformClick()
                           Application.DoEvents()

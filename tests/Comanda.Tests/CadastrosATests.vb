@@ -7,12 +7,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class CadastrosATests
 
-    Private Const Privado As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
-    Private Shared Function Formularios() As Global.Comanda.My.MyProject.MyForms
-        Return Global.Comanda.My.MyProject.Forms
-    End Function
-
     ''' <summary>
     ''' Starts the program on an empty folder and logs in (admin), as a new user does. A test of other
     ''' rights then sets the session's level and role (gidNivel, gidPapel) as Login does.
@@ -39,10 +33,7 @@ Public Class CadastrosATests
     Private Shared Sub Fecha()
         m_Inicial.gidNivel = 0
         m_Inicial.gidPapel = 1
-        Tela.Responde(Sub()
-                          Formularios.MDIParent1.Close()
-                          Application.DoEvents()
-                      End Sub, Tela.Botao(DialogResult.Yes), Tela.Botao(DialogResult.No), Tela.Botao(DialogResult.No))
+        FechaSemSalvar()
     End Sub
 
     ''' <summary>Runs a button of the navigator and answers its message boxes (Yes / OK unless given).</summary>

@@ -9,13 +9,7 @@ Imports System.Reflection
 ''' </summary>
 Public Class ComandaTests
 
-    Private Const Privado As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
 #Region "Helpers"
-
-    Private Shared Function Formularios() As Global.Comanda.My.MyProject.MyForms
-        Return Global.Comanda.My.MyProject.Forms
-    End Function
 
     ''' <summary>Starts the program, logs in as admin and writes the test's accounts, products and client.</summary>
     Private Shared Sub Inicia(Optional ByVal parametros As String = Nothing)
@@ -40,25 +34,9 @@ Public Class ComandaTests
         End If
     End Sub
 
-    ''' <summary>Closes the main window and so every child ("close the open windows?" answered Yes).</summary>
-    Private Shared Sub Fecha()
-        Tela.Responde(Sub()
-                          Formularios.MDIParent1.Close()
-                          Application.DoEvents()
-                      End Sub, Tela.Botao(DialogResult.Yes))
-    End Sub
-
-    ''' <summary>Runs a private handler, as the control's event does.</summary>
-    Private Shared Sub Evento(ByVal alvo As Object, ByVal handler As String, Optional ByVal sender As Object = Nothing, Optional ByVal e As EventArgs = Nothing)
-        alvo.GetType.GetMethod(handler, Privado).Invoke(alvo, New Object() {If(sender, alvo), If(e, EventArgs.Empty)})
-        Application.DoEvents()
-    End Sub
-
     ''' <summary>Opens a tab from the board of its menu handler (Comanda ▸ Contas or ▸ Clientes / Entrega).</summary>
     Private Shared Function AbreConta(ByVal idConta As Integer, Optional ByVal menu As String = "ComandaOperador_ToolStripMenuItem_Click") As frmComanda1
-        Dim janela As MDIParent1 = Formularios.MDIParent1
-        GetType(MDIParent1).GetMethod(menu, Privado).Invoke(janela, New Object() {janela, EventArgs.Empty})
-        Application.DoEvents()
+        Janelas.Menu(menu)
         Dim quadro As Form = If(menu = "ComandaOperador_ToolStripMenuItem_Click", CType(Formularios.frmQuadroContas, Form), Formularios.frmQuadroClientes)
         Dim lista As ListView = Tela.Controle(Of ListView)(quadro, "ListView1")
         lista.Items(idConta.ToString).Selected = True
@@ -91,7 +69,7 @@ Public Class ComandaTests
     Private Shared Sub ClicaItem(ByVal cmd As frmComanda1, ByVal indice As Integer)
         Dim lista As ListView = Tela.Controle(Of ListView)(cmd, "Comanda_ListView")
         lista.Items(indice).Selected = True
-        Evento(cmd, "Comanda_ListView_Click", lista)
+        Evento(cmd, "Comanda_ListView_Click", remetente:=lista)
     End Sub
 
 #End Region
@@ -108,7 +86,7 @@ Public Class ComandaTests
             Dim produtos As ListView = Tela.Controle(Of ListView)(cmd, "Produtos_ListView")
             Assert.True(produtos.Visible)
             produtos.Items("2").Selected = True
-            Evento(cmd, "Produtos_ListView_Click", produtos)
+            Evento(cmd, "Produtos_ListView_Click", remetente:=produtos)
             Tela.Responde(Sub() Tela.Controle(Of Button)(cmd, "Incluir_Button").PerformClick())
             Assert.Equal("Refrigerante 2 13,00; Água 3 12,00; Cerveja 1 9,90", Itens(cmd))
             Assert.Equal("34,90 2,29 37,19", Totais(cmd))
@@ -273,8 +251,8 @@ Public Class ComandaTests
             Dim destino As TextBox = Tela.Controle(Of TextBox)(transfere, "CodigoConta2_TextBox")
             Assert.Equal("1", origem.Text)
             destino.Text = "2"
-            Evento(transfere, "CodigoConta_TextBox_KeyDown", origem, New KeyEventArgs(Keys.Enter))
-            Evento(transfere, "CodigoConta_TextBox_KeyDown", destino, New KeyEventArgs(Keys.Enter))
+            Evento(transfere, "CodigoConta_TextBox_KeyDown", New KeyEventArgs(Keys.Enter), origem)
+            Evento(transfere, "CodigoConta_TextBox_KeyDown", New KeyEventArgs(Keys.Enter), destino)
             ' Confirmation answered Yes; the timed notice (MsgBoxTimer) closed.
             Tela.Responde(Sub() Tela.Controle(Of Button)(transfere, "Aceitar_Button").PerformClick(), Sub(f) f.Close())
             Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM Comanda WHERE Id_Conta = 1")))
@@ -297,7 +275,7 @@ Public Class ComandaTests
             ' What ListView_ItemDrag records before DoDragDrop: the account the item is dragged from.
             lista1.Tag = 1
             Dim soltar As New DragEventArgs(New DataObject(lista1.Items(1)), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move)
-            Tela.Responde(Sub() Evento(cmd2, "ListView_DragDrop", lista2, soltar), Tela.Botao(DialogResult.Yes))
+            Tela.Responde(Sub() Evento(cmd2, "ListView_DragDrop", soltar, lista2), Tela.Botao(DialogResult.Yes))
             Assert.Equal("Água 3 12,00", Itens(cmd2))
             Assert.Equal("12,00 0,00 12,00", Totais(cmd2))
             Assert.Equal(2, CInt(Valor("SELECT Id_Conta FROM Comanda WHERE Id_Produto = 4")))

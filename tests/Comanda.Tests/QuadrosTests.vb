@@ -7,12 +7,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class QuadrosTests
 
-    Private Const Privado As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
-    Private Shared Function Formularios() As Global.Comanda.My.MyProject.MyForms
-        Return Global.Comanda.My.MyProject.Forms
-    End Function
-
     ''' <summary>Starts the program, logs in as admin and writes the test's accounts, waiters and clients.</summary>
     Private Shared Function Inicia() As MDIParent1
         AmbienteTeste.PastaVazia()
@@ -29,31 +23,6 @@ Public Class QuadrosTests
         Sql("INSERT INTO Grupos (Id_Grupo, Grupo, Icone_Grupo) VALUES (1, 'Bebidas', '')")
         Sql("INSERT INTO Produtos (Id_Produto, Nome, Preco, Id_Local, Id_Grupo, Id_Un, IncideTxServico, Icone_Produto) VALUES (1, 'Refrigerante', 6.5, 1, 1, 0, -1, ''), (2, 'Suco', 8, 1, 1, 0, -1, '')")
         Return janela
-    End Function
-
-    ''' <summary>Closes the main window and so every board ("close the open windows?" answered Yes).</summary>
-    Private Shared Sub Fecha()
-        Tela.Responde(Sub()
-                          Formularios.MDIParent1.Close()
-                          Application.DoEvents()
-                      End Sub, Tela.Botao(DialogResult.Yes))
-    End Sub
-
-    ''' <summary>Runs a private MDIParent1 menu handler, as a click on its menu item does.</summary>
-    Private Shared Sub Menu(ByVal handler As String)
-        Dim janela As MDIParent1 = Formularios.MDIParent1
-        GetType(MDIParent1).GetMethod(handler, Privado).Invoke(janela, New Object() {janela, EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
-    ''' <summary>Runs a private event handler of a form, as the control's event does.</summary>
-    Private Shared Sub Evento(ByVal alvo As Object, ByVal handler As String, Optional ByVal e As EventArgs = Nothing, Optional ByVal remetente As Object = Nothing)
-        alvo.GetType.GetMethod(handler, Privado).Invoke(alvo, New Object() {If(remetente, alvo), If(e, EventArgs.Empty)})
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Campo(ByVal alvo As Object, ByVal nome As String) As Object
-        Return alvo.GetType.GetField(nome, Privado).GetValue(alvo)
     End Function
 
     Private Shared Function Lista(ByVal f As Form, ByVal nome As String) As ListView

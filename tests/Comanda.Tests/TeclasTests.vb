@@ -9,12 +9,6 @@ Imports System.Reflection
 ''' </summary>
 Public Class TeclasTests
 
-    Private Const Privado As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
-
-    Private Shared Function Formularios() As Global.Comanda.My.MyProject.MyForms
-        Return Global.Comanda.My.MyProject.Forms
-    End Function
-
     ''' <summary>Starts the program, logs in as admin and writes the test's accounts, waiters and a product.</summary>
     Private Shared Sub Inicia()
         AmbienteTeste.PastaVazia()
@@ -26,24 +20,6 @@ Public Class TeclasTests
         Sql("INSERT INTO Grupos (Id_Grupo, Grupo, Icone_Grupo) VALUES (1, 'Bebidas', '')")
         Sql("INSERT INTO Produtos (Id_Produto, Nome, Preco, Id_Local, Id_Grupo, Id_Un, IncideTxServico, EnviarPedido, ObsPedido, Icone_Produto) VALUES (1, 'Caipirinha', 15, 1, 1, 0, -1, 0, 0, '')")
     End Sub
-
-    ''' <summary>Closes the main window and so every child ("close the open windows?" Yes, "save?" No).</summary>
-    Private Shared Sub Fecha()
-        Tela.Responde(Sub()
-                          Formularios.MDIParent1.Close()
-                          Application.DoEvents()
-                      End Sub, Tela.Botao(DialogResult.Yes), Tela.Botao(DialogResult.No), Tela.Botao(DialogResult.No))
-    End Sub
-
-    Private Shared Sub Menu(ByVal handler As String)
-        Dim janela As MDIParent1 = Formularios.MDIParent1
-        GetType(MDIParent1).GetMethod(handler, Privado).Invoke(janela, New Object() {janela, EventArgs.Empty})
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Campo(ByVal alvo As Object, ByVal nome As String) As Object
-        Return alvo.GetType.GetField(nome, Privado).GetValue(alvo)
-    End Function
 
     ''' <summary>Raises a control's event as the user's action does (OnClick, OnKeyDown…), then lets the
     ''' program's queued messages run, the keys it sent among them.</summary>
@@ -91,7 +67,7 @@ Public Class TeclasTests
             Assert.Equal(13, CInt(Campo(cmd, "mi_IdConta")))
             Assert.Equal(2, CInt(Campo(cmd, "mi_IdGarcom")))
         Finally
-            Fecha()
+            FechaSemSalvar()
         End Try
     End Sub
 
@@ -127,7 +103,7 @@ Public Class TeclasTests
             Assert.Empty(Tela.Mensagens)
             Assert.Equal(2.5, CDbl(Valor("SELECT Quantidade FROM Comanda WHERE Id_Conta = 1 AND Id_Produto = 1")))
         Finally
-            Fecha()
+            FechaSemSalvar()
         End Try
     End Sub
 
@@ -152,7 +128,7 @@ Public Class TeclasTests
             Assert.False(quadro.Created)
             Assert.True(teclado.Enabled)
         Finally
-            Fecha()
+            FechaSemSalvar()
         End Try
     End Sub
 
@@ -184,7 +160,7 @@ Public Class TeclasTests
                                                          Valor("SELECT CI FROM Garcons WHERE Id_Garcom = 3"),
                                                          Valor("SELECT CPF FROM Garcons WHERE Id_Garcom = 3")))
         Finally
-            Fecha()
+            FechaSemSalvar()
         End Try
     End Sub
 

@@ -84,3 +84,42 @@ Public Class Tela
     End Function
 
 End Class
+
+''' <summary>The program's windows as the tests reach them: its forms, its private handlers and fields.</summary>
+Public Module Janelas
+
+    Friend Const Privado As BindingFlags = BindingFlags.NonPublic Or BindingFlags.Instance
+
+    Friend Function Formularios() As Global.Comanda.My.MyProject.MyForms
+        Return Global.Comanda.My.MyProject.Forms
+    End Function
+
+    ''' <summary>Closes the main window and so every child; respostas answer the questions it asks.</summary>
+    Public Sub Fecha(ByVal ParamArray respostas() As Action(Of Form))
+        Tela.Responde(Sub()
+                          Formularios.MDIParent1.Close()
+                          Application.DoEvents()
+                      End Sub, respostas)
+    End Sub
+
+    ''' <summary>Closes the main window and so every child ("close the open windows?" Yes, "save?" No).</summary>
+    Public Sub FechaSemSalvar()
+        Fecha(Tela.Botao(Windows.Forms.DialogResult.Yes), Tela.Botao(Windows.Forms.DialogResult.No), Tela.Botao(Windows.Forms.DialogResult.No))
+    End Sub
+
+    ''' <summary>Runs a private MDIParent1 menu handler, as a click on its menu item does.</summary>
+    Public Sub Menu(ByVal handler As String)
+        Evento(Formularios.MDIParent1, handler)
+    End Sub
+
+    ''' <summary>Runs a private event handler of a form, as the control's event does.</summary>
+    Public Sub Evento(ByVal alvo As Object, ByVal handler As String, Optional ByVal e As EventArgs = Nothing, Optional ByVal remetente As Object = Nothing)
+        alvo.GetType.GetMethod(handler, Privado).Invoke(alvo, New Object() {If(remetente, alvo), If(e, EventArgs.Empty)})
+        Application.DoEvents()
+    End Sub
+
+    Public Function Campo(ByVal alvo As Object, ByVal nome As String) As Object
+        Return alvo.GetType.GetField(nome, Privado).GetValue(alvo)
+    End Function
+
+End Module
