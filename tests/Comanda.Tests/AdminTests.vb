@@ -550,14 +550,6 @@ Public Class AdminTests
         acao()
     End Sub
 
-    ''' <summary>
-    ''' Runs an action on a modal window once its own message loop runs, so the message boxes the
-    ''' action opens are answered too (Tela's timer does not tick inside its own answers).
-    ''' </summary>
-    Private Shared Sub Depois(ByVal f As Form, ByVal acao As Action)
-        f.BeginInvoke(acao)
-    End Sub
-
     ''' <summary>Answers a text prompt (the VB InputBox or InputBoxOwner): types the text (after the proposed one with acrescenta) and accepts, once the window has opened.</summary>
     Private Shared Sub Responde(ByVal f As Form, ByVal texto As String, Optional ByVal acrescenta As Boolean = False)
         Depois(f, Sub()
@@ -571,10 +563,6 @@ Public Class AdminTests
     ''' <summary>The answer to a login dialog, typed once the dialog has finished opening.</summary>
     Private Shared Function Entrada(ByVal usuario As String, ByVal senha As String) As Action(Of Form)
         Return Sub(f) Depois(f, Sub() AmbienteTeste.Preenche(f, usuario, senha))
-    End Function
-
-    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
     End Function
 
     ''' <summary>A value read back, numbers as Decimal.</summary>

@@ -60,10 +60,6 @@ Public Class CadastrosATests
                End Sub
     End Function
 
-    Private Shared Function Todos(ByVal c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
-    End Function
-
     <Fact>
     Public Sub J07_conta_incluida_com_os_padroes_e_achada_pelo_ocupante()
         Dim principal As MDIParent1 = Inicia()

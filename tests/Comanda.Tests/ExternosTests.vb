@@ -99,14 +99,6 @@ Public Class ExternosTests
         Return File.ReadAllText(arquivo).Trim
     End Function
 
-    ''' <summary>
-    ''' Runs clicks of an answered window once the answer has returned, so that the message boxes they open are
-    ''' answered in their turn.
-    ''' </summary>
-    Private Shared Sub Depois(ByVal f As Form, ByVal cliques As Action)
-        f.BeginInvoke(cliques)
-    End Sub
-
     Private Shared Sub ApagaLog(ByVal log As String)
         File.Delete(Path.Combine(PastaPrograma, log))
     End Sub

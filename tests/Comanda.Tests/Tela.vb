@@ -118,6 +118,19 @@ Public Module Janelas
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Runs an action on a modal window once its own message loop runs, so the message boxes the
+    ''' action opens are answered too (Tela's timer does not tick inside its own answers).
+    ''' </summary>
+    Public Sub Depois(ByVal f As Form, ByVal acao As Action)
+        f.BeginInvoke(acao)
+    End Sub
+
+    ''' <summary>A control's controls, at every depth.</summary>
+    Public Function Todos(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(Todos(x)))
+    End Function
+
     Public Function Campo(ByVal alvo As Object, ByVal nome As String) As Object
         Return alvo.GetType.GetField(nome, Privado).GetValue(alvo)
     End Function
