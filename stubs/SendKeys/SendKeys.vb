@@ -57,19 +57,19 @@ Namespace Global.System.Windows.Forms
                     Case "^"c : modos = modos Or Keys.Control
                     Case "%"c : modos = modos Or Keys.Alt
                     Case "("c
-                        If emGrupo Then Throw New ArgumentException("SendKeys string '" & texto & "' is not valid.")
+                        If emGrupo Then Throw Invalida(texto)
                         emGrupo = True : grupo = modos : modos = Keys.None
                     Case ")"c
-                        If Not emGrupo Then Throw New ArgumentException("SendKeys string '" & texto & "' is not valid.")
+                        If Not emGrupo Then Throw Invalida(texto)
                         emGrupo = False : grupo = Keys.None
                     Case "{"c
                         ' From i + 2, so that "{}}" names the brace itself.
                         Dim fim As Integer = texto.IndexOf("}"c, Math.Min(i + 2, texto.Length))
-                        If fim < 0 Then Throw New ArgumentException("SendKeys string '" & texto & "' is not valid.")
+                        If fim < 0 Then Throw Invalida(texto)
                         Dim nome As String = texto.Substring(i + 1, fim - i - 1), vezes As Integer = 1
                         Dim espaco As Integer = nome.LastIndexOf(" "c)
                         If nome.Length > 1 AndAlso espaco > 0 Then
-                            If Not Integer.TryParse(nome.Substring(espaco + 1), vezes) Then Throw New ArgumentException("SendKeys string '" & texto & "' is not valid.")
+                            If Not Integer.TryParse(nome.Substring(espaco + 1), vezes) Then Throw Invalida(texto)
                             nome = nome.Substring(0, espaco)
                         End If
                         Dim t As Tecla = Chave(nome, texto)
@@ -77,7 +77,7 @@ Namespace Global.System.Windows.Forms
                         For n As Integer = 1 To vezes : lista.Add(t) : Next
                         modos = Keys.None
                         i = fim
-                    Case "}"c : Throw New ArgumentException("SendKeys string '" & texto & "' is not valid.")
+                    Case "}"c : Throw Invalida(texto)
                     Case Else
                         Dim t As Tecla = Chave(If(c = "~"c, "ENTER", c.ToString), texto)
                         t.Modos = modos Or grupo
@@ -86,11 +86,15 @@ Namespace Global.System.Windows.Forms
                 End Select
                 i += 1
             Loop
-            If emGrupo Then Throw New ArgumentException("SendKeys string '" & texto & "' is not valid.")
+            If emGrupo Then Throw Invalida(texto)
             Return lista
         End Function
 
         ''' <summary>The key of one character or of a key name (Windows' names, and the Keys names).</summary>
+        Private Shared Function Invalida(ByVal texto As String) As ArgumentException
+            Return New ArgumentException("SendKeys string '" & texto & "' is not valid.")
+        End Function
+
         Private Shared Function Chave(ByVal nome As String, ByVal texto As String) As Tecla
             Dim t As New Tecla
             If nome.Length = 1 Then
@@ -100,7 +104,7 @@ Namespace Global.System.Windows.Forms
                 Return t
             End If
             If Not Nomes.TryGetValue(nome, t.Codigo) AndAlso Not (Char.IsLetter(nome(0)) AndAlso [Enum].TryParse(nome, True, t.Codigo)) Then
-                Throw New ArgumentException("SendKeys string '" & texto & "' is not valid.")
+                Throw Invalida(texto)
             End If
             Select Case t.Codigo   ' the keys for which TranslateMessage makes a WM_CHAR
                 Case Keys.Enter : t.Caractere = ChrW(13)
