@@ -136,15 +136,6 @@ Public Class SelecFormComanda
       oFrmComanda1.TaxaServiço = CType(lvItem.SubItems(eSubItem.xTxServ).Text, Single)
     End If
 
-    If frmCallWindowsState = FormWindowState.Maximized Then
-      oFrmComanda1.MinimizeBox = False
-      oFrmComanda1.ShowDialog()
-    Else
-      oFrmComanda1.WindowState = FormWindowState.Normal
-      oFrmComanda1.Show()
-    End If
-
-
     '---------------------------------------------------------------------------
     '7. Se Ordem de Dados for entre Garçom/Clientes e Delivery/Clientes
     ' então fazer alterações
@@ -156,6 +147,14 @@ Public Class SelecFormComanda
       oFrmComanda1.TaxaServiço = fTxServ
       oFrmComanda1.TaxaEntrega = TxEnt
 
+    End If
+
+    If frmCallWindowsState = FormWindowState.Maximized Then
+      oFrmComanda1.MinimizeBox = False
+      oFrmComanda1.ShowDialog()
+    Else
+      oFrmComanda1.WindowState = FormWindowState.Normal
+      oFrmComanda1.Show()
     End If
 
 
@@ -207,8 +206,6 @@ Public Class SelecFormComanda
     oFrmComanda1.TravarFormulario = Not bShowMultiplasComandas
     oFrmComanda1.FecharFormularioAposEncerramento = True
 
-    oFrmComanda1.Show()
-
     '---------------------------------------------------------------------------
     '3. Se Ordem de Dados for entre Garçom/Clientes e Delivery/Clientes
     ' então fazer alterações
@@ -219,6 +216,8 @@ Public Class SelecFormComanda
       oFrmComanda1.TaxaEntrega = TaxaEntrega
 
     End If
+
+    oFrmComanda1.Show()
 
   End Sub
 

@@ -338,12 +338,12 @@ Partial Public Class frmComanda1
     End Sub
 
     Private Sub CupomContaDelivery()
-        ' If mdTaxaEntrega differs after the call, the service total label is updated from it.
+        ' If mdTaxaEntrega differs after the call, the totals are recalculated with it.
         Dim TaxaServicoAnterior As Decimal = mdTaxaEntrega
         If Oper_Conta.CupomContaDelivery(mi_IdConta, msNomeConta, mdTaxaEntrega, miNumeroCupom) = Windows.Forms.DialogResult.OK Then
             If TaxaServicoAnterior <> mdTaxaEntrega Then
                 'Ajusta a taxa de servico:
-                TotalServico_Label.Text = mdTaxaEntrega.ToString("###,###,##0.00")
+                Call CalculaTotaisConta(mDtComanda, SomaConta_Label, TotalServico_Label, TotalConta_Label, mdTaxaEntrega)
             End If
             LerDadosConta(1)
             AjustarBotaoEncerrarConta()

@@ -397,11 +397,13 @@ Public Class frmQuadroContas
 
             IndexLstView = Me.ListView1.SelectedItems(0).Index
 
-            ' The menu is kept open so the name can be typed into the text box.
-            Me.ContextMenuStrip1.Visible = True
-
-            Me.NomeConta_ToolStripTextBox.Focus()
-            Me.NomeConta_ToolStripTextBox.SelectAll()
+            ' The menu, closed by the click, is shown again once the click is over, with the focus in
+            ' the text box, so the name can be typed into it.
+            Me.BeginInvoke(New MethodInvoker(Sub()
+                                                 Me.ContextMenuStrip1.Visible = True
+                                                 Me.NomeConta_ToolStripTextBox.Focus()
+                                                 Me.NomeConta_ToolStripTextBox.SelectAll()
+                                             End Sub))
         End If
     End Sub
 
@@ -413,6 +415,11 @@ Public Class frmQuadroContas
 
     Private Sub NomeConta_ToolStripTextBox_LostFocus(sender As Object, e As EventArgs) Handles NomeConta_ToolStripTextBox.LostFocus
         SalvaNomeContaMenuContexto()
+    End Sub
+
+    Private Sub NomeConta_ToolStripTextBox_KeyDown(sender As Object, e As KeyEventArgs) Handles NomeConta_ToolStripTextBox.KeyDown
+        ' Enter ends the name as leaving the box does (under Mono the box keeps the focus on Enter).
+        If e.KeyCode = Keys.Enter Then SalvaNomeContaMenuContexto()
     End Sub
 
     Private Sub SalvaNomeContaMenuContexto()

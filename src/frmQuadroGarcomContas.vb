@@ -514,9 +514,13 @@ Public Class frmQuadroGarcomContas
             NomeConta_ToolStripTextBox.Visible = True
 
             IndexLstView = ListView2.SelectedItems(0).Index
-            ContextMenuStrip1.Visible = True
-            NomeConta_ToolStripTextBox.Focus()
-            NomeConta_ToolStripTextBox.SelectAll()
+            ' The menu, closed by the click, is shown again once the click is over, with the focus in
+            ' the text box.
+            BeginInvoke(New MethodInvoker(Sub()
+                                              ContextMenuStrip1.Visible = True
+                                              NomeConta_ToolStripTextBox.Focus()
+                                              NomeConta_ToolStripTextBox.SelectAll()
+                                          End Sub))
         End If
     End Sub
 
@@ -533,6 +537,11 @@ Public Class frmQuadroGarcomContas
     Private Sub NomeConta_ToolStripTextBox_LostFocus(sender As Object, e As System.EventArgs) Handles NomeConta_ToolStripTextBox.LostFocus
         ' por troca de control save conta apoS mudar o nome
         SalvaNomeContaMenuContexto()
+    End Sub
+
+    Private Sub NomeConta_ToolStripTextBox_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles NomeConta_ToolStripTextBox.KeyDown
+        ' Enter ends the name as leaving the box does (under Mono the box keeps the focus on Enter).
+        If e.KeyCode = Keys.Enter Then SalvaNomeContaMenuContexto()
     End Sub
 
     ''' <summary>

@@ -176,15 +176,18 @@ Public Class ComandaTests
             Assert.Equal(Global.Comanda.My.Resources.Resources.F20_TIT_ENTREGA, Tela.Controle(Of Label)(cmd, "Label_Servico").Text)
             Assert.Equal("13,00 7,50 20,50", Totais(cmd))
             ' The delivery bill dialog offers the same fee; the bill takes the next number of the cashier's counter.
+            ' A fee changed there is the bill's: the window's totals, which Encerrar conta takes, follow it.
             Sql("UPDATE Locais SET EnviarRelatorio = -1, NumeroCupom = 5 WHERE Id_Local = 2")
             Dim taxa As String = Nothing
             Tela.Responde(Sub() Botao(cmd, "Imprimir_ToolStripButton").PerformClick(),
                           Sub(f)
                               taxa = Tela.Controle(Of TextBox)(f, "TaxaEntrega_TextBox").Text
+                              Tela.Controle(Of TextBox)(f, "TaxaEntrega_TextBox").Text = "8,00"
                               Tela.Controle(Of Button)(f, "Aceitar_Button").PerformClick()
                           End Sub)
             Assert.Equal("7,50", taxa)
             Assert.Equal(6, CInt(Valor("SELECT NumeroCupom FROM Contas WHERE Id_Conta = 200001")))
+            Assert.Equal("13,00 8,00 21,00", Totais(cmd))
         Finally
             Fecha()
         End Try

@@ -117,6 +117,11 @@ Public Class ExternosTests
     <Fact>
     Public Sub J23_pedido_sai_na_impressora_escolhida_em_Locais()
         Assert.True(PrinterSettings.InstalledPrinters.Cast(Of String).Contains(Fila), "Fila de impressão ausente: README, Impressão")
+        ' Printing is still off for the kitchen: nothing is sent, the item stays pending and the message says so.
+        PedidoPendente("Feijoada completa")
+        Tela.Responde(Sub() Call New Relatorios().EnviaPedidoProdutos(5, "Mesa 05", 1, "João"))
+        Assert.Contains("COZINHA: pedido não enviado", Tela.Mensagens.Single)
+        Assert.True(CBool(Valor("SELECT PedidoPendente FROM Comanda")))
         Dim f As New frmCadastroLocais
         f.Show()
         Application.DoEvents()
@@ -134,7 +139,6 @@ Public Class ExternosTests
         Assert.Equal(Fila, Valor("SELECT Impressora FROM LocalTerminal WHERE Id_Local = 1 AND Id_Terminal = 1"))
         Assert.True(CBool(Valor("SELECT EnviarRelatorio FROM Locais WHERE Id_Local = 1")))
         Tela.Mensagens.Clear()
-        PedidoPendente("Feijoada completa")
 
         Dim antes As HashSet(Of String) = PdfsAgora()
         Tela.Responde(Sub() Call New Relatorios().EnviaPedidoProdutos(5, "Mesa 05", 1, "João"))

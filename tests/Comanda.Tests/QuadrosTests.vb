@@ -221,6 +221,7 @@ Public Class QuadrosTests
         Inicia()
         Try
             Sql("INSERT INTO Contas (Id_Conta, Nome, Ocupante, CodigoCliente, TaxaServico, Aberta) VALUES (200001, 'Ana Souza', 'Ana Souza', '1001', 0, -1)")
+            Sql("INSERT INTO Comanda (Controle, Id_Conta, Id_Produto, Quantidade, Preco, Data) VALUES ('.', 200001, 1, 1, 5.5, @Data)", "@Data", Now)
             Menu("QuadroClientesEntregaEmDomicilio_ToolStripMenuItem_Click")
             Dim quadro As frmQuadroClientes = Formularios.frmQuadroClientes
             Assert.StartsWith(Global.Comanda.My.Resources.Resources.F34_TIT_FORM_TEXT_3, quadro.Text)
@@ -232,6 +233,8 @@ Public Class QuadrosTests
             Assert.Equal(CInt(FormOrigem.QuadroDelivery), CInt(Campo(cmd, "mi_Origem")))
             Assert.Equal(7.5D, CDec(Campo(cmd, "mdTaxaEntrega")))
             Assert.Equal(0.0F, CSng(Campo(cmd, "msTaxaServico")))
+            ' The window opens with the client's delivery fee in its totals (the fees are set before it is shown).
+            Assert.Equal("5,50 7,50 13,00", String.Join(" ", {"SomaConta_Label", "TotalServico_Label", "TotalConta_Label"}.Select(Function(n) Tela.Controle(Of Label)(cmd, n).Text)))
         Finally
             Fecha()
         End Try
@@ -323,6 +326,40 @@ Public Class QuadrosTests
         Finally
             Fecha()
         End Try
+    End Sub
+
+    ''' <summary>"Alterar o nome da conta" on the boards' menus: the box comes back focused in the open menu, and the
+    ''' name typed is written on Enter (Mono keeps the focus in the box, so it is never left).</summary>
+    <Fact>
+    Public Sub Nome_da_conta_digitado_no_menu_dos_quadros_grava_com_Enter()
+        Inicia()
+        Try
+            Menu("ComandaOperador_ToolStripMenuItem_Click")
+            Renomeia(Formularios.frmQuadroContas, Lista(Formularios.frmQuadroContas, "ListView1"), 2, "Janela")
+            Formularios.frmQuadroContas.Close()
+            Menu("ComandaGarconContas_ToolStripMenuItem_Click")
+            Dim quadro As frmQuadroGarcomContas = Formularios.frmQuadroGarcomContas
+            Lista(quadro, "ListView1").Items(0).Selected = True
+            Evento(quadro, "ListView1_Click")
+            Renomeia(quadro, Lista(quadro, "ListView2"), 3, "Varanda")
+            Assert.Equal("Janela Varanda", CStr(Valor("SELECT Nome FROM Contas WHERE Id_Conta = 2")) & " " & CStr(Valor("SELECT Nome FROM Contas WHERE Id_Conta = 3")))
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
+    Private Shared Sub Renomeia(ByVal quadro As Form, ByVal lista As ListView, ByVal idConta As Integer, ByVal nome As String)
+        Seleciona(lista, idConta)
+        Dim menu As ContextMenuStrip = lista.ContextMenuStrip
+        menu.Show(lista, Point.Empty)
+        CType(menu.Items("NomeConta_ToolStripMenuItem"), ToolStripMenuItem).PerformClick()
+        Application.DoEvents()
+        Dim caixa As ToolStripTextBox = CType(menu.Items("NomeConta_ToolStripTextBox"), ToolStripTextBox)
+        Assert.True(menu.Visible AndAlso caixa.Focused)
+        caixa.Text = nome
+        Tela.Responde(Sub() Evento(quadro, "NomeConta_ToolStripTextBox_KeyDown", New KeyEventArgs(Keys.Enter)))
+        Assert.False(menu.Visible)
+        Assert.Equal(nome, lista.Items(idConta.ToString).Text)
     End Sub
 
     <Fact>
