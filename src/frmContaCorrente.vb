@@ -474,8 +474,10 @@ Friend Class frmContaCorrente
     Private Sub SalvaDataTable()
 
         m_cn.Open()
+        ' The client is taken before saving: the save accepts the changes and so drops a deleted row.
+        Dim dtCliente As DataTable = New DataView(m_DataTable, "", "", DataViewRowState.CurrentRows Or DataViewRowState.Deleted).ToTable(True, "Id_Cliente")
         SalvaDados.SalvaDataTable(m_cn, m_DataTable, "ContaCorrente", Nothing, oPrimaryKey, oPrimaryKey)
-        Oper_Registros.AtualizaSaldoCC(m_cn, m_DataTable)
+        Oper_Registros.AtualizaSaldoCC(m_cn, dtCliente)
         m_cn.Close()
 
         'atualiza ListView1

@@ -122,6 +122,24 @@ Public Class CaixaTests
     End Sub
 
     <Fact>
+    Public Sub Exclusao_de_lancamento_refaz_os_saldos_da_conta()
+        AmbienteTeste.Novo()
+        NovoCliente("101", "Maria Teste")
+        Dim f As frmContaCorrente = AbreContaCorrente("101")
+        Lanca(f, "01/12/2026 10:00:00", "Consumo", "80", False)
+        Lanca(f, "02/12/2026 10:00:00", "Consumo", "40", False)
+        Lanca(f, "03/12/2026 10:00:00", "Pagamento", "50", True)
+
+        f.ListView1.Items(0).Selected = True
+        Dispara(f.ListView1, "OnClick", EventArgs.Empty)
+        Tela.Responde(Sub() f.Excluir_Button.PerformClick(), Tela.Botao(Windows.Forms.DialogResult.Yes))
+
+        Assert.Equal("10,00 C", f.ListView1.Items(1).SubItems(4).Text.Trim)
+        f.Close()
+        Assert.Equal({40D, -10D}, Saldos("101"))
+    End Sub
+
+    <Fact>
     Public Sub Pagamento_recebido_no_caixa_entra_no_caixa_e_na_conta()
         ' With "receive C/C credits in the cash" on, a payment opens the closing dialog as the
         ' running-account origin (gaps.md S7): the amount received goes to the cash, the entry to
