@@ -257,6 +257,7 @@ Handles ExcluirLancamentoContaEncerrada_Label.Click
                                 ' which column each item uses.
                                 NomeCampo = "Valor" & (i + 1).ToString("00")
                                 dr(NomeCampo) = CToDec(dr(NomeCampo)) - CToDec(Cmd(NomeCampo))
+                                dr("Soma") = CToDec(dr("Soma")) - CToDec(Cmd(NomeCampo))
                             End If
                         Next
                         SalvaDados.SalvaDataTable(cn, dtSaldoCaixa, "SaldoCaixa", Nothing, New Object() {"Id"}, Nothing)

@@ -251,6 +251,7 @@ Public Class AdminTests
         Assert.Equal(0D, Valor("SELECT COUNT(*) FROM Faturamento"))
         Assert.Equal("*", Valor("SELECT Controle FROM ComandaFechada WHERE Id_Comanda = 7"))
         Assert.Equal(42D, Valor("SELECT Valor01 FROM SaldoCaixa WHERE Id = 1"))
+        Assert.Equal(42D, Valor("SELECT Soma FROM SaldoCaixa WHERE Id = 1"))
     End Sub
 
     <Fact>
