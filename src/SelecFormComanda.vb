@@ -136,6 +136,18 @@ Public Class SelecFormComanda
       oFrmComanda1.TaxaServiço = CType(lvItem.SubItems(eSubItem.xTxServ).Text, Single)
     End If
 
+    ' The delivery fee (0 but for Delivery) is set before the window is shown, so its first totals have it.
+    oFrmComanda1.TaxaEntrega = TxEnt
+
+    If frmCallWindowsState = FormWindowState.Maximized Then
+      oFrmComanda1.MinimizeBox = False
+      oFrmComanda1.ShowDialog()
+    Else
+      oFrmComanda1.WindowState = FormWindowState.Normal
+      oFrmComanda1.Show()
+    End If
+
+
     '---------------------------------------------------------------------------
     '7. Se Ordem de Dados for entre Garçom/Clientes e Delivery/Clientes
     ' então fazer alterações
@@ -145,16 +157,7 @@ Public Class SelecFormComanda
       OrElse i_Origem = FormOrigem.QuadroGarcomCliente Then
 
       oFrmComanda1.TaxaServiço = fTxServ
-      oFrmComanda1.TaxaEntrega = TxEnt
 
-    End If
-
-    If frmCallWindowsState = FormWindowState.Maximized Then
-      oFrmComanda1.MinimizeBox = False
-      oFrmComanda1.ShowDialog()
-    Else
-      oFrmComanda1.WindowState = FormWindowState.Normal
-      oFrmComanda1.Show()
     End If
 
 
