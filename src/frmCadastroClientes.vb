@@ -241,6 +241,9 @@ Public Class frmCadastroClientes
                     .AutoIncrementStep = -1
                     .Unique = True
                 End With
+                ' Mono cannot show an empty (DBNull) flag in PessoaJuridicaCheckBox when the new row becomes
+                ' current, and the boxes after it would keep the last client's text.
+                .Columns("PessoaJuridica").DefaultValue = False
             End With
 
             If m_DataTable.Rows.Count > 0 Then
@@ -337,6 +340,8 @@ Public Class frmCadastroClientes
 
         Try
             BindingSource1.AddNew()
+            ' Mono's BindingSource.AddNew leaves Position where it was; .NET moves it to the new row.
+            BindingSource1.Position = BindingSource1.Count - 1
             ' Flags are set after AddNew and before AtivaBotoes, which reads them to enable Save
             ' and Delete.
             mbAddNewItem = True

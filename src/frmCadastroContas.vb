@@ -238,6 +238,9 @@ Public Class frmCadastroContas
             GetDataSet(m_DataSet, oCnOleDB, sSQL, "@Id_Conta", Id_Conta)
 
             DefinePrimaryKey(m_DataSet.Tables(0), oPrimaryKey)
+            ' Mono cannot show an empty (DBNull) flag in Desativada_CheckBox when the new row becomes current,
+            ' and the boxes after it would keep the last account's text.
+            m_DataSet.Tables(0).Columns("Desativada").DefaultValue = False
 
             If m_DataSet.Tables(0).Rows.Count > 0 Then
 

@@ -260,6 +260,11 @@ Partial Public Class frmCadastroProdutos
             ' aliquota with "NN" or "0", so EndEdit does not fail on them.
             m_DataTable.Columns(kField_Preco).AllowDBNull = False
             m_DataTable.Columns(kField_Aliquota).AllowDBNull = False
+            ' Mono cannot show an empty (DBNull) flag in a check box when the new row becomes current,
+            ' and the boxes after it would keep the last product's values.
+            For Each c As DataColumn In m_DataTable.Columns
+                If c.DataType Is GetType(Boolean) Then c.DefaultValue = False
+            Next
             If m_DataTable.Rows.Count > 0 Then
                 Me.mbEditItem = True
                 Me.AtivaBotoes(True)

@@ -234,6 +234,50 @@ Public Class CadastrosATests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Incluir right after a save starts on the new, empty row, and what the user then types lands
+    ''' there alone (contas, produtos, clientes).
+    ''' </summary>
+    <Fact>
+    Public Sub Incluir_comeca_num_registro_novo_em_contas_produtos_e_clientes()
+        Dim principal As MDIParent1 = Inicia()
+        Dim contas As frmCadastroContas = Abre(Of frmCadastroContas)(principal.CadastroContas_ToolStripMenuItem)
+        Dim produtos As frmCadastroProdutos = Abre(Of frmCadastroProdutos)(principal.CadastroProdutos_ToolStripMenuItem)
+        Dim clientes As frmCadastroClientes = Abre(Of frmCadastroClientes)(principal.CadastroDeClientes_ToolStripMenuItem)
+        Try
+            ' Each text is typed into its box, after what the box already shows.
+            For Each ocupante As String In {"Joao Silva", "Maria Souza"}
+                Clica(contas.BindingNavigatorAddNewItem)
+                contas.Ocupante.Text &= ocupante
+                Clica(contas.BindingNavigatorSaveItem)
+            Next
+            Assert.Equal("Joao Silva|Maria Souza", Valor("SELECT GROUP_CONCAT(Ocupante, '|') FROM (SELECT Ocupante FROM Contas ORDER BY Id_Conta)"))
+
+            Clica(produtos.BindingNavigatorAddNewItem)
+            produtos.Nome.Text = "Café"
+            produtos.CodigoBarra.Text = "7891000"
+            produtos.Icone_Produto.Text = "cafe.ico"
+            Clica(produtos.BindingNavigatorSaveItem)
+            Clica(produtos.BindingNavigatorAddNewItem)
+            produtos.Nome.Text &= "Chá"
+            Clica(produtos.BindingNavigatorSaveItem)
+            Assert.Equal("Café|7891000|cafe.ico|Chá||", Valor("SELECT GROUP_CONCAT(Nome || '|' || IFNULL(CodigoBarra, '') || '|' || IFNULL(Icone_Produto, ''), '|') FROM (SELECT * FROM Produtos ORDER BY Id_Produto)"))
+
+            For Each c As String() In {New String() {"101", "Maria Teste"}, New String() {"102", "Joao Teste"}}
+                Clica(clientes.BindingNavigatorAddNewItem)
+                clientes.Codigo.Focus()
+                clientes.Codigo.Text &= c(0)
+                clientes.Nome.Focus()
+                clientes.Nome.Text &= c(1)
+                Clica(clientes.BindingNavigatorSaveItem)
+            Next
+            Assert.Equal("101|Maria Teste|102|Joao Teste", Valor("SELECT GROUP_CONCAT(Codigo || '|' || Nome, '|') FROM (SELECT Codigo, Nome FROM Clientes ORDER BY Codigo)"))
+            Assert.Empty(Tela.Mensagens)
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
     ''' <summary>Locais and observações read their own permissions (1150, 1160), not the waiters' (1130).</summary>
     <Fact>
     Public Sub Locais_e_observacoes_seguem_suas_proprias_permissoes()
