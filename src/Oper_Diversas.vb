@@ -44,6 +44,20 @@ Public Class Oper_Diversas
     End Sub
 
     ''' <summary>
+    ''' Runs a form's Validating check on each of its fields, as .NET's Validate does for the focused one; False
+    ''' at the first refusal. Mono's Validate does nothing, and a field the focus leaves keeps what its check
+    ''' refused: called before saving.
+    ''' </summary>
+    Public Shared Function ValidaCampos(ByVal Verificacao As System.ComponentModel.CancelEventHandler, ByVal ParamArray Campos() As Control) As Boolean
+        Dim e As New System.ComponentModel.CancelEventArgs
+        For Each campo As Control In Campos
+            Verificacao(campo, e)
+            If e.Cancel Then Return False
+        Next
+        Return True
+    End Function
+
+    ''' <summary>
     ''' Inclui Path (barra final) quando não existente ao adicionar nome de arquivo a um path.
     ''' </summary>
     ''' <param name="Caminho">Caminho do arquivo.</param>

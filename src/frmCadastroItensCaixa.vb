@@ -361,8 +361,9 @@ Public Class frmCadastroItensCaixa
                     e.Cancel = True
                 End If
         End Select
-        ' Any failed check reverts the pending edit on the current row.
-        If e.Cancel Then Me.BindingSource1.CancelEdit()
+        ' A failed check reverts the pending edit of an existing record; a new row is kept for the
+        ' user to correct.
+        If e.Cancel AndAlso Not mbAddNewItem Then Me.BindingSource1.CancelEdit()
     End Sub
 
     ''' <summary>
@@ -439,6 +440,7 @@ Public Class frmCadastroItensCaixa
     '
     Private Sub BindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorSaveItem.Click
         Try
+            If Not Oper_Diversas.ValidaCampos(AddressOf TextBox_Validating, Id_TextBox, Nome_TextBox, Ordem_TextBox) Then Exit Sub
             ' Validate runs the Validating handlers of the focused control, and EndEdit then
             ' commits the control values into the row. Without both, the last edit would be
             ' missing from HasChanges.

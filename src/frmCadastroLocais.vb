@@ -508,7 +508,8 @@ Private Sub AssociarDataBinding()
                 End If
         End Select
 
-        If e.Cancel Then
+        ' A new row is kept so the user can correct it, while an existing record reverts.
+        If e.Cancel AndAlso Not Me.mbAddNewItem Then
             Me.BindingSource1.CancelEdit()
             Me.BindingSource2.CancelEdit()
         End If
@@ -605,6 +606,7 @@ Private Sub AssociarDataBinding()
 
     Private Sub BindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorSaveItem.Click
         Try
+            If Not Oper_Diversas.ValidaCampos(AddressOf TextBox_Validating, Codigo, Nome) Then Exit Sub
             ' Validate runs the Validating checks of the focused control before the edits are
             ' committed. Mono's Validate does nothing: moving the focus off the field raises them there.
             ListView1.Focus()

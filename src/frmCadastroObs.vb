@@ -397,6 +397,7 @@ Public Class frmCadastroObs
 
     Private Sub BindingNavigatorSaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorSaveItem.Click
         Try
+            If Not Oper_Diversas.ValidaCampos(AddressOf TextBox_Validating, Codigo, Observacao) Then Exit Sub
             ' Mono's Validate does nothing: moving the focus off the field raises its Validating check there.
             ListView1.Focus()
             Me.Validate()

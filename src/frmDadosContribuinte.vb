@@ -316,7 +316,6 @@ Public Class frmDadosContribuinte
         voCNPJ_Val.CNPJ = CType(sender, MaskedTextBox).Text
         If Not voCNPJ_Val.CNPJValido Then
             MessageBox.Show("CNPJ Inválido!", "CNPJ")
-            CNPJ.Focus()
         End If
     End Sub
 
@@ -329,7 +328,6 @@ Public Class frmDadosContribuinte
 
         If Not voCPF_Val.CPFValido Then
             MessageBox.Show("CPF Inválido!", "CPF")
-            CPF.Focus()
         End If
     End Sub
 

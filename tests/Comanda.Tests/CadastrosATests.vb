@@ -222,13 +222,15 @@ Public Class CadastrosATests
         Try
             Clica(f.BindingNavigatorAddNewItem)
             Clica(f.BindingNavigatorSaveItem)
-            Assert.Contains("A descrição da observação não pode ficar em branco.", Tela.Mensagens)
+            Assert.Equal({"A descrição da observação não pode ficar em branco."}, Tela.Mensagens)
+            Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM Obs_Pedidos")))
 
-            Clica(f.BindingNavigatorAddNewItem)
+            ' The note filled in then is saved.
             f.Observacao.Text = "Sem gelo"
             f.Grupos_ComboBox.SelectedValue = 1
             Clica(f.BindingNavigatorSaveItem)
             Assert.Equal(1, CInt(Valor("SELECT Id_Grupo FROM Obs_Pedidos WHERE Obs = @Obs", "@Obs", "Sem gelo")))
+            Assert.Single(Tela.Mensagens)
         Finally
             Fecha()
         End Try
@@ -273,6 +275,36 @@ Public Class CadastrosATests
             Next
             Assert.Equal("101|Maria Teste|102|Joao Teste", Valor("SELECT GROUP_CONCAT(Codigo || '|' || Nome, '|') FROM (SELECT Codigo, Nome FROM Clientes ORDER BY Codigo)"))
             Assert.Empty(Tela.Mensagens)
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Salvar with no name shows the screen's own message and stores nothing; the name typed then is
+    ''' saved with the new record (locais, itens de caixa).
+    ''' </summary>
+    <Fact>
+    Public Sub Nome_em_branco_tem_a_mensagem_e_o_nome_digitado_depois_e_gravado_em_locais_e_itens_de_caixa()
+        Dim principal As MDIParent1 = Inicia()
+        Dim locais As frmCadastroLocais = Abre(Of frmCadastroLocais)(principal.CadastroLocais_ToolStripMenuItem)
+        Dim itens As frmCadastroItensCaixa = Abre(Of frmCadastroItensCaixa)(principal.ItensDeCaixa_ToolStripMenuItem)
+        Try
+            Clica(locais.BindingNavigatorAddNewItem)
+            Dim id As Integer = CInt(locais.Codigo.Text)
+            Clica(locais.BindingNavigatorSaveItem)
+            Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM Locais WHERE Id_Local = @Id", "@Id", id)))
+            locais.Nome.Text = "Bar"
+            Clica(locais.BindingNavigatorSaveItem)
+            Assert.Equal("Bar", Valor("SELECT Nome FROM Locais WHERE Id_Local = @Id", "@Id", id))
+
+            Clica(itens.BindingNavigatorAddNewItem)
+            Clica(itens.BindingNavigatorSaveItem)
+            Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM ItensCaixa WHERE Id = @Id", "@Id", 7)))
+            itens.Nome_TextBox.Text = "Ticket"
+            Clica(itens.BindingNavigatorSaveItem)
+            Assert.Equal("Ticket", Valor("SELECT Nome FROM ItensCaixa WHERE Id = @Id", "@Id", 7))
+            Assert.Equal({"A descrição do local não pode ficar em branco.", "A descrição não pode ficar em branco."}, Tela.Mensagens)
         Finally
             Fecha()
         End Try

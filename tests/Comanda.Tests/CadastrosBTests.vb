@@ -36,21 +36,24 @@ Public Class CadastrosBTests
     End Sub
 
     <Fact>
-    Public Sub Contribuinte_grava_so_os_digitos_e_recusa_CNPJ_invalido()
+    Public Sub Contribuinte_grava_so_os_digitos_e_avisa_uma_vez_do_CNPJ_ou_CPF_invalido()
         Novo()
         Dim f As New frmDadosContribuinte
         f.Show()
         Tela.Responde(Sub()
-                          f.CNPJ.Text = "11222333000180"
-                          Dispara(f.CNPJ, "OnLeave")
-                          f.CNPJ.Text = "11222333000181"
-                          Dispara(f.CNPJ, "OnLeave")
+                          ' Each number is typed, then the field is left with a click on the next one.
+                          For Each digitado As String In {"11222333000180", "11222333000181", "12345678900", "52998224725"}
+                              Dim campo As MaskedTextBox = If(digitado.Length = 14, f.CNPJ, f.CPF)
+                              campo.Focus()
+                              campo.Text = digitado
+                              Clique(f.I_Est)
+                          Next
                           f.Fantasia.Text = "Bar do Teste"
                           f.CEP.Text = "01310100"
                           f.BindingNavigatorSaveItem.PerformClick()
                       End Sub)
-        Assert.Equal({"CNPJ Inválido!"}, Tela.Mensagens.ToArray)
-        Assert.Equal("Bar do Teste|11222333000181||01310100", Linha("SELECT Fantasia, CNPJ, CPF, CEP FROM Contribuinte WHERE Id = 1"))
+        Assert.Equal({"CNPJ Inválido!", "CPF Inválido!"}, Tela.Mensagens.ToArray)
+        Assert.Equal("Bar do Teste|11222333000181|52998224725|01310100", Linha("SELECT Fantasia, CNPJ, CPF, CEP FROM Contribuinte WHERE Id = 1"))
         Fecha(f)
         f = New frmDadosContribuinte
         f.Show()
@@ -293,6 +296,14 @@ Public Class CadastrosBTests
     Private Shared Sub Dispara(ByVal c As Control, ByVal metodo As String, Optional ByVal e As EventArgs = Nothing)
         Dim m As MethodInfo = c.GetType.GetMethods(BindingFlags.NonPublic Or BindingFlags.Instance).First(Function(x) x.Name = metodo AndAlso x.GetParameters.Length = 1)
         m.Invoke(c, {If(e, EventArgs.Empty)})
+    End Sub
+
+    ''' <summary>A left click on a control as the mouse gives it (button down, button up): it takes the focus.</summary>
+    Private Shared Sub Clique(ByVal c As Control)
+        Dim wndProc As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each botao As Integer In {&H201, &H202}
+            wndProc.Invoke(c, {Message.Create(c.Handle, botao, New IntPtr(If(botao = &H201, 1, 0)), New IntPtr(5 << 16 Or 5))})
+        Next
     End Sub
 
     Private Shared Iterator Function Descendentes(ByVal no As TreeNode) As IEnumerable(Of TreeNode)
