@@ -704,7 +704,9 @@ Public Class Relatorios
                   NovoPedidoAgrupado = False
                Else
                   MontaCabecalhoProduto = False
-                  MensPedidoNaoEnviado &= String.Format(My.Resources.R02_MSG_PEDIDO_NAO_ENVIADO.Trim, NomeLocal) & vbNewLine
+                  ' Each row of the refused place asks again; its line is added once.
+                  Dim LinhaNaoEnviado As String = String.Format(My.Resources.R02_MSG_PEDIDO_NAO_ENVIADO.Trim, NomeLocal) & vbNewLine
+                  If Not MensPedidoNaoEnviado.Contains(LinhaNaoEnviado) Then MensPedidoNaoEnviado &= LinhaNaoEnviado
                   Continue For
                End If
             End If

@@ -418,14 +418,19 @@ Public Class frmQuadroContas
     End Sub
 
     Private Sub NomeConta_ToolStripTextBox_KeyDown(sender As Object, e As KeyEventArgs) Handles NomeConta_ToolStripTextBox.KeyDown
-        ' Enter ends the name as leaving the box does (under Mono the box keeps the focus on Enter).
-        If e.KeyCode = Keys.Enter Then SalvaNomeContaMenuContexto()
+        ' Enter ends the name as leaving the box does, and Esc drops it (under Mono the box keeps the
+        ' focus on both keys).
+        If e.KeyCode = Keys.Escape Then Me.NomeConta_ToolStripTextBox.Tag = Nothing
+        If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Escape Then SalvaNomeContaMenuContexto()
     End Sub
 
     Private Sub SalvaNomeContaMenuContexto()
         ' Nothing is saved unless the text changed after the menu item opened it. Leaving focus
-        ' with the name untouched writes nothing.
-        If IsNothing(Me.NomeConta_ToolStripTextBox.Tag) Then Exit Sub
+        ' with the name untouched writes nothing and closes the menu.
+        If IsNothing(Me.NomeConta_ToolStripTextBox.Tag) Then
+            Me.ContextMenuStrip1.Close()
+            Exit Sub
+        End If
         Try
             Me.m_Cn.Open()
             Dim sSql = "UPDATE Contas SET Nome = @Nome WHERE Id_Conta = @Id_Conta"

@@ -540,13 +540,15 @@ Public Class frmQuadroGarcomContas
     End Sub
 
     Private Sub NomeConta_ToolStripTextBox_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles NomeConta_ToolStripTextBox.KeyDown
-        ' Enter ends the name as leaving the box does (under Mono the box keeps the focus on Enter).
-        If e.KeyCode = Keys.Enter Then SalvaNomeContaMenuContexto()
+        ' Enter ends the name as leaving the box does, and Esc drops it (under Mono the box keeps the
+        ' focus on both keys).
+        If e.KeyCode = Keys.Escape Then NomeConta_ToolStripTextBox.Tag = Nothing
+        If e.KeyCode = Keys.Enter OrElse e.KeyCode = Keys.Escape Then SalvaNomeContaMenuContexto()
     End Sub
 
     ''' <summary>
-    ''' Only the list row text is updated, with no reload from the database. The Finally block
-    ''' closes the menu, which fires the Closed handler that clears the rename state.
+    ''' Only the list row text is updated, with no reload from the database. The menu is closed
+    ''' with or without a new name, which fires the Closed handler that clears the rename state.
     ''' </summary>
     Private Sub SalvaNomeContaMenuContexto()
         If Not IsNothing(NomeConta_ToolStripTextBox.Tag) Then
@@ -567,6 +569,8 @@ Public Class frmQuadroGarcomContas
                 m_cn.Close()
                 ContextMenuStrip1.Close()
             End Try
+        Else
+            ContextMenuStrip1.Close()
         End If
     End Sub
 

@@ -119,8 +119,10 @@ Public Class ExternosTests
         Assert.True(PrinterSettings.InstalledPrinters.Cast(Of String).Contains(Fila), "Fila de impressão ausente: README, Impressão")
         ' Printing is still off for the kitchen: nothing is sent, the item stays pending and the message says so.
         PedidoPendente("Feijoada completa")
+        Sql("INSERT INTO Comanda (Controle, Id_Conta, Id_Produto, Quantidade, Preco, Data, Id_Garcom, PedidoPendente) VALUES ('.', 5, 1, 1, 45, @Data, 1, True)", "@Data", Now)
         Tela.Responde(Sub() Call New Relatorios().EnviaPedidoProdutos(5, "Mesa 05", 1, "João"))
-        Assert.Contains("COZINHA: pedido não enviado", Tela.Mensagens.Single)
+        ' One line for the place, however many of its items wait.
+        Assert.Single(Text.RegularExpressions.Regex.Matches(Tela.Mensagens.Single, "COZINHA: pedido não enviado"))
         Assert.True(CBool(Valor("SELECT PedidoPendente FROM Comanda")))
         Dim f As New frmCadastroLocais
         f.Show()

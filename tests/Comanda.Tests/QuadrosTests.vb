@@ -348,18 +348,25 @@ Public Class QuadrosTests
         End Try
     End Sub
 
+    ''' <summary>Enter on the untouched name, then Esc on a typed one, close the menu and write nothing; Enter on a typed one saves it.</summary>
     Private Shared Sub Renomeia(ByVal quadro As Form, ByVal lista As ListView, ByVal idConta As Integer, ByVal nome As String)
-        Seleciona(lista, idConta)
-        Dim menu As ContextMenuStrip = lista.ContextMenuStrip
-        menu.Show(lista, Point.Empty)
-        CType(menu.Items("NomeConta_ToolStripMenuItem"), ToolStripMenuItem).PerformClick()
-        Application.DoEvents()
-        Dim caixa As ToolStripTextBox = CType(menu.Items("NomeConta_ToolStripTextBox"), ToolStripTextBox)
-        Assert.True(menu.Visible AndAlso caixa.Focused)
-        caixa.Text = nome
-        Tela.Responde(Sub() Evento(quadro, "NomeConta_ToolStripTextBox_KeyDown", New KeyEventArgs(Keys.Enter)))
-        Assert.False(menu.Visible)
-        Assert.Equal(nome, lista.Items(idConta.ToString).Text)
+        Dim antigo As String = lista.Items(idConta.ToString).Text
+        Dim passo As Integer = 0
+        For Each tecla As Keys In {Keys.Enter, Keys.Escape, Keys.Enter}
+            Seleciona(lista, idConta)
+            Dim menu As ContextMenuStrip = lista.ContextMenuStrip
+            menu.Show(lista, Point.Empty)
+            CType(menu.Items("NomeConta_ToolStripMenuItem"), ToolStripMenuItem).PerformClick()
+            Application.DoEvents()
+            Dim caixa As ToolStripTextBox = CType(menu.Items("NomeConta_ToolStripTextBox"), ToolStripTextBox)
+            Assert.True(menu.Visible AndAlso caixa.Focused)
+            Assert.Equal(antigo, caixa.Text)
+            If passo > 0 Then caixa.Text = nome
+            Tela.Responde(Sub() Evento(quadro, "NomeConta_ToolStripTextBox_KeyDown", New KeyEventArgs(tecla)))
+            Assert.False(menu.Visible)
+            Assert.Equal(If(passo = 2, nome, antigo), lista.Items(idConta.ToString).Text)
+            passo += 1
+        Next
     End Sub
 
     <Fact>
