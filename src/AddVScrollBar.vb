@@ -28,7 +28,7 @@ Public Class AddVScrollBar
         Try
             ' Recentres the bar at 1000 when it reaches either end so scrolling can go on; an
             ' out-of-range Value throws and is ignored.
-            If VScrollBar1.Value <= VScrollBar1.Minimum OrElse VScrollBar1.Value >= VScrollBar1.Maximum Then
+            If VScrollBar1.Value <= VScrollBar1.Minimum OrElse VScrollBar1.Value >= VScrollBar1.Maximum - VScrollBar1.LargeChange + 1 Then
                 VScrollBar1.Value = 1000
                 iValueOld = VScrollBar1.Value
             End If
