@@ -72,7 +72,8 @@ Public Class AjustePastaApp
         Dim sdir_origem As String
 
         Try
-            If Directory.Exists(OLD_PASTA_INSTALACAO) AndAlso Not Directory.Exists(dir_destino) Then
+            If Directory.Exists(OLD_PASTA_INSTALACAO) AndAlso Not Directory.Exists(dir_destino) _
+               AndAlso String.Equals(Path.GetPathRoot(dir_destino), Path.GetPathRoot(OLD_PASTA_INSTALACAO), StringComparison.OrdinalIgnoreCase) Then
                 ' RenameDirectory takes a bare name, so the drive is stripped, e.g. "C:\Arquivos
                 ' de Programas BRADAFEN" becomes "Arquivos de Programas BRADAFEN". The renamed
                 ' folder stays under the old folder's parent.
@@ -188,6 +189,7 @@ Public Class AjustePastaApp
             My.Computer.FileSystem.MoveDirectory(sorigem, sdestino, False)
         Catch ex As Exception
             MessageBox.Show(ex.Message, "AjustePastaApp.MoveArquivosComanda")
+            Throw
         End Try
     End Sub
 
