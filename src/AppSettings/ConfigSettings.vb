@@ -132,7 +132,7 @@ Public Class ConfigSettings
             ' next access.
             xmlConfig.Save(getConfigFilePath())
 
-            ConfigurationManager.RefreshSection(secao)
+            ConfigurationManager.RefreshSection(secao.TrimStart("/"c))
         Catch ex As InvalidOperationException
 
 
@@ -143,6 +143,9 @@ Public Class ConfigSettings
         Try
             secao = AjustaSecao(secao)
             Dim xmlConfig As XmlDocument = loadConfigDocument()
+            If xmlConfig Is Nothing Then
+                Throw New InvalidOperationException("Arquivo de configuraçao não foi encontrado.")
+            End If
             Dim xmlDocSecao As XmlNode = xmlConfig.SelectSingleNode(secao)
             If xmlDocSecao Is Nothing Then
                 Throw New InvalidOperationException("AppSettings section does not exist in configuration file" & Space(1) & secao)
