@@ -49,10 +49,10 @@ Public Class BackupAgendado
                         ' hour.
                         If Not Sai Then
                             If FinalAgenda < InicialAgenda Then
-                                If HoraAtual > #11:59:59 PM# Then
-                                    InicialAgenda = HoraAtual
-                                Else
+                                If HoraAtual >= InicialAgenda Then
                                     FinalAgenda = HoraAtual
+                                Else
+                                    InicialAgenda = HoraAtual
                                 End If
                             End If
                             Sai = (HoraAtual >= InicialAgenda) And (HoraAtual <= FinalAgenda)
