@@ -12,6 +12,7 @@ Public Class ComunicacaoSocket
             Dim pp As New Process()
             pp.StartInfo.FileName = Local
             pp.Start()
+            pp.Dispose()
         Else
             MessageBox.Show(String.Format("O Programa de Comunicação Android ({0}) não foi localizado!", Programa), _
                             "Socket Android", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
