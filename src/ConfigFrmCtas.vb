@@ -11,7 +11,7 @@ Public Class ConfigFrmCtas
             '3.1.0.15 - 02/02/18 - Ler do banco de dados um parâmetro para mostrar ou não as comandas quando estiver em modo alteração
             '3.1.1.9 - 18/07/19 - Incluido parametro para apresentar quadro de contas abertas na tela de não vendas
             Dim SQLX As String = "SELECT TempoRefrescarContas, TempoQuadroMesasAberto, TempoAlertaContaSemMov, ShowMultiplasComandas, ApresQuadroContasOA, CorQuadroCta FROM Parametros WHERE Id = 1"
-            Dim dataReader As OleDb.OleDbDataReader = Oper_Dados.GetDataReader(cn, SQLX)
+            Using dataReader As OleDb.OleDbDataReader = Oper_Dados.GetDataReader(cn, SQLX)
             If dataReader.Read() Then
                 bShowMultiplasComandas = CBool(dataReader.Item("ShowMultiplasComandas"))
                 bApresQuadroContasOA = CBool(dataReader.Item("ApresQuadroContasOA"))
@@ -76,6 +76,7 @@ Public Class ConfigFrmCtas
 
             End If
             dataReader.Close()
+            End Using
         Catch ex As Exception
             ' Errors are shown to the user and not rethrown.
             MessageBox.Show(ex.Message, "ConfigFrmCtas.DadosConfiguracao")
