@@ -291,8 +291,8 @@ Module Constantes
     ' ****************************************************************
     Public Const kMascDataY2HHmm As String = "dd/MM/yy HH:mm"
     Public Const kMascDataY2HHmmUS As String = "MM/dd/yy HH:mm"
-    Public Const kMascDataY2HHmmss As String = "dd/MM/yyyy HH:mm:ss"
-    Public Const kMascDataY2HHmmssUS As String = "MM/dd/yyyy HH:mm:ss"
+    Public Const kMascDataY2HHmmss As String = "dd/MM/yy HH:mm:ss"
+    Public Const kMascDataY2HHmmssUS As String = "MM/dd/yy HH:mm:ss"
     ' ****************************************************************
     Public Const kMascDataY4HHmm As String = "dd/MM/yyyy HH:mm"
     Public Const kMascDataY4HHmmUS As String = "MM/dd/yyyy HH:mm"
@@ -317,8 +317,8 @@ Module Constantes
     ''' </summary>
     Public Const kMascMoney As String = "{0:###,###,##0.00}"
     Public Const kMascQuant As String = "###,###,##0"
-    Public Const kDataY2Hora As String = "dd/MM/yy hh:mm:ss"
-    Public Const kDataY4Hora As String = "dd/MM/yyyy hh:mm:ss"
+    Public Const kDataY2Hora As String = "dd/MM/yy HH:mm:ss"
+    Public Const kDataY4Hora As String = "dd/MM/yyyy HH:mm:ss"
     Public Const kMascAliqIcms As String = "#0.00"
 
     Public Enum eSoNum
@@ -604,6 +604,7 @@ Module m_Inicial
 
         Dim regkey As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey(chave)
         regkey.SetValue(sKey, sValue)
+        regkey.Close()
     End Sub
 
     ''' <summary>
