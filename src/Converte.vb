@@ -208,7 +208,7 @@ Public Class Converte
                 ' C".
                 sTipoMascara = "###,###,##0.00 \D;###,###,##0.00 \C;0.00 \  "
             Case 2
-                sTipoMascara = "{0:###,###,##0.00}"
+                sTipoMascara = "###,###,##0.00"
         End Select
         Return sTipoMascara
     End Function
