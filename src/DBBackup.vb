@@ -173,10 +173,10 @@ OverWriteBak:
                      vbLf & MsgRet
             MessageBox.Show(MsgRet, My.Resources.C06_TIT_ERRO_RESTAURACAO, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Finally
-            If cn.State = ConnectionState.Open Then
+            If cn IsNot Nothing AndAlso cn.State = ConnectionState.Open Then
                 cn.Close()
             End If
-            cn.Dispose()
+            If cn IsNot Nothing Then cn.Dispose()
         End Try
         Return bOk
     End Function
