@@ -48,8 +48,10 @@ Public Class DBRepair
         ' "DADOS.OLD".
         pBAK = FileName.ToUpper
         pBAK = pBAK.Replace(".MDB", ".BAK")
+        If pBAK = FileName.ToUpper Then pBAK &= ".BAK"
         pOld = FileName.ToUpper
         pOld = pOld.Replace(".MDB", ".OLD")
+        If pOld = FileName.ToUpper Then pOld &= ".OLD"
 
         FileName = AddPath(msPastaBanco, FileName)
         pBAK = AddPath(msPastaBanco, pBAK)
@@ -62,7 +64,7 @@ Public Class DBRepair
 
             System.IO.File.Copy(FileName, pBAK, True)
             ' RepairDatabase is only called when the engine version is below 3.6.
-            If CSng(DAOCN.Version) < 3.6 Then DAOCN.RepairDatabase(pBAK)
+            If Single.Parse(DAOCN.Version, System.Globalization.CultureInfo.InvariantCulture) < 3.6 Then DAOCN.RepairDatabase(pBAK)
 
         Catch pError As Exception
             MessageBox.Show(pError.Message, "Error: " & Err.Number.ToString)
