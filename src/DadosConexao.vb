@@ -193,6 +193,8 @@ Public Class DadosConexao
                     cnx.Close()
                 End If
             Catch ex As Exception
+            Finally
+                cnx.Close()
             End Try
         End If
     End Sub
@@ -590,6 +592,7 @@ Public Class DadosConexao
 
             ' Ajusta o local de aramazemaneto do IP do servidor Pedidos/Monitos.
             sSubKey = "SOFTWARE\BRADAFEN Aplicativos\Interface Comanda\DadosSocket"
+            Microsoft.Close()
             Microsoft = My.Computer.Registry.CurrentUser.CreateSubKey(sSubKey)
             ' Stores the local IPv4 address reported by IP_e_Host.
             sKey = "IP" : sValue = IP_e_Host.GetIPv4Address
@@ -597,6 +600,7 @@ Public Class DadosConexao
             sKey = "Porta" : sValue = "6881"
             Microsoft.SetValue(sKey, sValue)
         End If
+        Microsoft.Close()
     End Sub
 
 End Class
