@@ -131,6 +131,9 @@ Public Class EncerramentoConta
          EncerramentoFinal()
 
       Catch ex As Exception
+         If ex.Message <> String.Empty Then
+            MessageBox.Show(ex.Message, "EncerramentoConta.EncerraConta")
+         End If
 
       Finally
          If bAbreuConexao Then
@@ -483,8 +486,9 @@ Public Class EncerramentoConta
          "SELECT DesativarCtaNoEncerramento, LimiteDesativarCtas, AlterarNomeCtaDesativada, NomeCtaDesativada FROM Parametros " & _
          "WHERE Id = 1"
 
+      Dim dr As OleDbDataReader = Nothing
       Try
-         Dim dr As OleDbDataReader = Oper_Dados.GetDataReader(oCnOleDB, sSQL)
+         dr = Oper_Dados.GetDataReader(oCnOleDB, sSQL)
 
          If dr.Read Then
             bDesativarCtaNoEncerramento = CBool(dr.Item("DesativarCtaNoEncerramento"))
@@ -495,6 +499,8 @@ Public Class EncerramentoConta
          dr.Close()
       Catch ex As Exception
 
+      Finally
+         If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
       End Try
 
    End Sub
