@@ -10,6 +10,7 @@ Public Class FontesInstaladas
       Try
          Dim objInstalledFonts As InstalledFontCollection
          objInstalledFonts = New InstalledFontCollection
+         Using objInstalledFonts
 
          ' Courier New passes the outer test and is always added; the names with empty branches,
          ' and Terminal, are added too, and every other family is skipped.
@@ -28,6 +29,7 @@ Public Class FontesInstaladas
             End If
             comboBox1.Items.Add(FontFamily.Name)
          Next
+         End Using
 
       Catch ex As System.Exception
          ' If the installed fonts cannot be listed, only Courier New is offered.
