@@ -37,7 +37,7 @@ Public Class GeraComandoOleDB
         Dim x As Integer
         ' Only UPDATE and DELETE use a key. When none is passed, the key is taken from
         ' dt.PrimaryKey as column names. If dt has no primary key either, the array stays Nothing
-        ' and no WHERE clause is added.
+        ' and the command text is not built.
         If (Tipo = 1) Or (Tipo = 2) Then
             If IsNothing(oPrimaryKey) Then
                 x = 0
@@ -50,6 +50,7 @@ Public Class GeraComandoOleDB
         End If
         Try
             Dim str As String = String.Empty
+            If ((Tipo = 1) Or (Tipo = 2)) AndAlso IsNothing(oPrimaryKey) Then Throw New InvalidOperationException("Tabela sem chave primaria definida para atualizar ou excluir.")
             Select Case Tipo
                 Case 0
                     Dim filds As String = String.Empty
@@ -205,7 +206,7 @@ Public Class GeraComandoOleDB
 
     ''' <summary>Converte Tipo para  DbType</summary>
     Private Overloads Shared Function GetDbType(ByVal myType As Type) As DbType
-        ' Decimal maps to Currency and Byte() maps to DbType.Byte. Single, Byte, Char and any
+        ' Decimal maps to Currency and Byte() maps to DbType.Binary. Single, Byte, Char and any
         ' other unlisted type fall back to String.
         Dim myDbType As DbType = DbType.String
         If (myType.Equals(GetType(String))) Then
@@ -227,7 +228,7 @@ Public Class GeraComandoOleDB
         ElseIf (myType.Equals(GetType(Object))) Then
             myDbType = DbType.Object
         ElseIf (myType.Equals(GetType(Byte())) Or myType.Equals(GetType(Byte()))) Then
-            myDbType = DbType.Byte
+            myDbType = DbType.Binary
         Else
             myDbType = DbType.String
         End If
