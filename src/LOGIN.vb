@@ -259,6 +259,7 @@ VamosEmFrente:
                 dr = Oper_Dados.GetDataReader(cmm, qy)
 
                 If Not dr Is Nothing Then
+                    Try
                     If Not dr.IsClosed Then
                         If dr.Read Then
                             Controle = dr.Item("Controle").ToString
@@ -277,11 +278,13 @@ VamosEmFrente:
                             bRetorno = True
                         End If
                     End If
+                    Finally
                     If Not dr Is Nothing Then
                         If Not dr.IsClosed Then
                             dr.Close()
                         End If
                     End If
+                    End Try
                 End If
 
             End Using
