@@ -128,6 +128,16 @@ Partial Public Class MDIParent1
         Me.Text = My.Resources.F50_TIT_APLICATIVO_COMANDA.Trim & "    ***    " & m_Inicial.gsNomeEmpresa
     End Sub
 
+    Private Declare Function DestroyIcon Lib "user32.dll" (ByVal hIcon As IntPtr) As Boolean
+
+    Private Function IconeDoBitmap(ByVal b As Bitmap) As System.Drawing.Icon
+        Dim hIcon As IntPtr = b.GetHicon
+        Dim ic As System.Drawing.Icon = CType(System.Drawing.Icon.FromHandle(hIcon).Clone, System.Drawing.Icon)
+        ' Mono has no user32: there the handle is not a Windows icon and is left to the runtime.
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then DestroyIcon(hIcon)
+        Return ic
+    End Function
+
     ''' <summary>
     ''' Runs the login dialog. On success it copies the user's ids into m_Inicial and applies menu
     ''' permissions. On failure, valRet -1 keeps the window open with most menus disabled, and any
@@ -448,7 +458,7 @@ Partial Public Class MDIParent1
             ' ToolStripMenuItem whose Image is a Bitmap, or the cast throws.
             Dim bmDIsplay As Bitmap = CType(CType(sender, ToolStripMenuItem).Image, Bitmap)
 
-            oForm.Icon = System.Drawing.Icon.FromHandle(bmDIsplay.GetHicon)
+            oForm.Icon = IconeDoBitmap(bmDIsplay)
 
             oForm.Tag = 1045
 
@@ -482,7 +492,7 @@ Partial Public Class MDIParent1
 
             Dim bmDIsplay As Bitmap = CType(CType(sender, ToolStripMenuItem).Image, Bitmap)
 
-            oForm.Icon = System.Drawing.Icon.FromHandle(bmDIsplay.GetHicon)
+            oForm.Icon = IconeDoBitmap(bmDIsplay)
 
             oForm.Show()
         End If
@@ -500,7 +510,7 @@ Partial Public Class MDIParent1
 
             ' The icon is built from the clicked menu item's image and passed to the audit query.
             Dim b As Bitmap = CType(CType(sender, ToolStripMenuItem).Image, Bitmap)
-            Dim ic As System.Drawing.Icon = System.Drawing.Icon.FromHandle(b.GetHicon)
+            Dim ic As System.Drawing.Icon = IconeDoBitmap(b)
 
             ConsultaAuditoria.ConsultaComandasFechadas(ic)
 
@@ -511,7 +521,7 @@ Partial Public Class MDIParent1
         If m_Inicial.gidNivel < 2 Then
 
             Dim b As Bitmap = CType(CType(sender, ToolStripMenuItem).Image, Bitmap)
-            Dim ic As System.Drawing.Icon = System.Drawing.Icon.FromHandle(b.GetHicon)
+            Dim ic As System.Drawing.Icon = IconeDoBitmap(b)
 
             ConsultaAuditoria.ConsultaComandasAbertas(ic)
 
@@ -522,7 +532,7 @@ Partial Public Class MDIParent1
         If m_Inicial.gidNivel < 2 Then
 
             Dim b As Bitmap = CType(CType(sender, ToolStripMenuItem).Image, Bitmap)
-            Dim ic As System.Drawing.Icon = System.Drawing.Icon.FromHandle(b.GetHicon)
+            Dim ic As System.Drawing.Icon = IconeDoBitmap(b)
 
             ConsultaAuditoria.ConsultaTabelaFaturamento(ic)
 
@@ -533,7 +543,7 @@ Partial Public Class MDIParent1
         If m_Inicial.gidNivel < 2 Then
 
             Dim b As Bitmap = CType(CType(sender, ToolStripMenuItem).Image, Bitmap)
-            Dim ic As System.Drawing.Icon = System.Drawing.Icon.FromHandle(b.GetHicon)
+            Dim ic As System.Drawing.Icon = IconeDoBitmap(b)
 
             ConsultaAuditoria.ConsultaAcumuladoCaixa(ic)
 
@@ -544,7 +554,7 @@ Partial Public Class MDIParent1
         If m_Inicial.gidNivel < 2 Then
 
             Dim b As Bitmap = CType(CType(sender, ToolStripMenuItem).Image, Bitmap)
-            Dim ic As System.Drawing.Icon = System.Drawing.Icon.FromHandle(b.GetHicon)
+            Dim ic As System.Drawing.Icon = IconeDoBitmap(b)
 
             ConsultaAuditoria.ConsultaTaxaServico(ic)
 
@@ -556,7 +566,7 @@ Partial Public Class MDIParent1
         If m_Inicial.gidNivel < 2 Then
 
             Dim b As Bitmap = CType(CType(sender, ToolStripMenuItem).Image, Bitmap)
-            Dim ic As System.Drawing.Icon = System.Drawing.Icon.FromHandle(b.GetHicon)
+            Dim ic As System.Drawing.Icon = IconeDoBitmap(b)
 
             ConsultaAuditoria.ConsultaTotaisContasFechadas(ic)
 
