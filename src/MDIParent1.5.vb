@@ -377,7 +377,7 @@ Partial Public Class MDIParent1
             ' The window icon comes from the clicked item's image, so this handler needs a
             ' ToolStripMenuItem sender that has an image.
             bitmaptmp = CType(CType(sender, ToolStripMenuItem).Image, Bitmap)
-            frmTabela.Icon = System.Drawing.Icon.FromHandle(bitmaptmp.GetHicon)
+            frmTabela.Icon = IconeDoBitmap(bitmaptmp)
             frmTabela.Show()
             ' The offset is applied after Show so it replaces the position chosen on showing.
             ' Example: anchor Top 100, Left 200 and two open windows give Top 180, Left 300. An
@@ -430,7 +430,7 @@ Partial Public Class MDIParent1
                 Case "Conteudo_ToolStripMenuItem"
                     Help.ShowHelp(Me, gsHelpFile)
                 Case "BuscaAjuda_ToolStripMenuItem"
-                    Help.ShowHelp(Me, gsHelpFile, HelpNavigator.Index, "")
+                    Help.ShowHelp(Me, gsHelpFile, HelpNavigator.Find, "")
                 Case "IndiceAjuda_ToolStripMenuItem"
                     Help.ShowHelpIndex(Me, gsHelpFile)
 
