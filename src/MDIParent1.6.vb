@@ -169,8 +169,8 @@ Partial Public Class MDIParent1
                             DadosConta(6) = Reader.Item("ImgCtaFechar").ToString()
                             iLarguraImagem = 48
                             iAlturaImagem = 48
-                            iLarguraImagem = Converte.CToInt(Reader.Item("LarguraImagemCta"), 0)
-                            iAlturaImagem = Converte.CToInt(Reader.Item("AlturaImagemCta"), 0)
+                            iLarguraImagem = Converte.CToInt(Reader.Item("LarguraImagemCta"), iLarguraImagem)
+                            iAlturaImagem = Converte.CToInt(Reader.Item("AlturaImagemCta"), iAlturaImagem)
                             ' Size and colour depth are set here, before the list is filled
                             ' further down, so the loaded images take these settings.
                             ImageList_Contas.TransparentColor = Color.Transparent
@@ -188,6 +188,9 @@ Partial Public Class MDIParent1
                     ' After the message, execution still goes on to the second Select, so the
                     ' account images load with whatever DadosConta holds at that point.
                     MessageBox.Show(ex.Message, "CarregaImageList - parametros")
+                Finally
+                    If Reader IsNot Nothing Then Reader.Close()
+                    If Conn IsNot Nothing Then Conn.Close()
                 End Try
         End Select
 
