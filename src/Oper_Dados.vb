@@ -271,7 +271,7 @@ Public Class Oper_Dados
 #Region " PROCESSOS "
     ''' <summary>
     ''' Returns the highest value of CampoCodigo plus one, as text, e.g. MAX = 41 gives "42". An
-    ''' empty table gives a null MAX that CInt cannot convert, so cod falls back to 0 and the result
+    ''' empty table gives a null MAX, which is not converted, so cod stays 0 and the result
     ''' is "1". Any other failure also returns "1".
     ''' </summary>
     Public Shared Function ProximoCodigo(ByVal cn As OleDb.OleDbConnection, ByVal Tabela As String, ByVal CampoCodigo As String) As String
@@ -293,7 +293,7 @@ Public Class Oper_Dados
             Using cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand(sql, cn)
                 Dim dataReader As OleDb.OleDbDataReader = cmd.ExecuteReader()
 
-                If Not (dataReader.IsClosed) AndAlso dataReader.Read Then
+                If Not (dataReader.IsClosed) AndAlso dataReader.Read AndAlso Not dataReader.IsDBNull(0) Then
                     cod = CInt(dataReader(0))
                 End If
                 If Not (dataReader.IsClosed) Then
@@ -505,9 +505,10 @@ Public Class Oper_Dados
     ''' Returns the number of affected rows, or 0 on error.
     ''' </summary>
     Public Overloads Shared Function ExecutaSQL(ByRef cn As OleDb.OleDbConnection, ByVal strSql As String, ByVal ParamArray aParametro() As Object) As Integer
-        Dim cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand()
-        cmd.Connection = cn
-        Return ExecutaSQL(cmd, strSql, aParametro)
+        Using cmd As OleDb.OleDbCommand = New OleDb.OleDbCommand()
+            cmd.Connection = cn
+            Return ExecutaSQL(cmd, strSql, aParametro)
+        End Using
     End Function
 
     Public Overloads Shared Function ExecutaSQL(ByRef cmd As OleDb.OleDbCommand, ByVal strSql As String, ByVal ParamArray aParametro() As Object) As Integer
@@ -586,7 +587,7 @@ Public Class Oper_Dados
             Dim tamanho As Integer = 0
 
             ' Type and size are chosen from the runtime type of the value. A Decimal is sent as
-            ' Currency, and a String's size is its current length. Any other type, including
+            ' Currency, and a String's size is left at 0 so it follows the value. Any other type, including
             ' Nothing, goes as Object with size 0.
             If (TypeOf (valor) Is Int32) Then
                 tipo = DbType.Int32
@@ -599,7 +600,7 @@ Public Class Oper_Dados
                 tamanho = 8
             ElseIf (TypeOf (valor) Is String) Then
                 tipo = DbType.String
-                tamanho = valor.ToString.Length()
+                tamanho = 0
             ElseIf (TypeOf (valor) Is Single) Then
                 tipo = DbType.Single
                 tamanho = 4
@@ -651,6 +652,8 @@ Public Class Oper_Dados
             ' nothing is added to the command.
             If (NomeParametro Is Nothing AndAlso Not ColunaFonte.Substring(0, 1).Equals("@")) Then
                 NomeParametro = "@" & ColunaFonte
+            ElseIf (NomeParametro Is Nothing) Then
+                NomeParametro = ColunaFonte
             End If
 
             param = cmd.CreateParameter
