@@ -24,9 +24,9 @@ Public Class Oper_Diversas
         Catch ex As Exception
         End Try
 
-        ' The pattern always prints two decimals, so QuantDecimal only changes the rounding done
-        ' before. Separators follow the current culture.
-        sValor = ValorDecimal.ToString("###,###,##0.00")
+        ' The pattern prints QuantDecimal decimals, after the rounding done before. Separators
+        ' follow the current culture.
+        sValor = ValorDecimal.ToString("###,###,##0" & If(QuantDecimal > 0, "." & New String("0"c, QuantDecimal), ""))
 
         Return sValor
     End Function
@@ -167,8 +167,8 @@ Public Class Oper_Diversas
         If KeyChar = "," OrElse KeyChar = "." Then
             ' The key is escaped because the pattern is a regular expression and "." alone would
             ' match every character. Comma and period are counted separately, and the key is
-            ' blocked only when its count is exactly 1.
-            If Occurs(Texto, System.Text.RegularExpressions.Regex.Escape(KeyChar)) = 1 Then
+            ' blocked when the text already holds it.
+            If Occurs(Texto, System.Text.RegularExpressions.Regex.Escape(KeyChar)) >= 1 Then
                 KeyChar = Chr(0)
             End If
         End If
@@ -244,8 +244,8 @@ Public Class Oper_Diversas
     Public Shared Function NumDiasMes(ByVal dData As Date) As Integer
         Dim aDiasMes() As Integer = New Integer(11) {31, 28, 31, 30, 31, 30, 31, 31, 30, 31, 30, 31}
         Dim iDia As Integer = aDiasMes(Month(dData) - 1)
-        ' February gets 29 whenever the year is divisible by 4.
-        If iDia = 28 AndAlso (Year(dData) Mod 4) = 0 Then iDia = 29
+        ' February gets 29 in leap years.
+        If iDia = 28 AndAlso Date.IsLeapYear(Year(dData)) Then iDia = 29
         Return iDia
     End Function
 
@@ -342,7 +342,7 @@ Public Class Oper_Diversas
                 If ComHorasMMss Then
                     sFormatoData = "MM/dd/yy HH:mm"
                 ElseIf ComHorasMM Then
-                    sFormatoData = "MM/dd/yyyy HH:mm:ss"
+                    sFormatoData = "MM/dd/yy HH:mm:ss"
                 End If
             End If
         Else
@@ -358,7 +358,7 @@ Public Class Oper_Diversas
                 If ComHorasMMss Then
                     sFormatoData = "dd/MM/yy HH:mm"
                 ElseIf ComHorasMM Then
-                    sFormatoData = "dd/MM/yyyy HH:mm:ss"
+                    sFormatoData = "dd/MM/yy HH:mm:ss"
                 End If
             End If
         End If
