@@ -166,10 +166,10 @@ Public Class Oper_Registros
 
         m_Inicial.MensStatusBar("Aguarde, Processando Limpeza dos Registros Antigos!")
 
-        ' Lancamentos must be purged at least up to DataLimiteCmd. AtualizaSaldoAnteriorProdutos
+        ' Lancamentos must be purged exactly up to DataLimiteCmd. AtualizaSaldoAnteriorProdutos
         ' folds every entry before DataLimiteCmd into SaldoAnterior, so an entry kept past that
         ' point would be counted twice.
-        If DataLimiteLancEntrada < DataLimiteCmd Then
+        If DataLimiteLancEntrada <> DataLimiteCmd Then
             DataLimiteLancEntrada = DataLimiteCmd
         End If
 
@@ -281,9 +281,10 @@ Public Class Oper_Registros
             dtLanc = Oper_Dados.GetDataTable(cn, strSQL, "@DataLimite", DataLimite)
             dtLanc.PrimaryKey = New DataColumn() {dtLanc.Columns("Id_Produto")}
 
-            strSQL = "SELECT Id_Produto, SaldoAnterior FROM Produtos WHERE ControlarEstoque AND Id_Produto IN (Select Distinct Id_Produto From Comanda Where Controle <> '*' And Data < @DataLimite)"
+            strSQL = "SELECT Id_Produto, SaldoAnterior FROM Produtos WHERE ControlarEstoque AND Id_Produto IN (Select Distinct Id_Produto From ComandaFechada Where Controle <> '*' And Data < @DataLimite)"
 
             dtProd = Oper_Dados.GetDataTable(cn, strSQL, "@DataLimite", DataLimite)
+            dtProd.PrimaryKey = New DataColumn() {dtProd.Columns("Id_Produto")}
 
             indLanc = -1
             For Each rowProd As DataRow In dtProd.Rows
@@ -356,10 +357,9 @@ Public Class Oper_Registros
     ''' </summary>
     ''' <remarks></remarks>
     Public Shared Sub AtualizaSaldosTodoCC(Optional ByRef cn As OleDb.OleDbConnection = Nothing, Optional ByVal ApresentaMensagem As Boolean = True)
+        Dim fechaConexao As Boolean = False
         Try
             Cursor.Current = Cursors.WaitCursor
-
-            Dim fechaConexao As Boolean = False
 
             ' A connection is opened here only when none is open, and only that connection is
             ' closed at the end.
@@ -417,6 +417,10 @@ Public Class Oper_Registros
 
         Catch ex As Exception
             Cursor.Current = Cursors.Default
+            If fechaConexao Then
+                cn.Close()
+                cn.Dispose()
+            End If
             If ex.Message <> String.Empty Then
                 MessageBox.Show(ex.Message, "Oper_Registros.AtualizaSaldosCC")
             End If
