@@ -65,6 +65,7 @@ Public Class PedidoMonitor
                     SalvaDados.SalvaDataTable(cn_ped, dt, "Pedidos", bSalvarControle, vCampo, vCampo)
                 End If
                 dt.Dispose()
+                If Not bSalvarControle(0) Then Exit Try
 
                 ' Runs only after the insert. Any exception skips it, so PedidoPendente stays True
                 ' and the order can be sent again.
