@@ -84,7 +84,7 @@ Public Class Permissao
 
             sSQL = "SELECT Permitido FROM Permissao_Atividade " & _
                    "WHERE Id_Papel = @Id_Papel AND Id_Permissao = @Id_Permissao"
-            ' If the query throws, the result stays at its initial True after the message box.
+            ' If the query throws, the result is False after the message box.
             Tem_Atividade = CBool(Oper_Dados.GetFirstColumn(cn, sSQL, -1, _
                                         "@Id_Papel", Id_Papel, _
                                         "@Id_Permissao", Id_Permissao))
@@ -98,6 +98,7 @@ Public Class Permissao
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "Atividade")
+            Tem_Atividade = False
         Finally
             If stateCN <> ConnectionState.Open AndAlso cn.State = ConnectionState.Open Then
                 cn.Close()
