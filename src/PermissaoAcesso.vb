@@ -110,7 +110,9 @@ Public Class PermissaoAcesso
         For Each tsb In m_ToolStrip.Items
             If TypeOf tsb Is ToolStripButton OrElse _
                         TypeOf tsb Is ToolStripSplitButton Then
-                If CInt(tsb.Tag) = Id_Tag Then
+                Dim bIgual As Boolean = False
+                bIgual = (CInt(tsb.Tag) = Id_Tag)
+                If bIgual Then
                     tsb.Enabled = Opcao
                     Exit For
                 End If
