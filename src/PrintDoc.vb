@@ -46,6 +46,7 @@ Public Class PrintDoc
     End Property
     Public WriteOnly Property PrinterFont() As Font
         Set(ByVal value As Font)
+            If _fonte IsNot Nothing AndAlso _fonte IsNot value Then _fonte.Dispose()
             _fonte = value
         End Set
     End Property
