@@ -15,7 +15,7 @@ Public Class PrintVB6
                              Optional ByVal margemesquerda As Integer = 0, _
                              Optional ByVal modoimpressao As Boolean = True, _
                              Optional ByVal printquality As Short = PrinterResolutionKind.High) As Boolean
-        ' Stays True even when the helper is missing. Only an exception makes it False. The
+        ' Turns False when the helper is missing or an exception occurs. The
         ' helper's printing is never awaited.
         Dim retorno As Boolean = True
         'tenta simular a disposição de MARGEM SUPERIOR /ESQUERDA
@@ -56,9 +56,11 @@ Public Class PrintVB6
 
             Dim caminho As String = My.Application.Info.DirectoryPath & exe
             If File.Exists(caminho) Then
-                Process.Start(caminho, arquivo)
+                Using processo As Process = Process.Start(caminho, arquivo)
+                End Using
             Else
                 MessageBox.Show("O aplicativo auxiliar para imprimir via objeto Printer do VB 6.0 não foi localizado!", "PrintCupom.exe", MessageBoxButtons.OK, MessageBoxIcon.Warning)
+                retorno = False
             End If
 
         Catch ex As Exception
