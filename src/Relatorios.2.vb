@@ -194,6 +194,7 @@ Public Class RelatoriosA4
             ' -------------------------------------------------
             sql = "UPDATE AuxRel02 SET Valor11 = Valor01 + Valor02 + Valor03 + Valor04 + Valor05 + Valor06 + Valor07 + Valor08 + Valor09 + Valor10 WHERE Id = @Id_Relatorio;"
             ExecutaSQL(cn, sql, "@Id_Relatorio", Id_Relatorio)
+            cn.Close()
 
             ' -------------------------------------------------
             sSubTitulo = My.Resources.R31_TIT_FATURAMENTO_DIA_DIA.Trim
@@ -430,6 +431,8 @@ Public Class RelatoriosA4
             oRPV.StringSql = String.Empty
             oRPV.TituloFormulario = My.Resources.R35_TIT_PRINCIPAL.Trim
             oRPV.AbrirfrmReportViewer()
+        Else
+            frmExt.Dispose()
         End If
 
     End Sub
