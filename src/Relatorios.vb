@@ -356,7 +356,7 @@ Public Class Relatorios
                                FormatoMoney(Math.Round(Total / QuantPessoas, 2), 4),
                                My.Resources.R01_TIT_CADA.Trim)
          tamCentro = (TamJuntado - Linha.Length) / 2
-         If (Linha.Length + 2) * tamCentro < TamJuntado Then
+         If Linha.Length + 2 * tamCentro < TamJuntado Then
             Linha &= "-"
          End If
          Linha = New String("-", tamCentro) & Linha & New String("-", tamCentro)
@@ -1158,6 +1158,8 @@ Public Class Relatorios
          End If
       Catch ex As Exception
          miModeloPedido = 0
+      Finally
+         If cn IsNot Nothing Then cn.Close()
       End Try
 
       Try
@@ -2002,7 +2004,7 @@ Public Class Relatorios
          '
          If Localponto > -1 Then
             QuantPontos = Tamanho - LinhaNomeItem
-            aNomeItem(Item) = aNomeItem(Item).Substring(0, Localponto - 1) & New String(".", QuantPontos) & TWOPOINT
+            aNomeItem(Item) = aNomeItem(Item).Substring(0, Localponto) & New String(".", QuantPontos) & TWOPOINT
          Else
             QuantPontos = Tamanho - 1 - LinhaNomeItem
             If QuantPontos < 0 Then QuantPontos = 0
@@ -3352,7 +3354,7 @@ Public Class Relatorios
             ' number. The counter is read and saved on this same connection before it closes.
             If retorno AndAlso NumeroRelatorio = 0 Then
                If iOrigem = 1 OrElse iOrigem = 2 OrElse iOrigem = 4 OrElse iOrigem = 5 Then
-                  NumeroRelatorio = RetornaNumeroRelatorio(cn, dt1, iOpcaoLocal, iOrigem)
+                  NumeroRelatorio = RetornaNumeroRelatorio(cn, dt1, iOrigem, iOrigem)
                End If
             End If
             dt1.Dispose()
@@ -3474,7 +3476,7 @@ Public Class Relatorios
 
       End If
 
-      ' Opcao receives SelecionaImpressora's iOpcaoLocal. The values 2 and 5 wrap after 99999 and
+      ' Opcao receives SelecionaImpressora's iOrigem. The values 2 and 5 wrap after 99999 and
       ' any other after 9999; after a wrap the next number is 1.
       If Opcao = kRelatPedido OrElse Opcao = kRelatFichaCaixa Then
          If (NumRelat >= 99999) Then
