@@ -56,7 +56,11 @@ Public Class PedidoMonitor
                 ' Three flags. Element 0 is read as the outcome of the save.
                 ReDim bSalvarControle(2)
                 vCampo = New String() {"Id"}
-                SalvaDados.SalvaDataTable(cn_ped, dt, "Pedidos", bSalvarControle, vCampo, vCampo)
+                Try
+                    SalvaDados.SalvaDataTable(cn_ped, dt, "Pedidos", bSalvarControle, vCampo, vCampo)
+                Catch ex As Exception
+                    ' SalvaDados has shown the error; the row is still unsaved for the retry below.
+                End Try
 
                 ' On failure the save is retried once with Unidade cut to 3 characters.
                 If Not bSalvarControle(0) Then

@@ -53,10 +53,12 @@ Public Class SalvaDados
         bHasChanges(2) = True
       End If
 
+      oDataTable.AcceptChanges()
+
     Catch ex As Exception
       MessageBox.Show(ex.Message, "SalvaDados.SalvaDataTable: " & NomeTabela)
+      Throw
     Finally
-      oDataTable.AcceptChanges()
       oCmdDa.Dispose()
     End Try
 
@@ -264,6 +266,7 @@ Public Class SalvaDados
         i += 1
 
       Catch ex As Exception
+        Throw
       End Try
 
     Next

@@ -474,11 +474,17 @@ Friend Class frmContaCorrente
     Private Sub SalvaDataTable()
 
         m_cn.Open()
-        ' The client is taken before saving: the save accepts the changes and so drops a deleted row.
-        Dim dtCliente As DataTable = New DataView(m_DataTable, "", "", DataViewRowState.CurrentRows Or DataViewRowState.Deleted).ToTable(True, "Id_Cliente")
-        SalvaDados.SalvaDataTable(m_cn, m_DataTable, "ContaCorrente", Nothing, oPrimaryKey, oPrimaryKey)
-        Oper_Registros.AtualizaSaldoCC(m_cn, dtCliente)
-        m_cn.Close()
+        Try
+            ' The client is taken before saving: the save accepts the changes and so drops a deleted row.
+            Dim dtCliente As DataTable = New DataView(m_DataTable, "", "", DataViewRowState.CurrentRows Or DataViewRowState.Deleted).ToTable(True, "Id_Cliente")
+            SalvaDados.SalvaDataTable(m_cn, m_DataTable, "ContaCorrente", Nothing, oPrimaryKey, oPrimaryKey)
+            Oper_Registros.AtualizaSaldoCC(m_cn, dtCliente)
+        Catch ex As Exception
+            ' SalvaDados has shown the error; the entry stays on screen, unsaved.
+            Return
+        Finally
+            m_cn.Close()
+        End Try
 
         'atualiza ListView1
         LerDadosCC()
