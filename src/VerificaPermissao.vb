@@ -40,6 +40,10 @@ Public Class VerificaPermissao
       End Using
 
     Catch ex As Exception
+      MessageBox.Show(ex.Message, _
+                      ex.GetType().Name, _
+                      MessageBoxButtons.OK, _
+                      MessageBoxIcon.Error)
       Return False
     Finally
       cn.Close()
