@@ -108,7 +108,7 @@ Public Class frmAgendaBackup
 
     Private Sub Ok_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ok_Button.Click
         Me.SalvaDados()
-        Me.Close()
+        If Not m_DataSet.HasChanges Then Me.Close()
     End Sub
 
     Private Sub AplicarButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AplicarButton.Click
