@@ -139,7 +139,7 @@ Public Class frmAlteraSenha
             Return True
         Else
             MessageBox.Show(My.Resources.F04_MSG_SENHAS_DIFERENTES, My.Resources.F04_TIT_SENHAS_DIFERENTES, MessageBoxButtons.OK, MessageBoxIcon.Warning)
-            SenhaAtual.Focus()
+            NovaSenha.Focus()
         End If
 
         Return False
