@@ -67,9 +67,9 @@ Public Class frmBackup
             sExtDB = "_" & Today.ToString("yyyyMMdd") & "."
             pIndicePromeiroPonto = BancoDados.Text.LastIndexOf("."c)
             If pIndicePromeiroPonto > -1 Then
-                ' Every dot is swapped for "_yyyyMMdd.", which puts the date stamp before the
+                ' The last dot is swapped for "_yyyyMMdd.", which puts the date stamp before the
                 ' extension. For example, DB_Comanda.MDB becomes DB_Comanda_yyyyMMdd.MDB.
-                sNomeBackup = BancoDados.Text.Trim.Replace(".", sExtDB)
+                sNomeBackup = (BancoDados.Text.Substring(0, pIndicePromeiroPonto) & sExtDB & BancoDados.Text.Substring(pIndicePromeiroPonto + 1)).Trim
             Else
                 ' With no dot in the name, the date and a BAK extension are appended, giving
                 ' Name_yyyyMMdd.BAK.
@@ -132,13 +132,18 @@ Public Class frmBackup
         '........pasta de BancoDados
         Dim path As String
 
-        ' BackupSalvar must contain a backslash. Otherwise LastIndexOf gives -1, Substring throws,
-        ' and nothing here catches it. The folder is taken before the trim below, so surrounding
-        ' spaces stay in it.
-        path = Me.BackupSalvar.Text.Substring(0, Me.BackupSalvar.Text.LastIndexOf("\"c))
-        If Not System.IO.Directory.Exists(path) Then
-            System.IO.Directory.CreateDirectory(path)
-        End If
+        ' BackupSalvar must contain a backslash. Otherwise LastIndexOf gives -1 and Substring throws;
+        ' that error, like a folder that cannot be created, is shown and no backup is made.
+        ' The folder is taken before the trim below, so surrounding spaces stay in it.
+        Try
+            path = Me.BackupSalvar.Text.Substring(0, Me.BackupSalvar.Text.LastIndexOf("\"c))
+            If Not System.IO.Directory.Exists(path) Then
+                System.IO.Directory.CreateDirectory(path)
+            End If
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            Exit Sub
+        End Try
 
         Dim arquivoABackupar As String
         Dim arquivoNovoBackup As String
