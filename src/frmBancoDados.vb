@@ -128,7 +128,8 @@ Public Class frmBancoDados
         ' CreateSubKey opens or creates, so even a read leaves the key behind. Each value sits in
         ' a subkey of its own name, e.g. ...\DataBase\Pedidos holds the value "Pedidos".
         Dk = My.Computer.Registry.CurrentUser.CreateSubKey(sSubKey)
-        Return Dk.GetValue(sKey, sValueDefault).ToString.Trim
+        LerRegistroWindows = Dk.GetValue(sKey, sValueDefault).ToString.Trim
+        Dk.Close()
 
     End Function
 
@@ -142,6 +143,7 @@ Public Class frmBancoDados
         sSubKey = kSubKey & "\" & sKey
         Dk = My.Computer.Registry.CurrentUser.CreateSubKey(sSubKey)
         Call Dk.SetValue(sKey, sValue)
+        Dk.Close()
 
     End Sub
 
