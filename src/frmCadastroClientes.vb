@@ -515,9 +515,8 @@ Public Class frmCadastroClientes
 
         Me.BindingNavigatorAddNewItem.Enabled = ((Me.BindingNavigatorAddNewItem.Enabled) AndAlso maPermissao(0))
         Me.BindingNavigatorDeleteItem.Enabled = ((Me.BindingNavigatorDeleteItem.Enabled) AndAlso maPermissao(2))
-        ' Save needs add permission for a new row, edit permission for a loaded one, or delete
-        ' permission.
-        Me.BindingNavigatorSaveItem.Enabled = ((Me.BindingNavigatorSaveItem.Enabled) AndAlso ((maPermissao(0) AndAlso mbAddNewItem) OrElse (maPermissao(1) AndAlso mbEditItem) OrElse maPermissao(2)))
+        ' Save needs add permission for a new row or edit permission for a loaded one.
+        Me.BindingNavigatorSaveItem.Enabled = ((Me.BindingNavigatorSaveItem.Enabled) AndAlso ((maPermissao(0) AndAlso mbAddNewItem) OrElse (maPermissao(1) AndAlso mbEditItem)))
 
         ' Flags are reset only when disabling, so callers must set them before calling with True.
         If Not bval Then
@@ -581,12 +580,12 @@ Public Class frmCadastroClientes
 
     Private Sub ListView1_KeyDown(sender As Object, e As KeyEventArgs) Handles ListView1.KeyDown
         If e.KeyValue = 13 Then
-            ListView1_Click(sender, New EventArgs)
+            If ListView1.SelectedItems.Count > 0 Then ListView1_Click(sender, New EventArgs)
 
-        ElseIf e.KeyValue = 46 Then
+        ElseIf e.KeyValue = 46 AndAlso ListView1.SelectedItems.Count > 0 Then
             ' Loads the selected customer first so the delete acts on it.
             ListView1_Click(sender, New EventArgs)
-            BindingNavigatorDeleteItem_Click(sender, New EventArgs)
+            If maPermissao(2) Then BindingNavigatorDeleteItem_Click(sender, New EventArgs)
 
         End If
     End Sub
