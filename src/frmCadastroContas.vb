@@ -464,7 +464,11 @@ Public Class frmCadastroContas
             Oper_Diversas.GravaVinculos(BindingSource1)
             BindingSource1.EndEdit()
 
+            Dim bRecusado As Boolean = m_DataSet.HasChanges AndAlso Desativada_CheckBox.Checked AndAlso ContaEstaAberta()
+
             SalvaDataSet()
+
+            If bRecusado Then Return
 
             ' Clearing the table after saving leaves the panel with no record until another is
             ' chosen.
@@ -628,9 +632,9 @@ Public Class frmCadastroContas
 
         BindingNavigatorAddNewItem.Enabled = BindingNavigatorAddNewItem.Enabled AndAlso maPermissao(0)
         BindingNavigatorDeleteItem.Enabled = BindingNavigatorDeleteItem.Enabled AndAlso maPermissao(2)
-        ' Save stays enabled with delete permission alone, because deletions are also written
-        ' through SalvaDataSet.
-        BindingNavigatorSaveItem.Enabled = BindingNavigatorSaveItem.Enabled AndAlso ((maPermissao(0) AndAlso mbAddNewItem) OrElse (maPermissao(1) AndAlso mbEditItem) OrElse maPermissao(2))
+        ' Save needs add permission for a new row or edit permission for a loaded one; the
+        ' delete button writes its deletion itself.
+        BindingNavigatorSaveItem.Enabled = BindingNavigatorSaveItem.Enabled AndAlso ((maPermissao(0) AndAlso mbAddNewItem) OrElse (maPermissao(1) AndAlso mbEditItem))
 
         ' Clearing both flags here is what lets MaxListViewButton_Click hide the panel again.
         If Not bval Then
@@ -782,7 +786,7 @@ Public Class frmCadastroContas
             ' Loads the selected record first, so the delete acts on the item the user
             ' highlighted.
             ListView1_Click(sender, New System.EventArgs)
-            BindingNavigatorDeleteItem_Click(sender, New System.EventArgs)
+            If maPermissao(2) Then BindingNavigatorDeleteItem_Click(sender, New System.EventArgs)
 
         End If
     End Sub
@@ -956,6 +960,9 @@ Public Class frmCadastroContas
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "AlteraTaxaServiço")
+            If oCnOleDB.State <> ConnectionState.Closed Then
+                oCnOleDB.Close()
+            End If
         End Try
 
     End Sub
