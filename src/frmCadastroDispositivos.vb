@@ -227,6 +227,7 @@ Public Class frmCadastroDispositivos
                     )
                     Case Windows.Forms.DialogResult.Yes
                         BindingNavigatorSaveItem_Click(BindingNavigatorSaveItem, New System.EventArgs())
+                        If m_DataSet.HasChanges Then e.Cancel = True
                     Case Windows.Forms.DialogResult.No
 
                     Case Else
@@ -371,7 +372,7 @@ Public Class frmCadastroDispositivos
     Private Sub BindingNavigatorDeleteItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorDeleteItem.Click
         On Error Resume Next
         If BindingSource1.Count > 0 Then
-            Dim strPK As String = m_DataSet.Tables(0).Rows(BindingSource1.Position).Item("id_device").ToString
+            Dim strPK As String = CType(BindingSource1.Current, DataRowView).Item("id_device").ToString
             If m_Inicial.MensagemExclusao(strPK) = System.Windows.Forms.DialogResult.Yes Then
                 ' A deletion is saved at once, and SalvaDataSet writes any other pending adds or
                 ' edits with it.
@@ -572,9 +573,8 @@ Public Class frmCadastroDispositivos
         ' cleared.
         BindingNavigatorAddNewItem.Enabled = If(BindingNavigatorAddNewItem.Enabled AndAlso maPermissao(0), True, False)
         BindingNavigatorDeleteItem.Enabled = If(BindingNavigatorDeleteItem.Enabled AndAlso maPermissao(2), True, False)
-        BindingNavigatorSaveItem.Enabled = If((BindingNavigatorSaveItem.Enabled AndAlso maPermissao(0) AndAlso mbAddNewItem) _
-            OrElse (BindingNavigatorSaveItem.Enabled AndAlso maPermissao(1) AndAlso mbEditItem) _
-            OrElse (BindingNavigatorSaveItem.Enabled AndAlso maPermissao(2)), True, False) 'indica que se clicou em add ou mudou conteúdo
+        BindingNavigatorSaveItem.Enabled = If(BindingNavigatorSaveItem.Enabled _
+            AndAlso (maPermissao(0) OrElse maPermissao(1)), True, False) 'habilitado conforme as permissões
 
         If bval = False Then
             mbAddNewItem = bval
