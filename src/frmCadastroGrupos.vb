@@ -191,7 +191,7 @@ Public Class frmCadastroGrupos
 
     Private Sub BindingNavigatorCancela_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BindingNavigatorCancela.Click
         'cancela ajustando o dataset com a fonte de dados
-        m_DataSet.AcceptChanges()
+        m_DataSet.RejectChanges()
         BindingSource1.CancelEdit()
         DataGridView1.CancelEdit()
         Call AtivaBotoes(False)
@@ -326,12 +326,12 @@ Public Class frmCadastroGrupos
         BindingNavigatorSaveItem.Enabled = bval
         BindingNavigatorCancela.Enabled = bval
 
-        ' Each button needs both the state and its permission. Save is also enabled by delete
-        ' permission alone, e.g. a user with only (2) gets Save whenever bval is True.
+        ' Each button needs both the state and its permission. Save needs add permission for a
+        ' new row or edit permission for an edited one; the delete button saves its deletion itself.
         BindingNavigatorAddNewItem.Enabled = (BindingNavigatorAddNewItem.Enabled And maPermissao(0))
         BindingNavigatorDeleteItem.Enabled = (BindingNavigatorDeleteItem.Enabled And maPermissao(2))
         BindingNavigatorSaveItem.Enabled = (BindingNavigatorSaveItem.Enabled And _
-            ((maPermissao(0) And mbAddNewItem) Or (maPermissao(1) And mbEditItem) Or (maPermissao(2))))
+            ((maPermissao(0) And mbAddNewItem) Or (maPermissao(1) And mbEditItem)))
 
         ' The flags are reset only when the buttons are switched off, e.g. after a save or a
         ' cancel.
