@@ -29,6 +29,9 @@ Public Class frmCadastroPapeis
 
    Private m_DataSet As DataSet = New DataSet
 
+   ' Indica que o último salvamento não foi concluído
+   Private m_bFalhaSalvar As Boolean
+
 #End Region
 
 #Region " Public Methods "
@@ -129,8 +132,10 @@ Public Class frmCadastroPapeis
                                      MessageBoxIcon.Question, _
                                      MessageBoxDefaultButton.Button1)
             Case Windows.Forms.DialogResult.Yes
-               ' The save shows its own errors and the form still closes after it.
+               ' The save shows its own errors; the form stays open if it fails.
+               m_bFalhaSalvar = False
                BindingNavigatorSaveItem_Click(Me.BindingNavigatorSaveItem, New System.EventArgs())
+               e.Cancel = m_bFalhaSalvar
 
             Case Windows.Forms.DialogResult.No
                ' Não faz "Update)" na tabela
@@ -168,7 +173,10 @@ Public Class frmCadastroPapeis
       BindingSource1.Position = BindingSource1.Count - 1
       ' The id cell is editable only until the next save or cancel sets it back.
       DataGridView1.Columns(0).ReadOnly = False
-      DataGridView1.Rows(Me.BindingSource1.Position).Cells(0).Value = ProximoCodigo(oCnOleDB, kNomeTabela, kCampoPrmKey)
+      Dim iProximo As Integer = CInt(ProximoCodigo(oCnOleDB, kNomeTabela, kCampoPrmKey))
+      Dim oMaior As Object = m_DataSet.Tables(0).Compute("MAX(" & kCampoPrmKey & ")", String.Empty)
+      If Not IsDBNull(oMaior) AndAlso CInt(oMaior) >= iProximo Then iProximo = CInt(oMaior) + 1
+      DataGridView1.Rows(Me.BindingSource1.Position).Cells(0).Value = iProximo
       DataGridView1.Focus()
       My.Computer.Keyboard.SendKeys("{TAB}", True)
    End Sub
@@ -182,6 +190,7 @@ Public Class frmCadastroPapeis
          SalvaDataSet()
 
       Catch erro As Exception
+         m_bFalhaSalvar = True
          MessageBox.Show(erro.Message)
 
       Finally
@@ -261,6 +270,7 @@ Public Class frmCadastroPapeis
             SalvaDados.SalvaDataSet(oCnOleDB, m_DataSet, kNomeTabela, Nothing, Nothing, Nothing)
 
          Catch erro As Exception
+            m_bFalhaSalvar = True
             MessageBox.Show(erro.Message, "frmCadastroPapeis.SalvaDataSet: papeis")
 
          Finally
