@@ -41,6 +41,7 @@ Partial Public Class frmCadastroProdutos
     Private m_filtro_reg As String = String.Empty
     Private mi_ult_grupo As Integer = 0
     Private mi_ult_local As Integer = 0
+    Private mbErroSalvar As Boolean = False                 'Indica que a última gravação falhou
 #End Region
 
     '' Variável que recebe a coluna da ListView clicada, para poder ordenar/carregar 
@@ -315,6 +316,7 @@ Partial Public Class frmCadastroProdutos
 
     Private Sub SalvaDataTable()
         '' SALVA CADASTRO DE PRODUTO
+        Me.mbErroSalvar = False
         ' Salva a DataTable se possuir alterações 
         If SalvaDados.DataTableHasChanges(Me.m_DataTable, CType(0, DataRowState)) Then
             ' The list position is saved before the save, because LerDados below clears and
@@ -328,6 +330,8 @@ Partial Public Class frmCadastroProdutos
                 If mbAddNewItem Then Me.ConfUltIndexCboBox(True)
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "SalvaDataTable")
+                Me.mbErroSalvar = True
+                Exit Sub
             Finally
                 m_Cn.Close()
             End Try
@@ -483,8 +487,10 @@ Partial Public Class frmCadastroProdutos
                 Oper_Diversas.GravaVinculos(BindingSource1)
                 BindingSource1.EndEdit()
                 SalvaDataTable()
-                m_DataTable.Clear()
-                Codigo.ReadOnly = Me.mbReadOnlyPK
+                If Not Me.mbErroSalvar Then
+                    m_DataTable.Clear()
+                    Codigo.ReadOnly = Me.mbReadOnlyPK
+                End If
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -620,11 +626,10 @@ Partial Public Class frmCadastroProdutos
                                                 Me.maPermissao(0)
         Me.BindingNavigatorDeleteItem.Enabled = Me.BindingNavigatorDeleteItem.Enabled AndAlso _
                                                 Me.maPermissao(2)
-        ' Save needs bval and either add+perm(0), edit+perm(1), or perm(2). The delete right alone
-        ' is enough to enable Save for any edit.
+        ' Save needs bval and either add+perm(0) or edit+perm(1).
         Me.BindingNavigatorSaveItem.Enabled = Me.BindingNavigatorSaveItem.Enabled AndAlso _
                                               ((Me.maPermissao(0) AndAlso Me.mbAddNewItem) OrElse _
-                                               (Me.maPermissao(1) AndAlso Me.mbEditItem) OrElse Me.maPermissao(2))
+                                               (Me.maPermissao(1) AndAlso Me.mbEditItem))
         ' The flags are reset only when deactivating. SalvaDataTable therefore reads mbAddNewItem
         ' in RetornaPosicaoListView before its final AtivaBotoes(False) clears it.
         If Not bval Then
@@ -799,7 +804,7 @@ Partial Public Class frmCadastroProdutos
         ElseIf e.KeyValue = 46 Then
             ' Delete loads the item first so the delete acts on that record.
             ListView1_Click(sender, New System.EventArgs)
-            BindingNavigatorDeleteItem_Click(sender, New System.EventArgs)
+            If Me.maPermissao(2) Then BindingNavigatorDeleteItem_Click(sender, New System.EventArgs)
         End If
     End Sub
 
