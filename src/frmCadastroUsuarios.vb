@@ -142,7 +142,7 @@ Public Class frmCadastroUsuarios
 
 
       Catch ex As Exception
-
+         MessageBox.Show(ex.Message, "frmCadastroUsuarios.CarregaCombox")
       Finally
          oCnOleDB.Close()
       End Try
