@@ -106,6 +106,7 @@ Partial Public Class frmComanda1
             If PermitidoExcluir(bConfirmaExclusao, bPedidoEnviadoAnteriormente) Then
                 Dim bExclusao As Boolean
                 Dim iExcluidos As Integer
+                Dim iIdxExcluidos As New System.Collections.Generic.List(Of Integer)
 
                 m_Cn.Open()
                 iExcluidos = 0
@@ -116,6 +117,7 @@ Partial Public Class frmComanda1
                                                 bConfirmaExclusao, Nothing)
                     If bExclusao Then
                         iExcluidos += 1
+                        iIdxExcluidos.Add(iIdxRow(i))
                     End If
                     i += 1
                 Next
@@ -125,7 +127,7 @@ Partial Public Class frmComanda1
                     DesmarcaFlagImpressa()
                     ' This must run before LerComanda. The row indexes in iIdxRow point into the
                     ' table as it was loaded before the deletion.
-                    DecideCancelaPedido(iIdxRow)
+                    DecideCancelaPedido(iIdxExcluidos.ToArray())
                     m_Inicial.MensStatusBar(My.Resources.F20_MSG_EXCLUIDOS_PROD_SELEC)
                 End If
                 LerComanda(Not bConfirmaExclusao)
@@ -210,6 +212,7 @@ Partial Public Class frmComanda1
     Private Sub DecideCancelaPedido(ByRef aIdxRow() As Integer)
         Dim bPedidoRemovido As Boolean = False
         For Each iIdxRow As Integer In aIdxRow
+            bPedidoRemovido = False
             With mDtComanda.Rows(iIdxRow)
                 ' A numbered order gets a cancellation slip only within the place's time limit.
                 ' After that limit only its order fields are cleared.
