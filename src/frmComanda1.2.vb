@@ -124,9 +124,10 @@ Partial Public Class frmComanda1
                                      m_Cn,
                                      mbListarProdGrupalizado)
 
-        ' If the product list is empty this throws, and the Catch skips permissions, Timer1, the
-        ' status update and the field setup below.
-        Produtos_ListView.Items.Item(0).Selected = True
+        ' The first product is selected only when the product list is not empty.
+        If Produtos_ListView.Items.Count > 0 Then
+          Produtos_ListView.Items.Item(0).Selected = True
+        End If
 
         'ler permissões
         LerPermissoes()
