@@ -146,8 +146,8 @@ Partial Public Class frmComanda1
                 ' Tab moves focus on, and CodigoProduto_TextBox_LostFocus then looks up the
                 ' product.
                 SendKeys.Send("{TAB}")
-                If e.KeyCode = Keys.None Then
-                    e.Handled = True
+                If e.KeyCode = Keys.Enter Then
+                    e.SuppressKeyPress = True
                 End If
             End If
         ElseIf e.KeyCode = Keys.Down AndAlso mbProdutoExiste Then
@@ -158,8 +158,8 @@ Partial Public Class frmComanda1
     Private Sub AvancaCampo_KeyDown(sender As Object, e As KeyEventArgs) Handles Quantidade_TextBox.KeyDown, Preco_TextBox.KeyDown, TaxaServico_TextBox.KeyDown
         If e.KeyCode = Keys.Enter Then
             SendKeys.Send("{TAB}")
-            If e.KeyCode = Keys.None Then
-                e.Handled = True
+            If e.KeyCode = Keys.Enter Then
+                e.SuppressKeyPress = True
             End If
         ElseIf e.KeyCode = Keys.Up Then
             CodigoProduto_TextBox.Focus()
@@ -539,16 +539,23 @@ Partial Public Class frmComanda1
         mdtProduto.Clear()
 
         'BUSCA NO BANCO DE DADOS - SIMPLES CONSULTA
-        m_Cn.Open()
-        Using cmd As New OleDb.OleDbCommand
-            'PARÂMETROS DE CONFIGURAÇÃO FIXOS
-            cmd.Connection = m_Cn
-            cmd.CommandType = CommandType.Text
-            cmd.CommandText = Comando
-            cmd.Parameters.AddWithValue("@Id_Produto", CodigoProduto)
-            mdtProduto = GetDataTable(cmd)
-        End Using
-        m_Cn.Close()
+        Dim bFechaConexao As Boolean = False
+        If m_Cn.State <> ConnectionState.Open Then
+            m_Cn.Open()
+            bFechaConexao = True
+        End If
+        Try
+            Using cmd As New OleDb.OleDbCommand
+                'PARÂMETROS DE CONFIGURAÇÃO FIXOS
+                cmd.Connection = m_Cn
+                cmd.CommandType = CommandType.Text
+                cmd.CommandText = Comando
+                cmd.Parameters.AddWithValue("@Id_Produto", CodigoProduto)
+                mdtProduto = GetDataTable(cmd)
+            End Using
+        Finally
+            If bFechaConexao Then m_Cn.Close()
+        End Try
 
         'REMOVE OS EVENTOS DO CONTROLE
         Call RemoveEvento(True)
@@ -620,8 +627,8 @@ Partial Public Class frmComanda1
         Preco_TextBox.TabStop = mbPrecoZero
 
         If mbPrecoZero Then
-            ' For zero-priced products, whatever the user already typed is left as is.
-            Preco_TextBox.Text = Preco_TextBox.Text
+            ' For zero-priced products, the box is cleared so the sale price must be typed.
+            Preco_TextBox.Text = String.Empty
         Else
             Preco_TextBox.Text = FormatoMonetario(dbPreco, 2)
         End If
