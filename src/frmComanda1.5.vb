@@ -178,7 +178,7 @@ Partial Public Class frmComanda1
         Dim iIdContaOrig As Integer
         Const OPExcluir As Integer = 5
 
-        On Error Resume Next
+        On Error GoTo Erro_DragDrop
         'soltando o item sobre a coleção de produtos
         'ou item de produto
         If sender Is Nothing Then Exit Sub
@@ -233,6 +233,9 @@ Partial Public Class frmComanda1
                 End If
             End If
         End If
+        Exit Sub
+Erro_DragDrop:
+        MessageBox.Show(Err.Description, My.Resources.F20_TIT_TRANSF_ENTRE_CONTAS, MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
     ''' <summary>
