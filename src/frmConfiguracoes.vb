@@ -124,10 +124,11 @@ Public Class frmConfiguracoes
                 AssociarDataBinging()
 
                 If m_DataTable.Rows.Count = 0 Then
-                    BindingSource1.AddNew()
+                    Dim drvNova As DataRowView = CType(BindingSource1.AddNew(), DataRowView)
                     ' A new row gets key 1 so the WHERE Id = 1 above finds it on the next load. It
                     ' is saved at once, before any edit.
-                    m_DataTable.Rows(0).Item(kCampoPrmKey) = 1
+                    drvNova.Item(kCampoPrmKey) = 1
+                    m_Cn.Close()
                     SalvaDadosTabela()
                 End If
                 '-- Seleciona a última aba para não dar erro na figura, na primeira vez que é aberto
@@ -450,7 +451,7 @@ Public Class frmConfiguracoes
         '-------------------------------------------------------------------
 
         If DataTableHasChanges(m_DataTable, CType(0, DataRowState)) Then
-            ' Any exception ends the save here with no message. Finally still closes the
+            ' Any exception ends the save here and shows its message. Finally still closes the
             ' connection.
             Try
                 m_Cn.Open()
@@ -475,6 +476,7 @@ Public Class frmConfiguracoes
 
                 MDIParent1.LerDadosParametros(1)
             Catch ex As Exception
+                MessageBox.Show(ex.Message, "frmConfiguracoes.SalvaDataTable")
             Finally
                 m_Cn.Close()
             End Try
@@ -493,7 +495,7 @@ Public Class frmConfiguracoes
 
     ''' <summary>
     ''' Inserts a row keyed by the computer id with backup defaults, only when no row with that Id
-    ''' exists. Errors are dropped and the connection is closed.
+    ''' exists. Errors show a message and the connection is closed.
     ''' </summary>
     Private Sub IncluiIdParametros(ByVal Id_Computador As Integer)
         '-------------------------------------------------------------------
@@ -532,6 +534,7 @@ Public Class frmConfiguracoes
                 End If
             End Using
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "frmConfiguracoes.IncluiIdParametros")
         Finally
             m_Cn.Close()
         End Try
