@@ -190,6 +190,8 @@ Public Class frmDebitoCliente
     'Rotina de saida do programa
     '     chama form anterior
     Private Sub frmDebitoCliente_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+        ' Any close that did not post the whole amount reports the current total as still due.
+        mSaldoDebito = mTotalDebito
         ConfigForm.SalvaPosicaoForm(Me, maDimensaoForm)
     End Sub
 
@@ -603,6 +605,7 @@ Public Class frmDebitoCliente
             ' remainder the new total, clears all six rows and lets staff charge it to other
             ' accounts. For example, a total of 100 with 70 posted becomes a new total of 30.
             If mSaldoDebito = 0 Then
+                mTotalDebito = 0
                 Me.Close()
             Else
                 mTotalDebito = mSaldoDebito
@@ -623,6 +626,7 @@ Public Class frmDebitoCliente
 
         Catch ex As Exception
             ' On any error the form stays open, and mSaldoDebito keeps the value set by DadosOk.
+            If m_cn IsNot Nothing Then m_cn.Close()
             MessageBox.Show(ex.Message, "frmDebitoCliente.DebitarCC")
         End Try
 
