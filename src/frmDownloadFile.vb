@@ -72,6 +72,8 @@ Public Class frmDownloadFile
         Catch ex As Exception
             _download_Ok = False
             MessageBox.Show(ex.Message, "Download")
+            Me.DialogResult = DialogResult.No
+            Me.Close()
         End Try
 
     End Sub 'Fecha função
