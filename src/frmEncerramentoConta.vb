@@ -1786,7 +1786,7 @@ Public Class frmEncerramentoConta
         'Testes para verificar o conteúdo de TaxaDesconto
         Dim ValorDebitoDesconto As Decimal = 0
         Dim ValorDesconto As Decimal = CToDec(TaxaDesconto.Text)
-        If ValorDesconto < 0 Then Math.Abs(ValorDesconto)
+        If ValorDesconto < 0 Then ValorDesconto = Math.Abs(ValorDesconto)
         If ValorDesconto > 100 Then ValorDesconto = 100 : TaxaDesconto.Text = ValorDesconto.ToString
 
         Dim i_idx As Integer = CToInt(TaxaDesconto.Tag, 0)
