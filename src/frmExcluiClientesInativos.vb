@@ -55,12 +55,17 @@ Public Class frmExcluiClientesInativos
                 Throw New Exception("")
             End If
 
-            ' The password is asked only after the month count passes.
-            Return SenhaAdmPrincipalOk()
-
         Catch ex As Exception
             Me.Meses_TextBox.Text = "12"
             MessageBox.Show("Atenção: O limite mínimo para o número de meses são 12.")
+            Return False
+        End Try
+
+        ' The password is asked only after the month count passes.
+        Try
+            Return SenhaAdmPrincipalOk()
+        Catch ex As Exception
+            MessageBox.Show("Erro ao verificar a senha: " & ex.Message)
             Return False
         End Try
 
@@ -92,13 +97,17 @@ Public Class frmExcluiClientesInativos
 
                 ' OleDb binds parameters by position, so this order must match the placeholders in
                 ' the SQL.
-                Oper_Dados.ExecutaSQL(conexao_OleDb, sql, "@Id_Limite", 200000, "@DataLimite", dataLimite)
-                conexao_OleDb.Close()
+                Try
+                    Oper_Dados.ExecutaSQL(conexao_OleDb, sql, "@Id_Limite", 200000, "@DataLimite", dataLimite)
+                Finally
+                    conexao_OleDb.Close()
+                End Try
                 MessageBox.Show("Processada a exclusão de clientes inativos, se for o caso.")
 
             End If
 
         Catch ex As Exception
+            MessageBox.Show("Erro na exclusão de clientes inativos: " & ex.Message)
         End Try
 
     End Sub
