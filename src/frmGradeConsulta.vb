@@ -280,6 +280,7 @@ Public Class frmGradeConsulta
 
                     ' acumular colunas
                     For nCol As Integer = 0 To .Rows.Count - 1
+                        If Me.msTabela.Equals("TotaisContasFechadas") AndAlso Converte.CToDec(.Rows(nCol).Cells("Id_Comanda").Value) = -1 Then Continue For
                         dTotal += Converte.CToDec(.Rows(nCol).Cells(nColValor).Value)
                     Next nCol
 
@@ -369,7 +370,7 @@ Public Class frmGradeConsulta
 
                     sTitulo = "Id_" & Oper_String.FirstCharToUpper(My.Resources.F10_TIT_COL_GARCOM).Trim
                     Me.m_DataTable.Columns("id_garcom").ColumnName = sTitulo
-                    .Columns("id_garcom").Width = 65
+                    .Columns(sTitulo).Width = 65
 
                     sTitulo = "Id_" & Oper_String.FirstCharToUpper(My.Resources.F27_TIT_PRODUTO).Trim
                     Me.m_DataTable.Columns("id_produto").ColumnName = sTitulo
