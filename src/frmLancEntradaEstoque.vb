@@ -158,8 +158,8 @@ Public Class frmLancEntradaEstoque
         If e.KeyCode = Keys.Enter Then
             ' Enter moves to the next field, like Tab.
             SendKeys.Send("{TAB}")
-            If e.KeyCode = Keys.None Then
-                e.Handled = True
+            If e.KeyCode = Keys.Enter Then
+                e.SuppressKeyPress = True
             End If
         End If
     End Sub
@@ -283,7 +283,11 @@ Public Class frmLancEntradaEstoque
             ' The field values are first written into the row shown now. An edit made before
             ' picking another row stays in m_DataTable as a modified row until it is saved or
             ' cleared.
-            TransfereDados(m_Index)
+            Try
+                TransfereDados(m_Index)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "frmLancEntradaEstoque.LerRegistro 0")
+            End Try
             m_Index = FindInPrimaryKeyColumn(m_DataTable, Id)
         End If
         ' -1 means the row isn't in m_DataTable yet, so it is fetched. The fetched row is added to
@@ -418,6 +422,11 @@ Public Class frmLancEntradaEstoque
 
     Private Function DadosOk() As Boolean
         DadosOk = False
+        If m_IdProduto.Equals(-1) Then
+            MessageBox.Show(My.Resources.F28_MSG_PROD_NAO_CADASTRADO)
+            Codigo_TextBox.Focus()
+            Exit Function
+        End If
         Dim data As Date
         Try
             ' CDate reads the text with the current culture. Text it can't convert stops the save
