@@ -53,8 +53,8 @@ Public Class frmLimpaLancCCorrente
             ' current balances.
             AtualizaSaldosTodoCC(cn, False)
 
+            Dim dr As OleDb.OleDbDataReader = Nothing
             Try
-                Dim dr As OleDb.OleDbDataReader
 
                 Dim sSql As String = "SELECT DISTINCT Id_Cliente " _
                                    & "FROM ContaCorrente " _
@@ -75,6 +75,9 @@ Public Class frmLimpaLancCCorrente
                 Cancelar_Button.Focus()
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "frmLimpaLancCCorrente.ProcessaLimpeza")
+            Finally
+                If dr IsNot Nothing AndAlso Not dr.IsClosed Then dr.Close()
+                cn.Close()
             End Try
         End If
         Cursor.Current = Cursors.Default
