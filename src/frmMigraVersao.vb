@@ -805,6 +805,8 @@ Public Class frmMigraVersao
             sSQL = "INSERT INTO Clientes (Id_Cliente, Nome) VALUES (@Id_Cliente, " & _
                    "'Inserido p/migrar versao 1.1')"
             Call ExecutaSQL(cn2, sSQL, "@Id_Cliente", myrow("Id_Conta"))
+            sSQL = "UPDATE Clientes SET Codigo = Id_Cliente WHERE Id_Cliente = @Id_Cliente"
+            Call ExecutaSQL(cn2, sSQL, "@Id_Cliente", myrow("Id_Conta"))
           End If
           dtr.Close()
           x += 1
