@@ -101,8 +101,8 @@ Public Class frmPermissaoMenu
             Id_Papel = 0
             Id_Objeto = 0
 
-            ' Roles are top-level nodes beside the root node. Below each role, the four nested
-            ' loops cover the deepest level AdicionaNivel can produce (n2 = 5).
+            ' Roles are top-level nodes beside the root node. Below each role, the six nested
+            ' loops cover the deepest level AdicionaNivel can produce (n2 = 6).
             For Each Node1 As TreeNode In TreeView1.Nodes
                 Id_Papel = Node1.Tag
                 For Each Node2 As TreeNode In Node1.Nodes
@@ -130,6 +130,18 @@ Public Class frmPermissaoMenu
                                 If Id_Objeto > 100 Then
                                     If Not Node5.Checked Then IncluiOuAlteraDT(dt, Id_Papel, Id_Objeto, Node5.Checked)
                                 End If
+                                For Each Node6 As TreeNode In Node5.Nodes
+                                    Id_Objeto = Node6.Tag
+                                    If Id_Objeto > 100 Then
+                                        If Not Node6.Checked Then IncluiOuAlteraDT(dt, Id_Papel, Id_Objeto, Node6.Checked)
+                                    End If
+                                    For Each Node7 As TreeNode In Node6.Nodes
+                                        Id_Objeto = Node7.Tag
+                                        If Id_Objeto > 100 Then
+                                            If Not Node7.Checked Then IncluiOuAlteraDT(dt, Id_Papel, Id_Objeto, Node7.Checked)
+                                        End If
+                                    Next
+                                Next
                             Next
                         Next
                     Next
@@ -186,13 +198,19 @@ Public Class frmPermissaoMenu
                 m_DataSet.AcceptChanges()
 
                 ' This must run after the UPDATE pass. Rows loaded from the table but not
-                ' revisited during this save still carry existe = False from CarregaTreeView, and
+                ' revisited during this save still carry existe = False from CarregaTreeView or the last save, and
                 ' the UPDATE writes that to the table. This statement then removes them. For
                 ' example, role 3 had items 205 and 310 blocked, and the administrator now allows
                 ' 310. Item 205 is refreshed with existe True and kept, while the row for 310 is
                 ' written with existe 0 and then deleted here.
                 Dim strSql As String = String.Format("DELETE FROM {0} WHERE existe = 0", kTabela)
                 ExecutaSQL(cmd, strSql, True)
+                For Each row As DataRow In m_DataSet.Tables(0).Select("existe = False")
+                    m_DataSet.Tables(0).Rows.Remove(row)
+                Next
+                For Each row As DataRow In m_DataSet.Tables(0).Rows
+                    row.Item("existe") = False
+                Next
                 cmd.Dispose()
 
                 MessageBox.Show(My.Resources.Resources.F32_MSG_ALTERACOES_SALVAS, My.Resources.Resources.F32_TIT_SALVO_PERMISSOES)
@@ -525,7 +543,7 @@ Public Class frmPermissaoMenu
     End Sub
 
     ''' <summary>
-    ''' Counts how many drop-down owners lie above the item, up to four. A top-level menu item gives
+    ''' Counts how many drop-down owners lie above the item, up to five. A top-level menu item gives
     ''' n1 = 0, n2 = 1. If a chain member is missing, the exception is swallowed and the levels
     ''' counted so far are kept.
     ''' </summary>
@@ -547,7 +565,7 @@ Public Class frmPermissaoMenu
                             n1 += 1
                             n2 += 1
 
-                            If menu.OwnerItem.OwnerItem.OwnerItem.IsOnDropDown Then
+                            If menu.OwnerItem.OwnerItem.OwnerItem.OwnerItem.IsOnDropDown Then
                                 n1 += 1
                                 n2 += 1
                             End If
