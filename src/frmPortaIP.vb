@@ -57,7 +57,7 @@ Public Class frmPortaIP
     Private Sub ComandaAndroid_LinkLabel_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles ComandaAndroid_LinkLabel.LinkClicked
         Try
 
-            System.Diagnostics.Process.Start(url1, url1)
+            System.Diagnostics.Process.Start(url1)
 
             e.Link.Visited = True
 
@@ -71,7 +71,7 @@ Public Class frmPortaIP
     Private Sub PedidoCelular_LinkLabel_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles PedidoCelular_LinkLabel.LinkClicked
         Try
 
-            System.Diagnostics.Process.Start(url2, url2)
+            System.Diagnostics.Process.Start(url2)
 
             e.Link.Visited = True
 
