@@ -279,7 +279,11 @@ Public Class frmQuadroClientes
             oDT.Dispose()
 
         Catch ex As Exception
-
+            m_Cn.Close()
+            ' The refresh timer waits until the form is activated again, so a lasting error shows
+            ' one message instead of one per tick.
+            Timer1.Stop()
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
