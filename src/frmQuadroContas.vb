@@ -12,6 +12,7 @@ Public Class frmQuadroContas
     Private maDimensaoForm() As Integer = {20, 50, 550, 850}
     Private msFormText As String = Me.Text
     Private IndexLstView As Integer = -1
+    Private IdContaRenomear As Object = Nothing
 
     Public WriteOnly Property Origem() As Integer
         Set(ByVal Value As Integer)
@@ -395,6 +396,7 @@ Public Class frmQuadroContas
 
             Me.NomeConta_ToolStripTextBox.Visible = True
 
+            IdContaRenomear = Me.ListView1.SelectedItems(0).Tag
             IndexLstView = Me.ListView1.SelectedItems(0).Index
 
             ' The menu, closed by the click, is shown again once the click is over, with the focus in
@@ -409,7 +411,7 @@ Public Class frmQuadroContas
 
     Private Sub NomeConta_ToolStripTextBox_TextChanged(sender As Object, e As EventArgs) Handles NomeConta_ToolStripTextBox.TextChanged
         If IndexLstView > -1 Then
-            Me.NomeConta_ToolStripTextBox.Tag = Me.ListView1.Items(IndexLstView).Tag
+            Me.NomeConta_ToolStripTextBox.Tag = IdContaRenomear
         End If
     End Sub
 
@@ -441,7 +443,9 @@ Public Class frmQuadroContas
             If IndexLstView > -1 Then
                 ' The item text is the name column (eSubItem.xNome = 0), so the board shows the
                 ' new name without a reload.
-                Me.ListView1.Items(IndexLstView).Text = Me.NomeConta_ToolStripTextBox.Text
+                For Each item As ListViewItem In Me.ListView1.Items
+                    If Object.Equals(item.Tag, Me.NomeConta_ToolStripTextBox.Tag) Then item.Text = Me.NomeConta_ToolStripTextBox.Text
+                Next
             End If
 
         Catch ex As Exception
