@@ -162,7 +162,8 @@ Public Class frmQuadroDesativadas
             dt.Dispose()
 
         Catch ex As Exception
-
+            Timer1.Stop()
+            MessageBox.Show(ex.Message, "frmQuadroDesativadas.CarregaContas")
         Finally
             Try
                 m_Cn.Close()
@@ -277,7 +278,7 @@ Public Class frmQuadroDesativadas
 
                 m_Cn.Close()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message, "frmQuadroDesativadas.AtivaConta")
             End Try
             ' The list reloads even if the update failed. After a successful update, the activated
             ' account drops out of the list.
@@ -314,6 +315,7 @@ Public Class frmQuadroDesativadas
                 'SETA O NOVO NOME MESMO SEM RECARREGAR DO BANCO DE DADOS
                 ListView1.SelectedItems(0).Text = NomeConta_ToolStripTextBox.Text
             Catch ex As Exception
+                MessageBox.Show(ex.Message, "frmQuadroDesativadas.SalvaNomeContaMenuContexto")
             Finally
                 m_Cn.Close()
                 Me.ContextMenuStrip1.Close()
