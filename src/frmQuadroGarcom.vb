@@ -143,8 +143,8 @@ Public Class frmQuadroGarcom
 
     Private Sub ListView1_Click(sender As Object, e As EventArgs) Handles ListView1.Click
         Try
-            ' With no item selected SelectedItems(0) throws, and the empty Catch ends the click
-            ' without any action.
+            ' With no item selected SelectedItems(0) throws, and the Catch ends the click
+            ' without any action or message.
             Dim miId_Garcom As Integer = CInt(ListView1.SelectedItems(0).Tag)
             Dim msNome_Garcom As String = ListView1.SelectedItems(0).Text.Trim
 
@@ -182,7 +182,7 @@ Public Class frmQuadroGarcom
             End If
 
         Catch ex As Exception
-
+            If ListView1.SelectedItems.Count > 0 Then MessageBox.Show(ex.Message, "frmQuadroGarcom.ListView1_Click")
         End Try
     End Sub
 
