@@ -142,7 +142,7 @@ Public Class frmQuadroGarcomClientes
         '
     End Sub
     Private Sub SplitContainer1_SplitterMoving(sender As Object, e As SplitterCancelEventArgs) Handles SplitContainer1.SplitterMoving
-        miSplitterDistance = SplitContainer1.SplitterDistance
+        miSplitterDistance = e.SplitX
         '
         BindingNavigator1.GripMargin = New Padding(6, 6, miSplitterDistance, 6)
         MensStatusBar("width: panel1 = " & SplitContainer1.Panel1.Width.ToString & ";  panel2 = " & SplitContainer1.Panel2.Width.ToString)
@@ -316,6 +316,7 @@ Public Class frmQuadroGarcomClientes
         ' click pelo "Enter" ou direto num determinado item do listview)
         Call ZeraTimer()
         '
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         m_IdGarcom = CType(ListView1.SelectedItems(0).Tag, Integer)
         m_NomeGarcom = ListView1.SelectedItems(0).Text
         '
@@ -335,7 +336,9 @@ Public Class frmQuadroGarcomClientes
         '
         Call SelecFormComanda.SelecionaViaListView(m_Cn, ListView2, mi_Origem, m_IdGarcom, m_NomeGarcom, mb_ShowMultiplasComandas, FormWindowState.Normal)
         '
-        CodigoCliente_ToolStripTextBox.Text = ListView2.SelectedItems(0).Text
+        If ListView2.SelectedItems.Count > 0 Then
+            CodigoCliente_ToolStripTextBox.Text = ListView2.SelectedItems(0).Text
+        End If
         '
     End Sub
     Private Sub ListView2_KeyDown(sender As Object, e As KeyEventArgs) Handles ListView2.KeyDown
