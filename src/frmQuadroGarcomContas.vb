@@ -96,6 +96,7 @@ Public Class frmQuadroGarcomContas
             m_cn.Close()
 
         Catch ex As Exception
+            If m_cn IsNot Nothing Then m_cn.Close()
             MessageBox.Show(ex.Message, "frmQuadroGarcomContas.Load")
         End Try
     End Sub
@@ -165,7 +166,7 @@ Public Class frmQuadroGarcomContas
     Private Sub SplitContainer1_SplitterMoving(sender As System.Object, e As System.Windows.Forms.SplitterCancelEventArgs) _
         Handles SplitContainer1.SplitterMoving
 
-        miSplitterDistance = SplitContainer1.SplitterDistance
+        miSplitterDistance = If(SplitContainer1.Orientation = Orientation.Vertical, e.SplitX, e.SplitY)
         m_Inicial.MensStatusBar("width: panel1 = " & _
                                 SplitContainer1.Panel1.Width.ToString & _
                                 ";  panel2 = " & _
@@ -257,6 +258,7 @@ Public Class frmQuadroGarcomContas
     Private Sub ListView1_Click(sender As Object, e As EventArgs) Handles ListView1.Click
         ZeraTimer()
 
+        If ListView1.SelectedItems.Count = 0 Then Exit Sub
         m_IdGarcom = CInt(ListView1.SelectedItems(0).Tag)
         m_NomeGarcom = ListView1.SelectedItems(0).Text
 
