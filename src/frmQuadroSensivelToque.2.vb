@@ -142,6 +142,7 @@ Partial Public Class frmQuadroSensivelToque
 
         GetDadosConfig(1, w_btn, h_btn, f_size_btn)
 
+        DescartaBotoes(FlowLayoutPanel1)
         FlowLayoutPanel1.Controls.Clear()
 
         ' The filter id_garcom > 0 keeps any staff id from colliding with the Tag 0 used by return
@@ -198,6 +199,7 @@ Partial Public Class frmQuadroSensivelToque
 
         GetDadosConfig(2, w_btn, h_btn, f_size_btn, ini_id, fim_id)
 
+        DescartaBotoes(FlowLayoutPanel2)
         FlowLayoutPanel2.Controls.Clear()
 
         Dim strsql As String = "SELECT id_conta, nome, aberta, taxaservico FROM Contas WHERE NOT desativada AND id_conta BETWEEN {0} AND {1} ORDER BY nome"
@@ -232,6 +234,7 @@ Partial Public Class frmQuadroSensivelToque
 
         GetDadosConfig(3, w_btn, h_btn, f_size_btn)
 
+        DescartaBotoes(FlowLayoutPanel3)
         FlowLayoutPanel3.Controls.Clear()
 
         ' Only groups that have at least one active product with a price above zero get a button,
@@ -312,12 +315,26 @@ Partial Public Class frmQuadroSensivelToque
             m_cn.Close()
         End Try
 
-        Return dt
+        ' GetDataTable gives Nothing when the query fails; callers get an empty table instead.
+        Return If(dt, New DataTable)
 
     End Function
 
+    ''' <summary>
+    ''' Disposes the panel's buttons with the font each was given, which also removes them.
+    ''' </summary>
+    Private Sub DescartaBotoes(ByVal painel As FlowLayoutPanel)
+        For i As Integer = painel.Controls.Count - 1 To 0 Step -1
+            Dim c As Control = painel.Controls(i)
+            Dim f As Font = c.Font
+            c.Dispose()
+            f.Dispose()
+        Next
+    End Sub
+
     Private Sub getProdutos(ByVal id_grupo As Integer)
 
+        DescartaBotoes(FlowLayoutPanel4)
         FlowLayoutPanel4.Controls.Clear()
 
         ' Tables in m_ds_prod are named with the group id as text in getTableProdutos, so this
@@ -449,6 +466,8 @@ Partial Public Class frmQuadroSensivelToque
         Dim ini_id As Integer = Convert.ToInt32(ini_bt_2.Text), fim_id As Integer = Convert.ToInt32(fim_bt_2.Text)
         strsql = String.Format(strsql, ini_id, fim_id)
         Dim dt As DataTable = lerDadosTabela(strsql)
+        ' A failed read gives a table without columns; the buttons then keep what they show.
+        If dt.Columns.Count = 0 Then Exit Sub
         dt.PrimaryKey = New DataColumn() {dt.Columns.Item("id_conta")}
         Dim bt As Button, dr() As DataRow, aberta As Boolean, id_conta As Integer
 
