@@ -107,7 +107,7 @@ Partial Public Class frmQuadroSensivelToque
                 If qtd <= 0 Then
                     MessageBox.Show(My.Resources.F20_MSG_SEM_SALDO_ESTOQUE + Space(1) + qtd.ToString, My.Resources.F20_TIT_SEM_SALDO_ESTOQUE, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     ExisteEstoque = False
-                ElseIf CDbl(Quantidade_TextBox.Text) > qtd Then
+                ElseIf CToDec(Quantidade_TextBox.Text) > qtd Then
                     MessageBox.Show(My.Resources.F20_MSG_SALDO_ESTOQUE_INSUF + Space(1) + qtd.ToString, My.Resources.F20_TIT_SEM_SALDO_ESTOQUE, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     ExisteEstoque = False
                 End If
@@ -246,7 +246,7 @@ Partial Public Class frmQuadroSensivelToque
     End Sub
 
     Private Sub SalvaObsPedido()
-        lv_item.SubItems(3).Text = Obs_TextBox.Text.Trim
+        If Obs_TextBox.Visible Then lv_item.SubItems(3).Text = Obs_TextBox.Text.Trim
         MostraObsText(False)
     End Sub
 
