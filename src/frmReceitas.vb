@@ -232,6 +232,7 @@ Public Class frmReceitas
 
         cnDestino = Nothing
         If Conexao.AbreConexaoBancoDados(cnDestino, True, stringConexao) Then
+            Try
             ' Nome is aliased as Produto to match the column name in Receitas.
             sSQL = "SELECT Id_Produto, Nome AS Produto, Receita FROM Produtos WHERE NOT ISNULL(Receita);"
 
@@ -266,11 +267,15 @@ Public Class frmReceitas
             ' Produtos. The result replaces the whole auxiliary table.
             dtReceita.Merge(dtReceitasAdd, True)
             SalvaDados.SalvaDataTable(cnDestino, dtReceita, "Receitas", Nothing, Nothing, Nothing)
-            cnDestino.Close()
             MessageBox.Show("A transferência das receitas para o banco de dados auxiliar, foi processada com exito!",
                                 "Transferência de Receitas",
                                 MessageBoxButtons.OK,
                                 MessageBoxIcon.Information)
+            Catch ex As Exception
+                MessageBox.Show(ex.Message, "frmReceitas.TranfereRegistros")
+            Finally
+                cnDestino.Close()
+            End Try
         Else
             MessageBox.Show("O banco de dados Receitas.MDB não foi encontrado na pasta de pedidos. Favor copiar o banco de dados na pasta de pedidos para poder transferir as receitas.",
                             "Banco de dados de receitas", MessageBoxButtons.OK, MessageBoxIcon.Error)
