@@ -99,9 +99,13 @@ Public Class frmReportView
                 Dim FinanceiroCnn As OleDbConnection = Nothing
                 Dim bRet As Boolean = Conexao.AbreConexaoBancoDados(FinanceiroCnn, True, Nothing)
                 If bRet Then
-                    Dim da As OleDbDataAdapter = New OleDbDataAdapter(_StrSql, FinanceiroCnn)
-                    da.Fill(_DataTable)
-                    FinanceiroCnn.Close()
+                    Try
+                        Using da As OleDbDataAdapter = New OleDbDataAdapter(_StrSql, FinanceiroCnn)
+                            da.Fill(_DataTable)
+                        End Using
+                    Finally
+                        FinanceiroCnn.Close()
+                    End Try
                 Else
                     _DataTable = Nothing
                 End If
