@@ -175,7 +175,7 @@ Public Class frmRetiradaCaixa
                     vy = dYPadrao + Acrescimos * 47
                     AddNewLabelItem(vx, dXCodigo, vy, aNomeItem(i))
                     AddNewLabelValor(vx, 1, dXItem, vy, dValor)
-                    AddNewTextBox(vx, dXAcumulado, vy, dValor)
+                    AddNewTextBox(vx, dXAcumulado, vy, dValor, i)
                     AddNewLabelValor(vx, 2, dXRetirada, vy, 0)
                     j += 1
                 Else
@@ -456,7 +456,7 @@ Public Class frmRetiradaCaixa
 
     End Sub
 
-    Private Sub AddNewTextBox(ByVal Numero As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal Valor As Decimal)
+    Private Sub AddNewTextBox(ByVal Numero As Integer, ByVal X As Integer, ByVal Y As Integer, ByVal Valor As Decimal, ByVal idx As Integer)
 
         Dim txtDynamic As TextBox
 
@@ -474,8 +474,8 @@ Public Class frmRetiradaCaixa
                 .Location = New Point(X, Y)
                 .TabIndex = Numero
                 .Tag = Numero
-                .Text = Converte.Mascara(Valor, 0, False, 0)
-                .ReadOnly = Not aRetiradaParcial(Numero)
+                .Text = If(mbOpcaoRetirada, Converte.Mascara(Valor, 0, False, 0), String.Empty)
+                .ReadOnly = Not aRetiradaParcial(idx)
             End With
 
             Panel1.Controls.Add(txtDynamic)
@@ -764,6 +764,13 @@ Public Class frmRetiradaCaixa
 
             'Atribuir dados da RETIRADA (TextBox) para a tabela "SaldoCaixa". Registro = 41
             SomaTotal = 0
+
+            ' Items not shown on screen have no movement in this operation.
+            For Each dcValor As DataColumn In dtSaldoCaixa41.Columns
+                If dcValor.ColumnName.StartsWith("Valor") Then
+                    drNew.Item(dcValor.ColumnName) = 0D
+                End If
+            Next
 
             For i = 0 To miQuantReg
                 dValorOriginal = Me.ValorRetirada(i)
