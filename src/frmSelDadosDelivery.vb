@@ -95,9 +95,9 @@ Public Class frmSelDadosDelivery
     End Sub
 
     Private Sub NumeroVias_TextBox_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumeroVias_TextBox.LostFocus
-        ' An empty or "0" count becomes 1 and anything over 4 becomes 4, keeping the count within
+        ' An empty or zero count becomes 1 and anything over 4 becomes 4, keeping the count within
         ' 1 to 4.
-        If NumeroVias_TextBox.Text.Trim.Equals(String.Empty) OrElse NumeroVias_TextBox.Text.Equals("0") Then
+        If NumeroVias_TextBox.Text.Trim.Equals(String.Empty) OrElse CInt(NumeroVias_TextBox.Text) = 0 Then
             NumeroVias_TextBox.Text = "1"
         ElseIf CInt(NumeroVias_TextBox.Text) > 4 Then
             NumeroVias_TextBox.Text = "4"
