@@ -287,9 +287,9 @@ Public Class frmSelecExtrato
 
         Else
 
-            ' An empty code returns False and leaves the id and code from any earlier lookup
-            ' unchanged.
+            ' An empty code returns False and resets the id, so DadosOk refuses Accept.
             Nome_label.Text = "informe o código do cliente"
+            _id_cliente = -1
 
         End If
 
