@@ -170,6 +170,7 @@ Public Class frmSelecNumGarcomConta
                 Dim sSQL As String = String.Empty
                 Dim IdClienteEfetivo As Integer = -1
                 mIdConta = CInt(CodigoConta_TextBox.Text)
+                mTaxaEntrega = 0
                 m_Cn.Open()
                 Using command = New OleDbCommand
                     command.Connection = m_Cn
@@ -183,6 +184,7 @@ Public Class frmSelecNumGarcomConta
                         Dim drCliente = Oper_Dados.GetDataReader(command, sSQL)
                         If drCliente.Read Then
                             mIdConta = drCliente.Item("Id_Cliente")
+                            IdClienteEfetivo = mIdConta
                             mTaxaServico = CToSng(drCliente.Item("TaxaServico"))
                             mTaxaEntrega = CToDec(drCliente.Item("TaxaEntrega"))
                         End If
@@ -195,10 +197,10 @@ Public Class frmSelecNumGarcomConta
                     Dim dr = Oper_Dados.GetDataReader(command, sSQL)
                     If dr.Read Then
                         mNomeConta = dr.Item("Nome").ToString
-                        ' This tests the id after the Clientes substitution, not the typed code.
-                        ' mTaxaEntrega is set only in the delivery branch, so otherwise it keeps
-                        ' its previous value, starting at 0.
-                        If mIdConta <= 99999 Then
+                        ' The Contas fee is used unless a Clientes row supplied the client's own fee.
+                        ' mTaxaEntrega is reset above and set only in the delivery branch, so
+                        ' otherwise it stays 0.
+                        If IdClienteEfetivo = -1 Then
                             mTaxaServico = CToSng(dr.Item("TaxaServico"))
                         End If
                         ContaExiste = True
