@@ -105,6 +105,9 @@ Public Class frmSelecaoGarcom
             If (Me.CodigoGarcom_TextBox.Text.Trim.Length > 0) AndAlso (CInt(Me.CodigoGarcom_TextBox.Text) > 0) Then
                 loConn = New OleDbConnection()
                 If (AbreConexaoBancoDados(loConn, True, Nothing)) Then
+                    ' Using takes the connection that AbreConexaoBancoDados opened, so an
+                    ' exception below still closes it.
+                    Using loConn
                     lsSql = "SELECT Nome FROM Garcons " & _
                             "WHERE Id_Garcom = @Id_Garcom"
 
@@ -138,6 +141,7 @@ Public Class frmSelecaoGarcom
                         End If
                     End Using
                     loConn.Close()
+                    End Using
                 End If
             Else
                 Throw New Exception(My.Resources.F41_MSG_INFORME_CODIGO_GARCOM)
