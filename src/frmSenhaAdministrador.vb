@@ -81,6 +81,7 @@ Public Class frmSenhaAdministrador
             End Using
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, My.Resources.F20_TIT_SENHA_ADM_PRINCIPAL, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Finally
             If fechar_conexao Then
                 m_cn.Close()
