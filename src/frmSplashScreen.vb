@@ -13,7 +13,7 @@ Partial Public NotInheritable Class frmSplashScreen
         End If
 
         ' Mostra a versão do assembly.
-        Version.Text = System.String.Format(My.Resources.F05_TIT_VERSAO + " {0}.{1}.{2}.{3}", My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.MajorRevision, My.Application.Info.Version.MinorRevision)
+        Version.Text = System.String.Format(My.Resources.F05_TIT_VERSAO + " {0}.{1}.{2}.{3}", My.Application.Info.Version.Major, My.Application.Info.Version.Minor, My.Application.Info.Version.Build, My.Application.Info.Version.Revision)
 
         ' Define as informações de Copyright.
         Copyright.Text = My.Application.Info.Copyright
