@@ -187,6 +187,9 @@ Public Class frmTransfereItens
             End If
 
         Catch ex As Exception
+            mbCtaExiste(Origem - 1) = False
+            ContaExiste = False
+            MessageBox.Show(ex.Message, "frmTransfereItens.ContaExiste")
         Finally
             m_Cn.Close()
         End Try
@@ -558,6 +561,9 @@ Public Class frmTransfereItens
             m_Cn.Close()
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "frmTransfereItens.AbrePesquisaConta")
+        Finally
+            If m_Cn.State <> ConnectionState.Closed Then m_Cn.Close()
         End Try
 
     End Sub
