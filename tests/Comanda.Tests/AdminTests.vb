@@ -378,6 +378,16 @@ Public Class AdminTests
         Dim copia As String = Path.Combine(destino, "DB_Comanda_" & Today.ToString("yyyyMMdd") & ".MDB")
         Assert.True(File.Exists(copia), String.Join(", ", Directory.GetFiles(pasta, "*", SearchOption.AllDirectories)))
         Assert.Equal(Today, CDate(Valor("SELECT DataUltBackup FROM Parametros WHERE Id = 1")).Date)
+
+        ' A window that crosses midnight, now in its part after midnight (start in an hour, end in half an hour).
+        File.Delete(copia)
+        Sql("UPDATE Parametros SET HoraIniBackup = @Ini, HoraFimBackup = @Fim WHERE Id = 1",
+            "@Ini", TimeOfDay.AddHours(1).ToString("HH:mm:ss"), "@Fim", TimeOfDay.AddMinutes(30).ToString("HH:mm:ss"))
+        principal = New MDIParent1
+        Tela.Responde(Sub() GetType(MDIParent1).GetMethod("Timer1_Tick", Privado).Invoke(principal, New Object() {principal, EventArgs.Empty}),
+                      Sub(f) f.DialogResult = Windows.Forms.DialogResult.OK)
+        principal.Dispose()
+        Assert.True(File.Exists(copia))
     End Sub
 
 #End Region
