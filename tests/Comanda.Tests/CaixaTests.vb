@@ -389,6 +389,32 @@ Public Class CaixaTests
         Assert.Equal(15.0, CDbl(linha("Estoque")))
     End Sub
 
+    <Fact>
+    Public Sub Limpeza_de_registros_antigos_guarda_no_saldo_anterior_o_que_apaga()
+        ' Run when an account is closed (J27): the old sales and entries it deletes must reach
+        ' SaldoAnterior, and none newer than the orders' limit goes.
+        AmbienteTeste.Novo()
+        NovoProduto(501, "Cerveja lata", True, 10, 3.1D, 0, 0)
+        Sql("UPDATE Produtos SET SaldoAnterior = 10 WHERE Id_Produto = 501")
+        Sql("UPDATE Parametros SET QuantDiasManterCmd = 180, QuantDiasManterLancEntrada = 60 WHERE Id = 1")
+        Sql("INSERT INTO ComandaFechada (Id_Comanda, Data, Id_Conta, Id_Produto, Quantidade, Preco, Controle) VALUES " &
+            "(1, " & Oper_Diversas.DataSql(Today.AddDays(-300)) & ", 1, 501, 3, 9.9, '.'), " &
+            "(2, " & Oper_Diversas.DataSql(Today) & ", 1, 501, 1, 9.9, '.')")
+        NovoEntrada(501, Today.AddDays(-100), 24, 3.1D)
+
+        Dim cn As Object = AmbienteTeste.Conexao()
+        Try
+            Tela.Responde(Sub() Oper_Registros.ExcluiRegistrosAntigos(cn, 0))
+        Finally
+            cn.Close()
+        End Try
+
+        Assert.Empty(Tela.Mensagens)
+        Assert.Equal(1D, Valor("SELECT COUNT(*) FROM ComandaFechada"))
+        Assert.Equal(7D, Valor("SELECT SaldoAnterior FROM Produtos WHERE Id_Produto = 501"))
+        Assert.Equal(1D, Valor("SELECT COUNT(*) FROM Lancamentos"))
+    End Sub
+
 #End Region
 
 #Region "Apoio"
