@@ -315,6 +315,25 @@ Public Class CaixaTests
     End Sub
 
     <Fact>
+    Public Sub Entrada_sem_produto_cadastrado_nao_e_gravada()
+        AmbienteTeste.Novo()
+        NovoProduto(501, "Cerveja lata", True, 10, 2.5D, 0, 0)
+
+        Dim f As New frmLancEntradaEstoque
+        Tela.Responde(Sub() f.Show())
+        f.Codigo_TextBox.Text = "999"
+        Dispara(f.Codigo_TextBox, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        f.Data_MaskedTextBox.Text = Now.ToString("dd/MM/yyyy HH:mm:ss")
+        f.Quantidade_TextBox.Text = "24"
+        f.PrecoCusto_TextBox.Text = "3,10"
+        Tela.Responde(Sub() f.Incluir_Button.PerformClick())
+        f.Close()
+
+        Assert.Equal(0D, Valor("SELECT COUNT(*) FROM Lancamentos"))
+        Assert.Equal({Global.Comanda.My.Resources.F28_MSG_PROD_NAO_CADASTRADO}, Tela.Mensagens)
+    End Sub
+
+    <Fact>
     Public Sub Manutencao_dos_saldos_mostra_e_grava_o_estoque()
         AmbienteTeste.Novo()
         NovoProduto(501, "Cerveja lata", True, 34, 3.1D, 0, 0)
