@@ -193,6 +193,28 @@ Public Class CadastrosBTests
     End Sub
 
     <Fact>
+    Public Sub Item_de_menu_liberado_na_segunda_gravacao_sai_das_permissoes()
+        Novo()
+        Dim menu As New MDIParent1
+        Dim f As New frmPermissaoMenu
+        f.MenuStrip = menu.MenuStrip
+        f.Show()
+        Application.DoEvents()
+        Tela.Responde(Sub()
+                          Dim papel As TreeNode = f.TreeView1.Nodes.Cast(Of TreeNode).Single(Function(n) CInt(n.Tag) = 4)
+                          Dim item As TreeNode = Descendentes(papel).Single(Function(n) CInt(n.Tag) = CInt(menu.Contribuinte_ToolStripMenuItem.Tag))
+                          ' Blocked and saved, then allowed again and saved, in the same window.
+                          For vez As Integer = 1 To 2
+                              Dispara(f.TreeView1, "OnNodeMouseClick", New TreeNodeMouseClickEventArgs(item, MouseButtons.Right, 1, 0, 0))
+                              f.Salvar_Button.PerformClick()
+                          Next
+                      End Sub)
+        Fecha(f)
+        menu.Dispose()
+        Assert.Equal("0", Linha("SELECT COUNT(*) FROM Permissao_Menu"))
+    End Sub
+
+    <Fact>
     Public Sub Atividade_negada_a_um_papel_vale_no_proximo_login()
         Novo()
         NovoUsuario(3, "maria", "1234", 4)
