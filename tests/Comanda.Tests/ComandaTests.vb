@@ -112,6 +112,23 @@ Public Class ComandaTests
         End Try
     End Sub
 
+    ''' <summary>Typing 45 passes through 4 (Água, 4,00); 45 has no price, so it must be typed, not taken from Água.</summary>
+    <Fact>
+    Public Sub J22_produto_sem_preco_nao_leva_o_preco_do_anterior()
+        Inicia()
+        Sql("INSERT INTO Produtos (Id_Produto, Nome, Preco, Id_Local, Id_Grupo, Id_Un, IncideTxServico, EnviarPedido, ObsPedido, ControlarEstoque, Estoque, Icone_Produto) VALUES " &
+            "(45, 'Porção do dia', 0, 1, 2, 0, -1, 0, 0, 0, 0, '')")
+        Try
+            Dim cmd As frmComanda1 = AbreConta(1)
+            Tela.Controle(Of TextBox)(cmd, "CodigoProduto_TextBox").Text = "4"
+            Inclui(cmd, "45", "1")
+            Assert.Equal(Global.Comanda.My.Resources.Resources.F20_MSG_PRECO_PROD_NULO, Tela.Mensagens.Single)
+            Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM Comanda WHERE Id_Conta = 1")))
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub J23_pedido_com_observacao_vai_ao_monitor_da_cozinha()
         Inicia()
