@@ -168,6 +168,25 @@ Public Class CadastrosBTests
     End Sub
 
     <Fact>
+    Public Sub Papeis_dois_papeis_incluidos_antes_de_salvar_recebem_codigos_seguidos()
+        Novo()
+        Dim f As New frmCadastroPapeis
+        f.Show()
+        Application.DoEvents()
+        Tela.Responde(Sub()
+                          For Each papel In {"Entregador", "Caixa"}
+                              f.BindingNavigatorAddNewItem.PerformClick()
+                              f.DataGridView1.CurrentRow.Cells(1).Value = papel
+                              f.DataGridView1.CurrentRow.Cells(2).Value = 3
+                          Next
+                          f.BindingNavigatorSaveItem.PerformClick()
+                      End Sub)
+        Assert.Equal("Entregador|3", Linha("SELECT Papel, Nivel FROM Papeis WHERE Id_Papel = 5"))
+        Assert.Equal("Caixa|3", Linha("SELECT Papel, Nivel FROM Papeis WHERE Id_Papel = 6"))
+        Fecha(f)
+    End Sub
+
+    <Fact>
     Public Sub Item_de_menu_bloqueado_a_um_papel_fica_desativado_no_proximo_login()
         Novo()
         NovoUsuario(3, "maria", "1234", 4)
