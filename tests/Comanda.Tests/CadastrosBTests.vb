@@ -278,6 +278,31 @@ Public Class CadastrosBTests
     End Sub
 
     <Fact>
+    Public Sub Dispositivos_papel_sem_direito_de_excluir_inclui_um_dispositivo()
+        Novo()
+        Executa("INSERT INTO Garcons (Id_Garcom, Nome, Id_Papel, Desativado) VALUES (1, 'Carlos', 4, 0)")
+        Executa("INSERT INTO Permissao_Atividade (Id_Papel, Id_Permissao, Permitido) VALUES (3, 1183, 0)")
+        m_Inicial.gidNivel = 1 : m_Inicial.gidPapel = 3
+        Try
+            Dim f As New frmCadastroDispositivos
+            f.Show()
+            Application.DoEvents()
+            Tela.Responde(Sub()
+                              f.BindingNavigatorAddNewItem.PerformClick()
+                              f.id_device.Text = "TAB01"
+                              f.descrição.Text = "Tablet TAB01"
+                              f.ComboBox1.SelectedIndex = 0
+                              ' Mono's PerformClick runs a disabled button too, so the user's click is the enabled one.
+                              If f.BindingNavigatorSaveItem.Enabled Then f.BindingNavigatorSaveItem.PerformClick()
+                          End Sub)
+            Assert.Equal("TAB01|1", Linha("SELECT id_device || '|' || ordem FROM Dispositivos"))
+            Fecha(f)
+        Finally
+            m_Inicial.gidNivel = 0 : m_Inicial.gidPapel = 1
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Consulta_ordena_pela_coluna_clicada_e_devolve_a_linha_escolhida()
         Novo()
         Executa("INSERT INTO Garcons (Id_Garcom, Nome, Id_Papel, Desativado) VALUES (1, 'Carlos', 4, 0)")
