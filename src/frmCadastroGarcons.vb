@@ -405,9 +405,9 @@ Public Class frmCadastroGarcons
         BindingNavigatorAddNewItem.Enabled = Not bval
         BindingNavigatorAddNewItem.Enabled = CBool(CLng(BindingNavigatorAddNewItem.Enabled And maPermissao(0)))
         BindingNavigatorDeleteItem.Enabled = CBool(CLng(BindingNavigatorDeleteItem.Enabled And maPermissao(2)))
-        ' Save needs the panel active plus add permission while adding, edit permission while
-        ' editing, or delete permission.
-        BindingNavigatorSaveItem.Enabled = BindingNavigatorSaveItem.Enabled AndAlso ((maPermissao(0) AndAlso mbAddNewItem) OrElse (maPermissao(1) AndAlso mbEditItem) OrElse maPermissao(2))
+        ' Save needs the panel active plus add permission while adding or edit permission while
+        ' editing; the delete button saves its deletion itself.
+        BindingNavigatorSaveItem.Enabled = BindingNavigatorSaveItem.Enabled AndAlso ((maPermissao(0) AndAlso mbAddNewItem) OrElse (maPermissao(1) AndAlso mbEditItem))
         If Not bval Then
             mbAddNewItem = bval
             mbEditItem = bval
@@ -484,11 +484,11 @@ Public Class frmCadastroGarcons
 
     Private Sub ListView1_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles ListView1.KeyDown
         If e.KeyValue = Keys.Return Then
-            ListView1_Click(sender, New System.EventArgs())
-        ElseIf e.KeyValue = Keys.Delete Then
+            If ListView1.SelectedItems.Count > 0 Then ListView1_Click(sender, New System.EventArgs())
+        ElseIf e.KeyValue = Keys.Delete AndAlso ListView1.SelectedItems.Count > 0 Then
             ListView1_Click(sender, New System.EventArgs())
             ' Loads the selected row first so the delete acts on it.
-            BindingNavigatorDeleteItem_Click(sender, New System.EventArgs())
+            If maPermissao(2) Then BindingNavigatorDeleteItem_Click(sender, New System.EventArgs())
         End If
     End Sub
 
