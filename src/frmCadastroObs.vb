@@ -472,9 +472,9 @@ Public Class frmCadastroObs
         BindingNavigatorAddNewItem.Enabled = BindingNavigatorAddNewItem.Enabled And maPermissao(0)
         BindingNavigatorDeleteItem.Enabled = BindingNavigatorDeleteItem.Enabled And maPermissao(2)
         ' In VB And binds tighter than Or, so this reads (add right And adding) Or (edit right And
-        ' editing) Or delete right. The delete right alone enables Save.
+        ' editing). The delete button saves its deletion itself.
         BindingNavigatorSaveItem.Enabled = BindingNavigatorSaveItem.Enabled And (maPermissao(0) And mbAddNewItem _
-                         Or maPermissao(1) And mbEditItem Or maPermissao(2))
+                         Or maPermissao(1) And mbEditItem)
 
         ' The flags are only cleared here, never set, so callers set mbAddNewItem or mbEditItem
         ' before calling AtivaBotoes(True).
@@ -538,11 +538,11 @@ Public Class frmCadastroObs
 
     Private Sub ListView1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListView1.KeyDown
         If e.KeyValue = Keys.Enter Then
-            ListView1_Click(sender, New EventArgs)
-        ElseIf e.KeyValue = Keys.Delete Then
+            If ListView1.SelectedItems.Count > 0 Then ListView1_Click(sender, New EventArgs)
+        ElseIf e.KeyValue = Keys.Delete AndAlso ListView1.SelectedItems.Count > 0 Then
             ' Loads the selected record first so the delete acts on it.
             ListView1_Click(sender, New EventArgs)
-            BindingNavigatorDeleteItem_Click(sender, New EventArgs)
+            If maPermissao(2) Then BindingNavigatorDeleteItem_Click(sender, New EventArgs)
         End If
     End Sub
 
