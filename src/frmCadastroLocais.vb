@@ -685,11 +685,10 @@ Private Sub AssociarDataBinding()
         ' Permissions narrow what bval enabled: index 0 is add, 1 is edit, 2 is delete.
         BindingNavigatorAddNewItem.Enabled = If(BindingNavigatorAddNewItem.Enabled AndAlso maPermissao(0), True, False)
         BindingNavigatorDeleteItem.Enabled = If(BindingNavigatorDeleteItem.Enabled AndAlso maPermissao(2), True, False)
-        ' Save is on while adding with add permission, while editing with edit permission, or
-        ' whenever delete permission is held.
+        ' Save is on while adding with add permission or while editing with edit permission; the
+        ' delete button saves its deletion itself.
         BindingNavigatorSaveItem.Enabled = If((BindingNavigatorSaveItem.Enabled AndAlso maPermissao(0) AndAlso Me.mbAddNewItem) OrElse
-                                                (BindingNavigatorSaveItem.Enabled AndAlso maPermissao(1) AndAlso Me.mbEditItem) OrElse
-                                                (BindingNavigatorSaveItem.Enabled AndAlso maPermissao(2)),
+                                                (BindingNavigatorSaveItem.Enabled AndAlso maPermissao(1) AndAlso Me.mbEditItem),
                                                 True, False)
 
         ' Both flags are reset only after the Save rule above has read them.
@@ -790,7 +789,7 @@ Private Sub AssociarDataBinding()
         ElseIf e.KeyValue = Keys.Delete Then
             ListView1_Click(sender, New System.EventArgs())
             ' The highlighted record is loaded first so Delete acts on it.
-            BindingNavigatorDeleteItem_Click(sender, New System.EventArgs())
+            If maPermissao(2) Then BindingNavigatorDeleteItem_Click(sender, New System.EventArgs())
         End If
     End Sub
 
