@@ -574,10 +574,12 @@ Public Class AjustaVersaoBancoDados
         ' If the key is missing, chave is Nothing and this line errors and is skipped, so the
         ' default path under the database folder is saved.
         Valor = chave.GetValue("Pedidos", Valor).ToString
+        chave.Close()
         AppConfigTrab.SalvaAppConfig("DataBase", "pastapedidos", Valor, True, "")
 
         chave = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("SOFTWARE\BRADAFEN Aplicativos\Interface Comanda\DadosSocket", False)
         Nome = chave.GetValue("Porta", "6881").ToString
+        chave.Close()
         AppConfigTrab.SalvaAppConfig("DataBase", "porta", Nome, True, "")
 
     End Sub
