@@ -196,7 +196,7 @@ Friend Class frmContaCorrente
 
         If e.KeyCode = Keys.Enter Then
             SendKeys.Send("{TAB}")
-            If e.KeyCode = Keys.None Then e.Handled = True
+            If e.KeyCode = Keys.Enter Then e.SuppressKeyPress = True
         End If
     End Sub
 
