@@ -56,6 +56,27 @@ Public Class CaixaTests
         Assert.Contains(LinhasAcumulado(), Function(l) l.Contains("Dinheiro") AndAlso l.EndsWith("120,00"))
     End Sub
 
+    <Fact>
+    Public Sub Movimento_da_retirada_guarda_so_os_itens_dela()
+        AmbienteTeste.Novo()
+        Sql("UPDATE SaldoCaixa SET Valor01 = 150, Valor02 = 30, Soma = 180 WHERE Id = 1")
+        ' The first withdrawal takes 40 in cash and the whole card amount; the second only cash.
+        For Each dinheiro As String In {"40", "110"}
+            Dim f As New frmRetiradaCaixa
+            f.OpcaoRetirada = True
+            Tela.Responde(Sub() f.Show())
+            f.Retirada_000.Text = dinheiro
+            Tela.Responde(Sub() f.Aceitar_Button.PerformClick(),
+                          Tela.Botao(Windows.Forms.DialogResult.Yes),
+                          Tela.Botao(Windows.Forms.DialogResult.Cancel))
+            f.Close()
+        Next
+
+        Assert.Equal(-110D, Valor("SELECT Valor01 FROM SaldoCaixa WHERE Id = 41"))
+        Assert.Equal(0D, Valor("SELECT Valor02 FROM SaldoCaixa WHERE Id = 41"))
+        Assert.Equal(-30D, Valor("SELECT Valor02 FROM SaldoCaixa WHERE Id = 42"))
+    End Sub
+
     ''' <summary>Relatórios ▸ Acumulado no caixa with "No monitor" on: the lines it lists on screen.</summary>
     Private Shared Function LinhasAcumulado() As List(Of String)
         Tela.Responde(Sub() Call New Relatorios().RelatorioAcumuladoCaixa(True))
