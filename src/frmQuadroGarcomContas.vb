@@ -31,6 +31,7 @@ Public Class frmQuadroGarcomContas
     ''' -1 means no rename is in progress.
     ''' </summary>
     Dim IndexLstView As Integer = -1
+    Dim IdContaRenomear As Object = Nothing
 
     Protected Overrides Sub WndProc(ByRef m As Message)
 
@@ -507,7 +508,8 @@ Public Class frmQuadroGarcomContas
     End Sub
 
     ''' <summary>
-    ''' Keeps the menu open with the text box focused. IndexLstView remembers the row being renamed.
+    ''' Keeps the menu open with the text box focused. IdContaRenomear remembers the account being
+    ''' renamed, as a refresh may reorder the list.
     ''' </summary>
     Private Sub NomeConta_ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles NomeConta_ToolStripMenuItem.Click
         If ListView2.SelectedItems.Count > 0 Then
@@ -515,6 +517,7 @@ Public Class frmQuadroGarcomContas
 
             NomeConta_ToolStripTextBox.Visible = True
 
+            IdContaRenomear = ListView2.SelectedItems(0).Tag
             IndexLstView = ListView2.SelectedItems(0).Index
             ' The menu, closed by the click, is shown again once the click is over, with the focus in
             ' the text box.
@@ -532,7 +535,7 @@ Public Class frmQuadroGarcomContas
     ''' </summary>
     Private Sub NomeConta_ToolStripTextBox_TextChanged(sender As Object, e As System.EventArgs) Handles NomeConta_ToolStripTextBox.TextChanged
         If IndexLstView > -1 Then
-            NomeConta_ToolStripTextBox.Tag = ListView2.Items(IndexLstView).Tag
+            NomeConta_ToolStripTextBox.Tag = IdContaRenomear
         End If
     End Sub
 
@@ -563,7 +566,11 @@ Public Class frmQuadroGarcomContas
 
                 Oper_Dados.ExecutaSQL(m_cn, lsSQL, "@Nome", NomeConta_ToolStripTextBox.Text, "@Id_Conta", NomeConta_ToolStripTextBox.Tag)
 
-                If IndexLstView > -1 Then ListView2.Items(IndexLstView).Text = NomeConta_ToolStripTextBox.Text
+                If IndexLstView > -1 Then
+                    For Each item As ListViewItem In ListView2.Items
+                        If Object.Equals(item.Tag, NomeConta_ToolStripTextBox.Tag) Then item.Text = NomeConta_ToolStripTextBox.Text
+                    Next
+                End If
 
             Catch ex As Exception
                 MessageBox.Show(ex.Message, "frmQuadroGarcomContas.SalvaNomeContaMenuContexto")
