@@ -361,6 +361,11 @@ Public Class QuadrosTests
             Dim caixa As ToolStripTextBox = CType(menu.Items("NomeConta_ToolStripTextBox"), ToolStripTextBox)
             Assert.True(menu.Visible AndAlso caixa.Focused)
             Assert.Equal(antigo, caixa.Text)
+            If passo = 2 Then
+                ' A refresh while the box is open drops the rows above this account from the list.
+                Sql("UPDATE Contas SET Ocultar = -1 WHERE Id_Conta < @Id", "@Id", idConta)
+                CallByName(quadro, "RefrescaContas", CallType.Method, 0)
+            End If
             If passo > 0 Then caixa.Text = nome
             Tela.Responde(Sub() Evento(quadro, "NomeConta_ToolStripTextBox_KeyDown", New KeyEventArgs(tecla)))
             Assert.False(menu.Visible)
