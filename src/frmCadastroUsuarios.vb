@@ -86,7 +86,7 @@ Public Class frmCadastroUsuarios
    End Sub
 
 
-   Private Sub frmCadastroItens_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+   Private Sub frmCadastroUsuarios_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
       On Error Resume Next
       Dim ipgto_ok As Integer
 
@@ -108,7 +108,7 @@ Public Class frmCadastroUsuarios
       End If
    End Sub
 
-   Private Sub frmCadastroItens_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+   Private Sub frmCadastroUsuarios_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
       SalvaConfigForm(Me, maDimensaoForm, Nothing)
 
       oCnOleDB.Dispose()

@@ -269,7 +269,7 @@ Partial Public Class frmComanda1
 
   End Sub
 
-  Private Sub frmQuadroMesas_Deactivate(sender As System.Object, e As System.EventArgs) Handles Me.Deactivate
+  Private Sub Formulario_Deactivate(sender As System.Object, e As System.EventArgs) Handles Me.Deactivate
     Me.Timer1.Stop()
   End Sub
 

@@ -38,7 +38,7 @@ Public Class frmQuadroDesativadas
         MyBase.WndProc(m)
     End Sub
 
-    Private Sub frmQuadroContas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmQuadroDesativadas_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = My.Resources.Desativadas_ico
 
         LerConfigForm(Me, maDimensaoForm, True, True, False, Nothing, False)
@@ -77,23 +77,23 @@ Public Class frmQuadroDesativadas
         CarregaContas()
     End Sub
 
-    Private Sub frmQuadroContas_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
+    Private Sub frmQuadroDesativadas_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyUp
         If e.KeyCode.Equals(Keys.F10) Then
             Me.Close()
         End If
     End Sub
 
-    Private Sub frmQuadroContas_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmQuadroDesativadas_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         SalvaConfigForm(Me, maDimensaoForm, Nothing)
         m_Cn.Dispose()
         Me.Dispose()
     End Sub
 
-    Private Sub frmQuadroContas_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested
+    Private Sub frmQuadroDesativadas_HelpRequested(ByVal sender As Object, ByVal hlpevent As System.Windows.Forms.HelpEventArgs) Handles MyBase.HelpRequested
         Help.ShowHelp(Me, m_Inicial.gsHelpFile, HelpNavigator.KeywordIndex, My.Resources.HLP_Quadro_de_Contas_Desativadas)
     End Sub
 
-    Private Sub frmQuadroContas_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmQuadroDesativadas_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         'INICIA O TIMER PARA RECARREGAR O QUADRO DE CONTAS
         If CType(Timer1.Tag, Integer) > 0 Then
             Timer1.Start()

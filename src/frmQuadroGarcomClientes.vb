@@ -123,7 +123,7 @@ Public Class frmQuadroGarcomClientes
             Me.Close()
         End If
     End Sub
-    Private Sub frmQuadroMesas_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub Formulario_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         ' Tag holds the interval in seconds and stays "0" unless LerConfiguracoes enabled the
         ' timer. Refresh and relock only run while this window is active.
         If CInt(Timer1.Tag) > 0 Then

@@ -148,7 +148,7 @@ Public Class frmQuadroGarcomContas
     ''' A Tag greater than 0 marks a timer as configured; the designer value "0" keeps it off.
     ''' Timers run only while the form is active and stop on Deactivate.
     ''' </summary>
-    Private Sub frmQuadroMesas_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
+    Private Sub Formulario_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         If CInt(Timer1.Tag) > 0 Then Timer1.Start()
         If CInt(Timer2.Tag) > 0 Then Timer2.Start()
         If CInt(Timer3.Tag) > 0 Then Timer3.Start()

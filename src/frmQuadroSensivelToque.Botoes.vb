@@ -89,7 +89,7 @@ Partial Public Class frmQuadroSensivelToque
 
     End Sub
 
-    Private Sub frmQuadroContas_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmSensivelToque_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
         ConfigForm.SalvaConfigForm(Me, ma_DimensaoForm, Nothing)
 

@@ -37,7 +37,7 @@ Public Class frmSenhaAdministrador
         End Get
     End Property
 
-    Private Sub frmLogin_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmSenhaAdministrador_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = My.Resources.Login_ico
 
         ' The connection is closed again only if this method opened it. A connection the caller
