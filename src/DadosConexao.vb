@@ -579,28 +579,28 @@ Public Class DadosConexao
         On Error Resume Next
         sSubKey = "SOFTWARE\BRADAFEN Aplicativos\Interface Comanda\" & sSubKey
         ' CreateSubKey opens the key under HKEY_CURRENT_USER, or creates it if it does not exist.
-        Dim Microsoft As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey(sSubKey)
-        Microsoft.SetValue(sKey, sValue)
+        Dim chave As Microsoft.Win32.RegistryKey = My.Computer.Registry.CurrentUser.CreateSubKey(sSubKey)
+        chave.SetValue(sKey, sValue)
 
         sKey = "Pedidos"
-        Dim pedpath As String = Microsoft.GetValue(sKey, String.Empty).ToString.Trim
+        Dim pedpath As String = chave.GetValue(sKey, String.Empty).ToString.Trim
         ' The orders path and the socket IP and port are written only when no "Pedidos" value
         ' exists yet, so existing settings are kept.
         If pedpath.Equals(String.Empty) Then
             sValue = Oper_Diversas.AddPath(sValue, "Pedidos") ' Define um valor para a Chave
-            Microsoft.SetValue(sKey, sValue)
+            chave.SetValue(sKey, sValue)
 
             ' Ajusta o local de aramazemaneto do IP do servidor Pedidos/Monitos.
             sSubKey = "SOFTWARE\BRADAFEN Aplicativos\Interface Comanda\DadosSocket"
-            Microsoft.Close()
-            Microsoft = My.Computer.Registry.CurrentUser.CreateSubKey(sSubKey)
+            chave.Close()
+            chave = My.Computer.Registry.CurrentUser.CreateSubKey(sSubKey)
             ' Stores the local IPv4 address reported by IP_e_Host.
             sKey = "IP" : sValue = IP_e_Host.GetIPv4Address
-            Microsoft.SetValue(sKey, sValue)
+            chave.SetValue(sKey, sValue)
             sKey = "Porta" : sValue = "6881"
-            Microsoft.SetValue(sKey, sValue)
+            chave.SetValue(sKey, sValue)
         End If
-        Microsoft.Close()
+        chave.Close()
     End Sub
 
 End Class
