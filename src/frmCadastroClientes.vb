@@ -579,10 +579,10 @@ Public Class frmCadastroClientes
     End Sub
 
     Private Sub ListView1_KeyDown(sender As Object, e As KeyEventArgs) Handles ListView1.KeyDown
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             If ListView1.SelectedItems.Count > 0 Then ListView1_Click(sender, New EventArgs)
 
-        ElseIf e.KeyValue = 46 AndAlso ListView1.SelectedItems.Count > 0 Then
+        ElseIf e.KeyValue = Keys.Delete AndAlso ListView1.SelectedItems.Count > 0 Then
             ' Loads the selected customer first so the delete acts on it.
             ListView1_Click(sender, New EventArgs)
             If maPermissao(2) Then BindingNavigatorDeleteItem_Click(sender, New EventArgs)
@@ -651,7 +651,7 @@ Public Class frmCadastroClientes
     End Sub
 
     Private Sub PesquisaTextBox_TextBox_KeyDown(sender As Object, e As KeyEventArgs) Handles PesquisaTextBox.KeyDown
-        If e.KeyValue = 40 Then
+        If e.KeyValue = Keys.Down Then
             ListView1.Focus()
         End If
     End Sub

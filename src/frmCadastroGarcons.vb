@@ -273,7 +273,7 @@ Public Class frmCadastroGarcons
     Private Sub TextBox_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Nome.KeyDown, _
         Codigo.KeyDown, CI.KeyDown, CPF.KeyDown
         ' Key code 13 is Enter, which moves to the next control like Tab.
-        If e.KeyValue = 13 Then SendKeys.Send("{Tab}")
+        If e.KeyValue = Keys.Enter Then SendKeys.Send("{Tab}")
     End Sub
 
     Private Sub BindingNavigatorAddNewItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) _
@@ -520,7 +520,7 @@ Public Class frmCadastroGarcons
 
     Private Sub PesquisaTextBox_TextBox_KeyDown(sender As Object, e As KeyEventArgs) Handles PesquisaTextBox.KeyDown
         ' Key code 40 is the Down arrow.
-        If e.KeyValue = 40 Then Me.ListView1.Focus()
+        If e.KeyValue = Keys.Down Then Me.ListView1.Focus()
     End Sub
 
     Private Sub PesquisaTextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PesquisaTextBox.KeyPress

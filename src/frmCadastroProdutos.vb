@@ -393,7 +393,7 @@ Partial Public Class frmCadastroProdutos
 
     Private Sub TextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
                             Handles Codigo.KeyDown, Nome.KeyDown, Preco.KeyDown, Aliquota.KeyDown
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             SendKeys.Send("{Tab}")
         End If
     End Sub
@@ -799,9 +799,9 @@ Partial Public Class frmCadastroProdutos
     ' ENTER carrega o registro, DELETE carrega e exclui o registro 
     '@-----------------------------------------------------------------------
     Private Sub ListView1_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListView1.KeyDown
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             ListView1_Click(sender, New System.EventArgs)
-        ElseIf e.KeyValue = 46 Then
+        ElseIf e.KeyValue = Keys.Delete Then
             ' Delete loads the item first so the delete acts on that record.
             ListView1_Click(sender, New System.EventArgs)
             If Me.maPermissao(2) Then BindingNavigatorDeleteItem_Click(sender, New System.EventArgs)
@@ -853,7 +853,7 @@ Partial Public Class frmCadastroProdutos
     ' Se pressionado seta para baixo, joga o foco para ListView1
     '@-----------------------------------------------------------------------
     Private Sub PesquisaTextBox_TextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles PesquisaTextBox.KeyDown
-        If e.KeyValue = 40 Then
+        If e.KeyValue = Keys.Down Then
             ListView1.Focus()
         End If
     End Sub

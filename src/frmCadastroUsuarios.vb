@@ -680,10 +680,10 @@ Public Class frmCadastroUsuarios
    End Sub
 
    Private Sub ListView1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ListView1.KeyDown
-      If e.KeyValue = 13 Then
+      If e.KeyValue = Keys.Enter Then
          ListView1_Click(sender, New System.EventArgs)
 
-      ElseIf e.KeyValue = 46 Then
+      ElseIf e.KeyValue = Keys.Delete Then
          ListView1_Click(sender, New System.EventArgs)
          BindingNavigatorDeleteItem_Click(sender, New System.EventArgs)
       End If

@@ -453,7 +453,7 @@ Partial Public Class frmComanda1
 
     Private Sub PesquisaProduto_TextBox_KeyDown(sender As Object, e As KeyEventArgs) Handles PesquisaProduto_TextBox.KeyDown
         ' Key value 40 is the Down arrow, which moves into the result list.
-        If e.KeyValue = 40 Then Produtos_ListView.Focus()
+        If e.KeyValue = Keys.Down Then Produtos_ListView.Focus()
     End Sub
 
     Private Sub PesquisaProduto_TextBox_KeyPress(sender As Object, e As KeyPressEventArgs) Handles PesquisaProduto_TextBox.KeyPress

@@ -274,7 +274,7 @@ Public Class frmDadosContribuinte
     Private Sub TextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles I_Est.KeyDown, EMail.KeyDown, Celular.KeyDown, Municipio.KeyDown, Telefone.KeyDown, CNPJ.KeyDown, Endereço.KeyDown, I_Mun.KeyDown, Complemento.KeyDown, Bairro.KeyDown, Nome.KeyDown, Numero.KeyDown, Codigo.KeyDown
 
         ' Enter (key 13) moves to the next control like Tab.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             System.Windows.Forms.SendKeys.Send("{Tab}")
         End If
     End Sub

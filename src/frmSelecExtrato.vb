@@ -178,7 +178,7 @@ Public Class frmSelecExtrato
                              Handles DataInicial_DateTimePicker.KeyDown, DataFinal_DateTimePicker.KeyDown
 
         ' Key values 13 and 40 are Enter and Down arrow. Both move to the next field.
-        If e.KeyValue = 13 OrElse e.KeyValue = 40 Then
+        If e.KeyValue = Keys.Enter OrElse e.KeyValue = Keys.Down Then
 
             SendKeys.Send("{Tab}")
 

@@ -78,7 +78,7 @@ Public Class frmSelecaoData
         Me.Close()
     End Sub
     Private Sub Data_DateTimePicke_KeyDown(sender As Object, e As KeyEventArgs) Handles Data_DateTimePicker.KeyDown
-        If e.KeyValue = 13 Or e.KeyValue = 40 Then
+        If e.KeyValue = Keys.Enter Or e.KeyValue = Keys.Down Then
             SendKeys.Send("{TAB}")
         End If
     End Sub
