@@ -210,8 +210,8 @@ Partial Public Class MDIParent1
 
         ' These two items stay enabled only if the level is below 2 and PermissaoMenu left them
         ' enabled. This line never turns them on.
-        Administração_ToolStripMenuItem.Enabled = If(m_Inicial.gidNivel < 2 AndAlso Administração_ToolStripMenuItem.Enabled, True, False)
-        RetiradaDeCaixa_ToolStripMenuItem.Enabled = If(m_Inicial.gidNivel < 2 AndAlso RetiradaDeCaixa_ToolStripMenuItem.Enabled, True, False)
+        Administração_ToolStripMenuItem.Enabled = m_Inicial.gidNivel < 2 AndAlso Administração_ToolStripMenuItem.Enabled
+        RetiradaDeCaixa_ToolStripMenuItem.Enabled = m_Inicial.gidNivel < 2 AndAlso RetiradaDeCaixa_ToolStripMenuItem.Enabled
 
         ' The comanda entries are disabled on every login, whatever PermissaoMenu set.
         Comanda_ToolStripMenuItem.Enabled = False

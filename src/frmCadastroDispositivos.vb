@@ -202,7 +202,7 @@ Public Class frmCadastroDispositivos
             Me.MaximumSize = New Size(882, 800)
         End If
 
-        Gerente_CheckBox.Enabled = If(gidUsuario = 1 AndAlso gidPapel = 1 AndAlso gidNivel = 0, True, False)
+        Gerente_CheckBox.Enabled = (gidUsuario = 1 AndAlso gidPapel = 1 AndAlso gidNivel = 0)
 
     End Sub
 
@@ -571,10 +571,10 @@ Public Class frmCadastroDispositivos
         ' Each button stays enabled only if it already was and the permission allows it; nothing
         ' here turns a disabled button on. bval only decides whether the add and edit flags are
         ' cleared.
-        BindingNavigatorAddNewItem.Enabled = If(BindingNavigatorAddNewItem.Enabled AndAlso maPermissao(0), True, False)
-        BindingNavigatorDeleteItem.Enabled = If(BindingNavigatorDeleteItem.Enabled AndAlso maPermissao(2), True, False)
-        BindingNavigatorSaveItem.Enabled = If(BindingNavigatorSaveItem.Enabled _
-            AndAlso (maPermissao(0) OrElse maPermissao(1)), True, False) 'habilitado conforme as permissões
+        BindingNavigatorAddNewItem.Enabled = BindingNavigatorAddNewItem.Enabled AndAlso maPermissao(0)
+        BindingNavigatorDeleteItem.Enabled = BindingNavigatorDeleteItem.Enabled AndAlso maPermissao(2)
+        BindingNavigatorSaveItem.Enabled = BindingNavigatorSaveItem.Enabled _
+            AndAlso (maPermissao(0) OrElse maPermissao(1)) 'habilitado conforme as permissões
 
         If bval = False Then
             mbAddNewItem = bval

@@ -59,7 +59,7 @@ Public Class frmCadastroGarcons
         ' Codes are limited to four digits, at most 9999.
         Me.Codigo.MaxLength = 4
         ' Delete is shown only for gidNivel below 2. AtivaBotoes also gates it by permission 2.
-        Me.BindingNavigatorDeleteItem.Visible = If(m_Inicial.gidNivel < 2, True, False)
+        Me.BindingNavigatorDeleteItem.Visible = m_Inicial.gidNivel < 2
         Me.Foto_TextBox.SendToBack()
         If m_Inicial.gbLiberarWidthForm Then
             ' A size of 0,0 removes the maximum size limit.
@@ -401,10 +401,10 @@ Public Class frmCadastroGarcons
         BindingNavigatorCancela.Enabled = bval
         ' Delete is enabled only while an existing row is loaded and the panel is active. The next
         ' lines further require permission 0 for Add and 2 for Delete.
-        BindingNavigatorDeleteItem.Enabled = CBool(CLng(mbEditItem And bval))
+        BindingNavigatorDeleteItem.Enabled = (mbEditItem And bval)
         BindingNavigatorAddNewItem.Enabled = Not bval
-        BindingNavigatorAddNewItem.Enabled = CBool(CLng(BindingNavigatorAddNewItem.Enabled And maPermissao(0)))
-        BindingNavigatorDeleteItem.Enabled = CBool(CLng(BindingNavigatorDeleteItem.Enabled And maPermissao(2)))
+        BindingNavigatorAddNewItem.Enabled = (BindingNavigatorAddNewItem.Enabled And maPermissao(0))
+        BindingNavigatorDeleteItem.Enabled = (BindingNavigatorDeleteItem.Enabled And maPermissao(2))
         ' Save needs the panel active plus add permission while adding or edit permission while
         ' editing; the delete button saves its deletion itself.
         BindingNavigatorSaveItem.Enabled = BindingNavigatorSaveItem.Enabled AndAlso ((maPermissao(0) AndAlso mbAddNewItem) OrElse (maPermissao(1) AndAlso mbEditItem))

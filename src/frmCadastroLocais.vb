@@ -383,7 +383,7 @@ Private Sub AssociarDataBinding()
     End Sub
 
     Private Function dtHasChanges() As Boolean
-        Return If(DataTableHasChanges(m_dtLoc, 0) OrElse DataTableHasChanges(m_dtTer, 0), True, False)
+        Return DataTableHasChanges(m_dtLoc, 0) OrElse DataTableHasChanges(m_dtTer, 0)
     End Function
 
     ''' <summary>
@@ -678,18 +678,17 @@ Private Sub AssociarDataBinding()
         Panel3.Enabled = bval
 
         BindingNavigatorAddNewItem.Enabled = Not bval
-        BindingNavigatorDeleteItem.Enabled = If(Me.mbEditItem AndAlso bval, True, False)
+        BindingNavigatorDeleteItem.Enabled = Me.mbEditItem AndAlso bval
         BindingNavigatorSaveItem.Enabled = bval
         BindingNavigatorCancela.Enabled = bval
 
         ' Permissions narrow what bval enabled: index 0 is add, 1 is edit, 2 is delete.
-        BindingNavigatorAddNewItem.Enabled = If(BindingNavigatorAddNewItem.Enabled AndAlso maPermissao(0), True, False)
-        BindingNavigatorDeleteItem.Enabled = If(BindingNavigatorDeleteItem.Enabled AndAlso maPermissao(2), True, False)
+        BindingNavigatorAddNewItem.Enabled = BindingNavigatorAddNewItem.Enabled AndAlso maPermissao(0)
+        BindingNavigatorDeleteItem.Enabled = BindingNavigatorDeleteItem.Enabled AndAlso maPermissao(2)
         ' Save is on while adding with add permission or while editing with edit permission; the
         ' delete button saves its deletion itself.
-        BindingNavigatorSaveItem.Enabled = If((BindingNavigatorSaveItem.Enabled AndAlso maPermissao(0) AndAlso Me.mbAddNewItem) OrElse
-                                                (BindingNavigatorSaveItem.Enabled AndAlso maPermissao(1) AndAlso Me.mbEditItem),
-                                                True, False)
+        BindingNavigatorSaveItem.Enabled = (BindingNavigatorSaveItem.Enabled AndAlso maPermissao(0) AndAlso Me.mbAddNewItem) OrElse
+                                           (BindingNavigatorSaveItem.Enabled AndAlso maPermissao(1) AndAlso Me.mbEditItem)
 
         ' Both flags are reset only after the Save rule above has read them.
         If bval = False Then
