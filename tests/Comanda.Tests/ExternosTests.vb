@@ -4,7 +4,7 @@ Imports System.Net
 Imports System.Reflection
 
 ''' <summary>
-''' Issue 8 (J23 tickets, J44 reports off the monitor, the VB 6.0 print mode) and issue 11 (J76–J87, J91): the CUPS
+''' Printing (J23 tickets, J44 reports off the monitor, the VB 6.0 print mode) and the outside programs (J76–J87, J91): the CUPS
 ''' queue of README "Printing", the stand-ins of stubs/ (PrintCupom.exe, Calc.EXE, PedidosMonitor.exe,
 ''' comanda_socket_v3.exe, built beside Comanda.exe) and the SMTP stand-in stubs/smtp/smtp.py, reached through the
 ''' program's own code. The licence state lives in Comanda.exe.config beside the program: each test puts it back.
@@ -112,7 +112,7 @@ Public Class ExternosTests
 
 #End Region
 
-#Region "Issue 8: printing"
+#Region "Printing (J23, J44)"
 
     <Fact>
     Public Sub J23_pedido_sai_na_impressora_escolhida_em_Locais()
@@ -204,7 +204,7 @@ Public Class ExternosTests
 
 #End Region
 
-#Region "Issue 11: language, help, about, licence"
+#Region "Language, help, about, licence"
 
     <Fact>
     Public Sub J76_espanhol_troca_os_menus_e_fica_para_o_proximo_inicio()
@@ -363,7 +363,7 @@ Public Class ExternosTests
 
 #End Region
 
-#Region "Issue 11: outside programs, e-mail, port, status bar"
+#Region "Outside programs, e-mail, port, status bar"
 
     <Fact>
     Public Sub J80_calculadora_inicia_o_Calc_da_pasta_do_sistema()
