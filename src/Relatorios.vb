@@ -3353,7 +3353,7 @@ Public Class Relatorios
             ' A non-zero number is kept, which is how ReplicaPedido keeps the original ticket
             ' number. The counter is read and saved on this same connection before it closes.
             If retorno AndAlso NumeroRelatorio = 0 Then
-               If iOrigem = 1 OrElse iOrigem = 2 OrElse iOrigem = 4 OrElse iOrigem = 5 Then
+               If iOrigem = kRelatCupom OrElse iOrigem = kRelatPedido OrElse iOrigem = kRelatPedidoDeliv OrElse iOrigem = kRelatFichaCaixa Then
                   NumeroRelatorio = RetornaNumeroRelatorio(cn, dt1, iOrigem, iOrigem)
                End If
             End If
@@ -3431,13 +3431,13 @@ Public Class Relatorios
       Dim dataLocal As Date
       '
       dataLocal = Now
-      If Origem = 1 Then   'Origem veio de impressão de relatório de Cupom Fiscal
+      If Origem = kRelatCupom Then   'Origem veio de impressão de relatório de Cupom Fiscal
          NumRelat = Converte.CToInt(drRow("NumeroCupom"), 0)
          UltimoUso = Converte.CToDate(drRow("NumeracaoZerada1"), dataLocal)
-      ElseIf Origem = 2 Then  'Origem veio de impressão de relatório de Pedido de Produtos
+      ElseIf Origem = kRelatPedido Then  'Origem veio de impressão de relatório de Pedido de Produtos
          NumRelat = Converte.CToInt(drRow("NumeroPedido"), 0)
          UltimoUso = Converte.CToDate(drRow("NumeracaoZerada2"), dataLocal)
-      ElseIf Origem = 5 Then  'Origem veio de impressão de relatório de Ficha de Caixa
+      ElseIf Origem = kRelatFichaCaixa Then  'Origem veio de impressão de relatório de Ficha de Caixa
          NumRelat = Converte.CToInt(drRow("NumeroFicha"), 0)
          UltimoUso = Converte.CToDate(drRow("NumeracaoZerada3"), dataLocal)
       End If
@@ -3457,17 +3457,17 @@ Public Class Relatorios
          dr.Close()
          '
          If (dataLocal.TimeOfDay > HoraFechamentoCaixa.TimeOfDay) Then
-            If Origem = 1 Then
+            If Origem = kRelatCupom Then
                UltimoUso = dataLocal
                drRow("NumeracaoZerada1") = Oper_Diversas.DataStr(dataLocal, True, False, False)
-            ElseIf Origem = 2 Then
+            ElseIf Origem = kRelatPedido Then
                Zerar = drRow("NaoZerarPedido")
                If Zerar = False Then
                   NumRelat = 0
                   UltimoUso = dataLocal
                   drRow("NumeracaoZerada2") = Oper_Diversas.DataStr(dataLocal, True, False, False)
                End If
-            ElseIf Origem = 5 Then
+            ElseIf Origem = kRelatFichaCaixa Then
                NumRelat = 0
                UltimoUso = dataLocal
                drRow("NumeracaoZerada3") = Oper_Diversas.DataStr(dataLocal, True, False, False)
@@ -3492,11 +3492,11 @@ Public Class Relatorios
 
       ' After a reset or a wrap, the first number handed out is 1.
       NumRelat = NumRelat + 1
-      If Origem = 1 Then
+      If Origem = kRelatCupom Then
          drRow("NumeroCupom") = NumRelat
-      ElseIf Origem = 2 Then
+      ElseIf Origem = kRelatPedido Then
          drRow("NumeroPedido") = NumRelat
-      ElseIf Origem = 5 Then
+      ElseIf Origem = kRelatFichaCaixa Then
          drRow("NumeroFicha") = NumRelat
       End If
       ' DataUltRelatorio is always written, so the row is always modified and GetChanges below
