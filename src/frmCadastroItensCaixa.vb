@@ -599,8 +599,8 @@ Public Class frmCadastroItensCaixa
         ElseIf e.KeyValue = Keys.Delete Then
             Call ListView1_Click(sender, New System.EventArgs())
             ' The Delete key first loads the selected record, so the delete acts on the row the
-            ' user highlighted.
-            Call BindingNavigatorDeleteItem_Click(sender, New System.EventArgs())
+            ' user highlighted. Like the delete button, it is only for gidNivel below 2.
+            If gidNivel < 2 Then Call BindingNavigatorDeleteItem_Click(sender, New System.EventArgs())
         End If
     End Sub
     '
