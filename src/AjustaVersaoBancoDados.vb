@@ -565,7 +565,7 @@ Public Class AjustaVersaoBancoDados
     Private Shared Sub SalvaPastaPedidos()
         Dim chave As Microsoft.Win32.RegistryKey
         Dim Valor As String
-        Dim Nome As String
+        Dim Nome As String = "6881"
 
         On Error Resume Next
 

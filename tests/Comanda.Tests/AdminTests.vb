@@ -349,6 +349,19 @@ Public Class AdminTests
         Assert.Equal(2D, Valor("SELECT COUNT(*) FROM Contas"))
     End Sub
 
+    <Fact>
+    Public Sub Banco_de_versao_antiga_sem_a_porta_no_registro_guarda_a_porta_padrao()
+        AmbienteTeste.Novo()
+        Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\BRADAFEN Aplicativos\Interface Comanda\DadosSocket", False)
+        Sql("UPDATE Parametros SET VersaoBanco = 21 WHERE Id = 1")
+
+        Dim principal As New MDIParent1
+        Tela.Responde(Sub() principal.LerDadosParametros(0))
+        principal.Dispose()
+
+        Assert.Equal("6881", AppConfigTrab.LerAppConfig("DataBase", "porta", "", True, ""))
+    End Sub
+
 #End Region
 
 #Region "Agendamento de backup (J66, J88)"
