@@ -358,6 +358,8 @@ Friend Class frmContaCorrente
     End Sub
 
     Private Sub Salvar_Button_Click(sender As System.Object, e As System.EventArgs) Handles Salvar_Button.Click
+        ' The edited entry is checked as a new one is in Incluir_Button_Click.
+        If Not DadosOk() Then Return
 
         'Receber o Valor no Caixa (somente Débito) ??
         If mbRecCredCcEmCaixa AndAlso Me.DebitoCredito_CheckBox.Checked Then

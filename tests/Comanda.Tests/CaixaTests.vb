@@ -156,8 +156,17 @@ Public Class CaixaTests
         Tela.Responde(Sub() f.Excluir_Button.PerformClick(), Tela.Botao(Windows.Forms.DialogResult.Yes))
 
         Assert.Equal("10,00 C", f.ListView1.Items(1).SubItems(4).Text.Trim)
+
+        ' An entry saved with its history cleared gets the screen's message and stays as it was.
+        f.ListView1.Items(0).Selected = True
+        Dispara(f.ListView1, "OnClick", EventArgs.Empty)
+        f.Historico_TextBox.Text = String.Empty
+        Tela.Mensagens.Clear()
+        Tela.Responde(Sub() f.Salvar_Button.PerformClick())
+        Assert.Equal({Global.Comanda.My.Resources.F22_MSG_HISTOR_BRANCO}, Tela.Mensagens)
         f.Close()
         Assert.Equal({40D, -10D}, Saldos("101"))
+        Assert.Equal(0D, Valor("SELECT COUNT(*) FROM ContaCorrente WHERE Historico = ''"))
     End Sub
 
     <Fact>
