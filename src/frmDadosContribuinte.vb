@@ -151,6 +151,7 @@ Public Class frmDadosContribuinte
         '           set and bind controls to data
         'Bind data to controls
         Try
+            Codigo.DataBindings.Add(New Binding("Text", BindingSource1, "Id", True))
             Nome.DataBindings.Add(New Binding("Text", BindingSource1, "Nome", True))
             Fantasia.DataBindings.Add(New Binding("Text", BindingSource1, "Fantasia", True))
             CNPJ.DataBindings.Add(New Binding("Text", BindingSource1, "CNPJ", True))
@@ -183,14 +184,18 @@ Public Class frmDadosContribuinte
                 Dim cmdOleDB As OleDb.OleDbCommand = oCnOleDB.CreateCommand
                 cmdOleDB.CommandType = CommandType.Text
 
-                ' Only modified rows are written. The AcceptChanges below then marks every row
-                ' unchanged, including added or deleted ones.
-                If m_DataSet.HasChanges(DataRowState.Modified) Then
+                ' Added, modified and deleted rows are written, each with its statement from
+                ' GeraStrSql. The AcceptChanges below then marks every row unchanged.
+                If m_DataSet.HasChanges Then
                     oDsDadosAlterados = New DataSet
-                    oDsDadosAlterados = m_DataSet.GetChanges(DataRowState.Modified)
+                    oDsDadosAlterados = m_DataSet.GetChanges()
                     cmdOleDB.CommandText = GeraStrSql(1)
                     AdicionarParametros(cmdOleDB)
                     m_DataAdapter.UpdateCommand = cmdOleDB
+                    m_DataAdapter.InsertCommand = New OleDb.OleDbCommand(GeraStrSql(0), oCnOleDB)
+                    AdicionarParametros(m_DataAdapter.InsertCommand)
+                    m_DataAdapter.DeleteCommand = New OleDb.OleDbCommand(GeraStrSql(2), oCnOleDB)
+                    AdicionarParametros(m_DataAdapter.DeleteCommand)
                     m_DataAdapter.Update(oDsDadosAlterados)
                     oDsDadosAlterados.Dispose()
                     lDadosAlterados = True
@@ -200,9 +205,7 @@ Public Class frmDadosContribuinte
                 cmdOleDB.Dispose()
 
             Catch exc As Exception
-                ' Accepting after a failure clears HasChanges, so FormClosing will not ask about
-                ' these edits again.
-                m_DataSet.AcceptChanges()
+                ' The edits stay pending, so FormClosing still asks about them.
                 MessageBox.Show(exc.Message, "frmDadosContribuinte.SalvaDataSet")
             Finally
                 ' lDadosAlterados is set only after Update returns, so the main window re-reads
@@ -267,7 +270,8 @@ Public Class frmDadosContribuinte
         ' CPF 11, CEP 8.
         CriarParametro(cmd, "celular", DbType.String, 15, Nothing, Nothing)
         CriarParametro(cmd, "email", DbType.String, 50, Nothing, Nothing)
-        CriarParametro(cmd, "cod_mun", DbType.Int32, 4, Nothing, Nothing)
+        ' The UPDATE's WHERE id=@id is the last placeholder.
+        CriarParametro(cmd, "id", DbType.Int32, 4, 1, Nothing)
 
     End Sub
 
