@@ -230,12 +230,13 @@ Public Class frmTabelaGrade
         If wbGridSuja Then
             wsMsg = "Houve alterações nos registros. Deseja Salva-las?"
             wsTit = "Salva Dados"
-            ' Yes saves and lets the form close, Cancel keeps it open, and No closes without
-            ' saving.
+            ' Yes saves and lets the form close (a failed save keeps it open), Cancel keeps it
+            ' open, and No closes without saving.
             wsResposta = MessageBox.Show(wsMsg, wsTit, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
             Select Case wsResposta
                 Case DialogResult.Yes
                     Call BindingNavigatorSaveItem_Click(BindingNavigatorSaveItem, New EventArgs)
+                    e.Cancel = m_DataSet.HasChanges
                 Case DialogResult.Cancel
                     e.Cancel = True
             End Select
@@ -305,16 +306,15 @@ Public Class frmTabelaGrade
                 'Verifica se é a tabela Computadores para não deletar o id 1
                 If msTabela.Equals("Computadores") Then
                     ' Protected rows: Id 1 in Computadores and Id 0 in Unidade_Medidas cannot be
-                    ' removed here. Position is used as an index into Tables(0).Rows, so both must
-                    ' list rows in the same order.
-                    If Converte.CToInt(m_DataSet.Tables(0).Rows(Me.BindingSource1.Position)("Id"), 0) = 1 Then
+                    ' removed here. The row checked is the current one, as the grid is sorted.
+                    If Converte.CToInt(CType(Me.BindingSource1.Current, DataRowView)("Id"), 0) = 1 Then
                         MessageBox.Show(My.Resources.F45_MSG_NAO_POSSIVEL_EXCLUIR_ID_1_TAB_COMP, My.Resources.F45_TIT_EXCLUSAO_NEGADA)
                         Exit Sub
                     End If
                 End If
                 'Verifica se é a tabela Unidade_Medidas para não deletar o id 0
                 If msTabela.Equals("Unidade_Medidas") Then
-                    If Converte.CToInt(m_DataSet.Tables(0).Rows(Me.BindingSource1.Position)("Id_Un"), 0) = 0 Then
+                    If Converte.CToInt(CType(Me.BindingSource1.Current, DataRowView)("Id_Un"), 0) = 0 Then
                         MessageBox.Show(My.Resources.F45_MSG_NAO_POSSIVEL_EXCLUIR_ID_0_TAB_UNID, My.Resources.F45_TIT_EXCLUSAO_NEGADA)
                         Exit Sub
                     End If
@@ -376,7 +376,8 @@ Public Class frmTabelaGrade
                 m_Cn.Close()
             End Try
             ' An added row keeps pkAux empty, so its later edit or delete matched no record: reread.
-            BindingNavigatorRefresca.PerformClick()
+            ' A failed save keeps its edits pending instead.
+            If Not m_DataSet.HasChanges Then BindingNavigatorRefresca.PerformClick()
         End If
     End Sub
 
