@@ -261,12 +261,14 @@ Public Class frmTransfereConta
             Exit Sub
         End If
 
-        Call TransfereConta(Id_Conta1, Id_Conta2, bConta2TemMov)
+        Dim bTransferida As Boolean = TransfereConta(Id_Conta1, Id_Conta2, bConta2TemMov)
 
         ' refresca os dados na tela de quadro de contas
         If frmQuadroContas.Created Then
             frmQuadroContas.RefrescaContas(0)
         End If
+        ' A failed transfer has shown its error, and no success notice follows.
+        If Not bTransferida Then Exit Sub
 
         ' exibe a msg de transferencia concluida
         sMsg = My.Resources.F47_MSG_CONTAS_TRANSFERIDAS
@@ -306,7 +308,7 @@ Public Class frmTransfereConta
     End Function
 
 
-    Private Sub TransfereConta(ByVal Id_Conta_Orig As Integer, ByVal Id_Conta_Dest As Integer, ByVal bCtaTemMovimento As Boolean)
+    Private Function TransfereConta(ByVal Id_Conta_Orig As Integer, ByVal Id_Conta_Dest As Integer, ByVal bCtaTemMovimento As Boolean) As Boolean
         Try
             m_cn.Open()
 
@@ -411,6 +413,7 @@ Public Class frmTransfereConta
             If fTaxaServDest > fTaxaServOrig Then
                 AtribuiNovaTaxaServico(m_cn, Id_Conta_Dest, fTaxaServDest)
             End If
+            Return True
 
         Catch ex As Exception
             Call MessageBox.Show(ex.Message, "frmTransfereConta.TransfereConta")
@@ -420,7 +423,7 @@ Public Class frmTransfereConta
 
         End Try
 
-    End Sub
+    End Function
 
 
     ''' <summary>

@@ -277,6 +277,24 @@ Public Class ComandaTests
             Tela.Responde(Sub() Tela.Controle(Of Button)(transfere, "Aceitar_Button").PerformClick(), Sub(f) f.Close())
             Assert.Equal(0, CInt(Valor("SELECT COUNT(*) FROM Comanda WHERE Id_Conta = 1")))
             Assert.Equal(2, CInt(Valor("SELECT COUNT(*) FROM Comanda WHERE Id_Conta = 2")))
+
+            ' A transfer that fails midway (the source account has no service rate) shows its error and no success notice.
+            Sql("UPDATE Contas SET TaxaServico = NULL WHERE Id_Conta = 2")
+            Botao(AbreConta(2), "Transferir_ToolStripButton").PerformClick()
+            Application.DoEvents()
+            transfere = Application.OpenForms.OfType(Of frmTransfereConta).Single
+            origem = Tela.Controle(Of TextBox)(transfere, "CodigoConta1_TextBox")
+            destino = Tela.Controle(Of TextBox)(transfere, "CodigoConta2_TextBox")
+            destino.Text = "1"
+            Evento(transfere, "CodigoConta_TextBox_KeyDown", New KeyEventArgs(Keys.Enter), origem)
+            Evento(transfere, "CodigoConta_TextBox_KeyDown", New KeyEventArgs(Keys.Enter), destino)
+            Dim avisou As Boolean = False
+            Tela.Responde(Sub() Tela.Controle(Of Button)(transfere, "Aceitar_Button").PerformClick(),
+                          Sub(f)
+                              avisou = True
+                              f.Close()
+                          End Sub)
+            Assert.False(avisou)
         Finally
             Fecha()
         End Try
