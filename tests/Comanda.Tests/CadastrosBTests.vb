@@ -33,6 +33,19 @@ Public Class CadastrosBTests
         Assert.Equal("0", Linha("SELECT COUNT(*) FROM ItensCaixa WHERE Id = 7"))
         Assert.Equal(6, f.ListView1.Items.Count)
         Fecha(f)
+
+        ' A user whose level hides the delete button: the Delete key deletes nothing either.
+        m_Inicial.gidNivel = 2
+        f = New frmCadastroItensCaixa
+        f.Show()
+        Tela.Mensagens.Clear()
+        Tela.Responde(Sub()
+                          f.ListView1.Items(0).Selected = True
+                          Dispara(f.ListView1, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                      End Sub)
+        Assert.Empty(Tela.Mensagens)
+        Assert.Equal("6", Linha("SELECT COUNT(*) FROM ItensCaixa"))
+        Fecha(f)
     End Sub
 
     <Fact>
@@ -58,6 +71,36 @@ Public Class CadastrosBTests
         f = New frmDadosContribuinte
         f.Show()
         Assert.Equal("11222333000181", f.CNPJ.Text)
+        Fecha(f)
+    End Sub
+
+    <Fact>
+    Public Sub Contribuinte_exclusao_e_inclusao_sao_gravadas_e_a_gravacao_que_falha_fica_pendente()
+        Novo()
+        Dim f As New frmDadosContribuinte
+        f.Show()
+        Tela.Responde(Sub()
+                          f.BindingNavigatorDeleteItem.PerformClick()
+                          f.BindingNavigatorSaveItem.PerformClick()
+                      End Sub, Tela.Botao(DialogResult.Yes))
+        Assert.Equal("0", Linha("SELECT COUNT(*) FROM Contribuinte"))
+        Tela.Responde(Sub()
+                          f.BindingNavigatorAddNewItem.PerformClick()
+                          f.Nome.Text = "Bar Novo"
+                          f.BindingNavigatorSaveItem.PerformClick()
+                      End Sub)
+        Assert.Equal("1|Bar Novo", Linha("SELECT Id, Nome FROM Contribuinte"))
+
+        ' The record is removed behind the window, so the next save fails: closing still asks about the edit.
+        Executa("DELETE FROM Contribuinte")
+        Tela.Mensagens.Clear()
+        Tela.Responde(Sub()
+                          f.Fantasia.Text = "Bar do Teste"
+                          f.BindingNavigatorSaveItem.PerformClick()
+                          f.Close()
+                      End Sub, Tela.Botao(DialogResult.OK), Tela.Botao(DialogResult.Cancel))
+        Assert.Equal(2, Tela.Mensagens.Count)
+        Assert.False(f.IsDisposed)
         Fecha(f)
     End Sub
 
@@ -88,6 +131,18 @@ Public Class CadastrosBTests
                       End Sub, Tela.Botao(DialogResult.Yes), Tela.Botao(DialogResult.Yes))
         Assert.Equal("0", Linha("SELECT COUNT(*) FROM Unidade_Medidas WHERE Id_Un = 9"))
         Assert.Equal(Global.Comanda.My.Resources.Resources.F45_MSG_NAO_POSSIVEL_EXCLUIR_ID_0_TAB_UNID, Tela.Mensagens.Last)
+
+        ' A unit stored meanwhile under the same code: the save on closing fails, and the window stays with the new row.
+        Executa("INSERT INTO Unidade_Medidas (Id_Un, Unidade, Descricao) VALUES (8, 'FD', 'Fardo')")
+        Tela.Responde(Sub()
+                          f.BindingNavigatorAddNewItem.PerformClick()
+                          g.CurrentRow.Cells("Id_Un").Value = 8
+                          g.CurrentRow.Cells("Unidade").Value = "PC"
+                          f.Close()
+                      End Sub, Tela.Botao(DialogResult.Yes))
+        Assert.False(f.IsDisposed)
+        Assert.Equal("PC", g.CurrentRow.Cells("Unidade").Value)
+        Assert.Equal("Fardo", Linha("SELECT Descricao FROM Unidade_Medidas WHERE Id_Un = 8"))
         Fecha(f)
     End Sub
 
@@ -106,6 +161,15 @@ Public Class CadastrosBTests
         Assert.Equal("Caixa 2", Linha("SELECT Descricao FROM Computadores WHERE Id = 2"))
         Assert.Equal("1", Linha("SELECT COUNT(*) FROM Computadores WHERE Id = 1"))
         Assert.Equal(Global.Comanda.My.Resources.Resources.F45_MSG_NAO_POSSIVEL_EXCLUIR_ID_1_TAB_COMP, Tela.Mensagens.Last)
+
+        ' Sorted with the highest code first, the first computer is still refused.
+        f.DataGridView1.Sort(f.DataGridView1.Columns("Id"), System.ComponentModel.ListSortDirection.Descending)
+        Tela.Responde(Sub()
+                          Posiciona(f, 1)
+                          f.BindingNavigatorDeleteItem.PerformClick()
+                      End Sub, Tela.Botao(DialogResult.Yes))
+        Assert.Equal(Global.Comanda.My.Resources.Resources.F45_MSG_NAO_POSSIVEL_EXCLUIR_ID_1_TAB_COMP, Tela.Mensagens.Last)
+        Assert.Equal(2, f.DataGridView1.Rows.Count)
         Fecha(f)
     End Sub
 
