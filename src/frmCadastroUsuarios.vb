@@ -685,7 +685,8 @@ Public Class frmCadastroUsuarios
 
       ElseIf e.KeyValue = Keys.Delete Then
          ListView1_Click(sender, New System.EventArgs)
-         BindingNavigatorDeleteItem_Click(sender, New System.EventArgs)
+         ' Like the delete button, only for gidNivel 0.
+         If gidNivel = 0 Then BindingNavigatorDeleteItem_Click(sender, New System.EventArgs)
       End If
    End Sub
 

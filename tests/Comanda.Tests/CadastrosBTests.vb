@@ -212,6 +212,19 @@ Public Class CadastrosBTests
         Assert.True(aceito)
         Assert.Equal(3, login.Id_Usuario)
         Assert.Equal(4, login.Id_Papel)
+
+        ' A manager (level 1) does not see the delete button: the Delete key deletes no user either.
+        m_Inicial.gidNivel = 1
+        f = New frmCadastroUsuarios
+        f.Show()
+        Tela.Mensagens.Clear()
+        Tela.Responde(Sub()
+                          f.ListView1.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = "Maria Silva").Selected = True
+                          Dispara(f.ListView1, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                      End Sub)
+        Assert.Empty(Tela.Mensagens)
+        Assert.Equal("1", Linha("SELECT COUNT(*) FROM Usuarios WHERE Login = 'maria'"))
+        Fecha(f)
     End Sub
 
     <Fact>
