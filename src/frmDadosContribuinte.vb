@@ -87,7 +87,8 @@ Public Class frmDadosContribuinte
         e.Cancel = False
 
         ' EndEdit pushes pending control edits into the row first, so HasChanges sees them. Yes
-        ' saves and lets the form close, No closes without saving, and Cancel keeps the form open.
+        ' saves and lets the form close (a failed save keeps it open), No closes without saving,
+        ' and Cancel keeps the form open.
         BindingSource1.EndEdit()
         If (m_DataSet.HasChanges) Then
             Select Case MessageBox.Show(My.Resources.ALL_MSG_DESEJA_SALVAR, _
@@ -97,6 +98,7 @@ Public Class frmDadosContribuinte
                                         MessageBoxDefaultButton.Button1)
                 Case Windows.Forms.DialogResult.Yes
                     BindingNavigatorSaveItem_Click(BindingNavigatorSaveItem, New System.EventArgs)
+                    e.Cancel = m_DataSet.HasChanges
                     Exit Sub
                 Case Windows.Forms.DialogResult.No
                 Case Else

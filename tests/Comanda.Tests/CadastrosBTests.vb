@@ -91,15 +91,16 @@ Public Class CadastrosBTests
                       End Sub)
         Assert.Equal("1|Bar Novo", Linha("SELECT Id, Nome FROM Contribuinte"))
 
-        ' The record is removed behind the window, so the next save fails: closing still asks about the edit.
+        ' The record is removed behind the window, so the saves fail: closing still asks about the edit,
+        ' and Yes with a failed save keeps the window.
         Executa("DELETE FROM Contribuinte")
         Tela.Mensagens.Clear()
         Tela.Responde(Sub()
                           f.Fantasia.Text = "Bar do Teste"
                           f.BindingNavigatorSaveItem.PerformClick()
                           f.Close()
-                      End Sub, Tela.Botao(DialogResult.OK), Tela.Botao(DialogResult.Cancel))
-        Assert.Equal(2, Tela.Mensagens.Count)
+                      End Sub, Tela.Botao(DialogResult.OK), Tela.Botao(DialogResult.Yes))
+        Assert.Equal(3, Tela.Mensagens.Count)
         Assert.False(f.IsDisposed)
         Fecha(f)
     End Sub
