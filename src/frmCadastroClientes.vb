@@ -211,7 +211,7 @@ Public Class frmCadastroClientes
         Dim sSQL As String
 
         'verifica a existência de dados no dataset
-        If SalvouAlteração() Then Exit Sub
+        SalvouAlteração()
 
         'limpa o dataset
         Try
@@ -269,8 +269,8 @@ Public Class frmCadastroClientes
     End Sub
 
     ''' <summary>
-    ''' True only when the user chose Yes, DadosOK passed and the save ran; LerRegistro then stops
-    ''' without loading the new record. No changes, No, or edits without permission all return
+    ''' True only when the user chose Yes, DadosOK passed and the save ran; LerRegistro then goes
+    ''' on to load the requested record. No changes, No, or edits without permission all return
     ''' False.
     ''' </summary>
     Private Function SalvouAlteração() As Boolean

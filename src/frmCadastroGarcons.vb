@@ -181,9 +181,9 @@ Public Class frmCadastroGarcons
 
     Private Sub LerRegistro(ByVal Id_Garcom As Integer)
         Dim sSql As String
-        ' Returns without loading when the pending changes were saved. SalvaDataSet has then
-        ' rebuilt the list and restored its position.
-        If SalvouAlteração() Then Exit Sub
+        ' When the pending changes are saved, SalvaDataSet rebuilds the list and restores its
+        ' position; the requested record is then loaded below.
+        SalvouAlteração()
         Try
             ' The table only ever holds the one row being shown. Delete reads
             ' Rows(BindingSource1.Position) on that basis.

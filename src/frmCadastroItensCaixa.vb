@@ -208,7 +208,7 @@ Public Class frmCadastroItensCaixa
     Private Sub LerRegistro(ByVal iCodigo As Integer)
         Dim strComando As String
         '
-        If SalvouAlteração() Then Exit Sub
+        SalvouAlteração()
         '
         '# Limpa o DataSet
         Try
@@ -273,7 +273,7 @@ Public Class frmCadastroItensCaixa
                     SalvouAlteração = True
                     Exit Function
 
-                ' No falls through to CancelEdit and the function returns False, so the caller
+                ' No falls through to CancelEdit and the function returns False, and the caller
                 ' goes on to clear the pending edits.
                 Case Windows.Forms.DialogResult.No
 

@@ -301,10 +301,8 @@ Private Sub AssociarDataBinding()
 
     Private Sub LerRegistro(ByVal Id_Local As Integer)
 
-        ' When the user chooses to save, the record asked for is not loaded in this call.
-        If SalvouAlteração() Then
-            Exit Sub
-        End If
+        ' When the user chooses to save, the record asked for is loaded after the save.
+        SalvouAlteração()
 
         'Limpa os DataTables
         Try

@@ -199,11 +199,8 @@ Public Class frmCadastroObs
         Dim strSQL As String
         Dim adapt As OleDbDataAdapter
 
-        ' When the user saves pending changes, the clicked record is not loaded, and it takes
-        ' another click.
-        If SalvouAlteração() = True Then
-            Exit Sub
-        End If
+        ' When the user saves pending changes, the clicked record is loaded after the save.
+        SalvouAlteração()
 
         'Limpa dataset para trazer ultimos registros
         Try

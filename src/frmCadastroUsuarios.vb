@@ -194,9 +194,7 @@ Public Class frmCadastroUsuarios
       Dim sSQL As String
       Dim iUserSelected As Integer
 
-      If SalvouAlteração() Then ' se esta habilitado a edição ou adição de um item; verifica se há necessidade de salvar o que foi editado
-         Exit Sub
-      End If
+      SalvouAlteração() ' se esta habilitado a edição ou adição de um item; verifica se há necessidade de salvar o que foi editado
 
       Try
          ' limpo o DtaSet para nao confundir o DataBind qndo digita inicial do produto e teclo enter,

@@ -44,11 +44,14 @@ Public Class CadastrosATests
                       End Sub, respostas)
     End Sub
 
-    ''' <summary>Clicks a line of a screen's list as the user does (its ListView1_Click handler).</summary>
-    Private Shared Sub ClicaNaLista(ByVal f As Form, ByVal lista As ListView, ByVal texto As String)
+    ''' <summary>
+    ''' Clicks a line of a screen's list as the user does (its ListView1_Click handler) and answers its
+    ''' message boxes (Yes / OK unless given).
+    ''' </summary>
+    Private Shared Sub ClicaNaLista(ByVal f As Form, ByVal lista As ListView, ByVal texto As String, ByVal ParamArray respostas() As Action(Of Form))
         Dim item As ListViewItem = lista.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = texto)
         item.Selected = True
-        Tela.Responde(Sub() f.GetType.GetMethod("ListView1_Click", Privado).Invoke(f, {lista, EventArgs.Empty}))
+        Tela.Responde(Sub() f.GetType.GetMethod("ListView1_Click", Privado).Invoke(f, {lista, EventArgs.Empty}), respostas)
     End Sub
 
     ''' <summary>Answers a text prompt (the VB InputBox): types the text and accepts.</summary>
@@ -305,6 +308,54 @@ Public Class CadastrosATests
             Clica(itens.BindingNavigatorSaveItem)
             Assert.Equal("Ticket", Valor("SELECT Nome FROM ItensCaixa WHERE Id = @Id", "@Id", 7))
             Assert.Equal({"A descrição do local não pode ficar em branco.", "A descrição não pode ficar em branco."}, Tela.Mensagens)
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A record changed, then another line of the list clicked: "save?" Yes saves the change and the
+    ''' line clicked is shown (itens de caixa, clientes, garçons, locais, observações, produtos, usuários).
+    ''' </summary>
+    <Fact>
+    Public Sub Clique_em_outro_registro_com_alteracao_salva_e_mostra_o_registro_clicado()
+        Dim principal As MDIParent1 = Inicia()
+        For Each comando As String In {"INSERT INTO Grupos (Id_Grupo, Grupo) VALUES (1, 'Bebidas')",
+                                       "INSERT INTO Clientes (Id_Cliente, Codigo, Nome) VALUES (200001, '101', 'Ana'), (200002, '102', 'Bia')",
+                                       "INSERT INTO Garcons (Id_Garcom, Nome, Id_Papel, Sexo) VALUES (1, 'Rui', 4, 'M'), (2, 'Ana', 4, 'F')",
+                                       "INSERT INTO Obs_Pedidos (Id_Obs, Id_Grupo, Obs) VALUES (1, 1, 'Sem gelo'), (2, 1, 'Com gelo')",
+                                       "INSERT INTO Produtos (Id_Produto, Nome, Preco, Id_Grupo, Id_Local, Id_Un, Aliquota) VALUES (1, 'Café', 4, 1, 1, 0, 'NN'), (2, 'Chá', 3, 1, 1, 0, 'NN')"}
+            Sql(comando)
+        Next
+        ' On each screen a line is clicked, its name typed over, another line clicked and Yes answered.
+        Dim confere = Sub(f As Form, nome As TextBox, linha As String, novo As String, clicada As String, gravado As String)
+                          Dim lista As ListView = Tela.Controle(Of ListView)(f, "ListView1")
+                          ClicaNaLista(f, lista, linha)
+                          nome.Focus()
+                          nome.Text = novo
+                          lista.Focus()
+                          ClicaNaLista(f, lista, clicada, Tela.Botao(DialogResult.Yes))
+                          Assert.Equal(novo, Valor(gravado))
+                          Assert.Equal(clicada, nome.Text)
+                      End Sub
+        Try
+            Dim itens As frmCadastroItensCaixa = Abre(Of frmCadastroItensCaixa)(principal.ItensDeCaixa_ToolStripMenuItem)
+            confere(itens, itens.Nome_TextBox, "Cheque", "Cheques", "Desconto", "SELECT Nome FROM ItensCaixa WHERE Id = 4")
+            Dim clientes As frmCadastroClientes = Abre(Of frmCadastroClientes)(principal.CadastroDeClientes_ToolStripMenuItem)
+            confere(clientes, clientes.Nome, "Ana", "Ana Maria", "Bia", "SELECT Nome FROM Clientes WHERE Id_Cliente = 200001")
+            Dim garcons As frmCadastroGarcons = Abre(Of frmCadastroGarcons)(principal.CadastroGarcons_ToolStripMenuItem)
+            confere(garcons, garcons.Nome, "Rui", "Rui Costa", "Ana", "SELECT Nome FROM Garcons WHERE Id_Garcom = 1")
+            Dim locais As frmCadastroLocais = Abre(Of frmCadastroLocais)(principal.CadastroLocais_ToolStripMenuItem)
+            confere(locais, locais.Nome, "COZINHA", "COZINHA 1", "CAIXA", "SELECT Nome FROM Locais WHERE Id_Local = 1")
+            Dim obs As frmCadastroObs = Abre(Of frmCadastroObs)(principal.CadastroObsPedidos_ToolStripMenuItem)
+            confere(obs, obs.Observacao, "Sem gelo", "Sem gelo e sem limão", "Com gelo", "SELECT Obs FROM Obs_Pedidos WHERE Id_Obs = 1")
+            Dim produtos As frmCadastroProdutos = Abre(Of frmCadastroProdutos)(principal.CadastroProdutos_ToolStripMenuItem)
+            confere(produtos, produtos.Nome, "Café", "Café expresso", "Chá", "SELECT Nome FROM Produtos WHERE Id_Produto = 1")
+            Dim usuarios As frmCadastroUsuarios = Abre(Of frmCadastroUsuarios)(principal.CadastroUsuarios_ToolStripMenuItem)
+            confere(usuarios, usuarios.Usuario, "Administrador", "Administrador Geral", CStr(Valor("SELECT Usuario FROM Usuarios WHERE Id_Usuario = 2")),
+                    "SELECT Usuario FROM Usuarios WHERE Id_Usuario = 1")
+            ' Each screen asked "save?" once, and nothing else.
+            Assert.Equal(7, Tela.Mensagens.Count)
         Finally
             Fecha()
         End Try
