@@ -211,7 +211,8 @@ Public Class frmCadastroClientes
         Dim sSQL As String
 
         'verifica a existência de dados no dataset
-        SalvouAlteração()
+        ' After a successful save the record asked for is loaded; a failed one keeps its edits.
+        If SalvouAlteração() AndAlso DataTableHasChanges(m_DataTable, 0) Then Exit Sub
 
         'limpa o dataset
         Try
@@ -269,8 +270,8 @@ Public Class frmCadastroClientes
     End Sub
 
     ''' <summary>
-    ''' True only when the user chose Yes, DadosOK passed and the save ran; LerRegistro then goes
-    ''' on to load the requested record. No changes, No, or edits without permission all return
+    ''' True only when the user chose Yes, DadosOK passed and the save ran; LerRegistro then loads
+    ''' the requested record unless the save failed. No changes, No, or edits without permission all return
     ''' False.
     ''' </summary>
     Private Function SalvouAlteração() As Boolean

@@ -214,8 +214,8 @@ Public Class frmCadastroContas
     Private Sub LerRegistro(ByVal Id_Conta As Integer)
 
         ' Returns without loading the requested record only when the user chose to save pending
-        ' changes. In every other case the load goes ahead.
-        If SalvaAlteração() Then Return
+        ' changes and the save failed. In every other case the load goes ahead.
+        If SalvaAlteração() AndAlso m_DataSet.HasChanges Then Return
 
         Try
             m_DataSet.Clear()

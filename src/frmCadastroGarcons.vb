@@ -182,8 +182,8 @@ Public Class frmCadastroGarcons
     Private Sub LerRegistro(ByVal Id_Garcom As Integer)
         Dim sSql As String
         ' When the pending changes are saved, SalvaDataSet rebuilds the list and restores its
-        ' position; the requested record is then loaded below.
-        SalvouAlteração()
+        ' position; the requested record is then loaded below. A failed save keeps its edits.
+        If SalvouAlteração() AndAlso m_DataSet.HasChanges Then Exit Sub
         Try
             ' The table only ever holds the one row being shown. Delete reads
             ' Rows(BindingSource1.Position) on that basis.

@@ -207,8 +207,8 @@ Public Class frmCadastroItensCaixa
     '
     Private Sub LerRegistro(ByVal iCodigo As Integer)
         Dim strComando As String
-        '
-        SalvouAlteração()
+        ' After a successful save the record asked for is loaded; a failed one keeps its edits.
+        If SalvouAlteração() AndAlso m_DataSet.HasChanges Then Exit Sub
         '
         '# Limpa o DataSet
         Try
@@ -273,7 +273,7 @@ Public Class frmCadastroItensCaixa
                     SalvouAlteração = True
                     Exit Function
 
-                ' No falls through to CancelEdit and the function returns False, and the caller
+                ' No falls through to CancelEdit and the function returns False, so the caller
                 ' goes on to clear the pending edits.
                 Case Windows.Forms.DialogResult.No
 

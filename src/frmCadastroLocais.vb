@@ -301,8 +301,11 @@ Private Sub AssociarDataBinding()
 
     Private Sub LerRegistro(ByVal Id_Local As Integer)
 
-        ' When the user chooses to save, the record asked for is loaded after the save.
-        SalvouAlteração()
+        ' When the user chooses to save, the record asked for is loaded after the save, unless
+        ' it failed.
+        If SalvouAlteração() AndAlso Me.dtHasChanges Then
+            Exit Sub
+        End If
 
         'Limpa os DataTables
         Try

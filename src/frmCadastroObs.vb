@@ -199,8 +199,11 @@ Public Class frmCadastroObs
         Dim strSQL As String
         Dim adapt As OleDbDataAdapter
 
-        ' When the user saves pending changes, the clicked record is loaded after the save.
-        SalvouAlteração()
+        ' When the user saves pending changes, the clicked record is loaded after the save, unless
+        ' it failed.
+        If SalvouAlteração() = True AndAlso m_DataSet.HasChanges Then
+            Exit Sub
+        End If
 
         'Limpa dataset para trazer ultimos registros
         Try

@@ -234,8 +234,9 @@ Partial Public Class frmCadastroProdutos
     End Sub
 
     Private Sub LerRegistro(ByVal Id_Produto As Integer)
-        ' If pending changes were saved, the requested record is loaded after the save.
-        SalvouAlteração()
+        ' If pending changes were saved, the requested record is loaded after the save. A failed
+        ' save keeps its edits.
+        If SalvouAlteração() AndAlso DataTableHasChanges(Me.m_DataTable, CType(0, DataRowState)) Then Exit Sub
         Try
             If Not m_DataTable Is Nothing Then
                 If Me.m_DataTable.Rows.Count > 0 Then
@@ -292,7 +293,7 @@ Partial Public Class frmCadastroProdutos
         If DataTableHasChanges(Me.m_DataTable, CType(0, DataRowState)) Then
             If AlterarNaoPermitido() Then
                 ' Without edit permission, changes are discarded silently. The function returns
-                ' False, and the caller loads and clears the table as usual.
+                ' False, so the caller loads and clears the table as usual.
                 Me.BindingSource1.CancelEdit()
                 Exit Function
             End If

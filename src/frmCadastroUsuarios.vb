@@ -194,7 +194,9 @@ Public Class frmCadastroUsuarios
       Dim sSQL As String
       Dim iUserSelected As Integer
 
-      SalvouAlteração() ' se esta habilitado a edição ou adição de um item; verifica se há necessidade de salvar o que foi editado
+      If SalvouAlteração() AndAlso m_DataSet.HasChanges Then ' se esta habilitado a edição ou adição de um item; verifica se há necessidade de salvar o que foi editado
+         Exit Sub ' a failed save keeps its edits
+      End If
 
       Try
          ' limpo o DtaSet para nao confundir o DataBind qndo digita inicial do produto e teclo enter,

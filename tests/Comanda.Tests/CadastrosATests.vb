@@ -322,6 +322,7 @@ Public Class CadastrosATests
         Dim principal As MDIParent1 = Inicia()
         For Each comando As String In {"INSERT INTO Grupos (Id_Grupo, Grupo) VALUES (1, 'Bebidas')",
                                        "INSERT INTO Clientes (Id_Cliente, Codigo, Nome) VALUES (200001, '101', 'Ana'), (200002, '102', 'Bia')",
+                                       "INSERT INTO Contas (Id_Conta, Nome) VALUES (1, 'Mesa 01'), (2, 'Mesa 02')",
                                        "INSERT INTO Garcons (Id_Garcom, Nome, Id_Papel, Sexo) VALUES (1, 'Rui', 4, 'M'), (2, 'Ana', 4, 'F')",
                                        "INSERT INTO Obs_Pedidos (Id_Obs, Id_Grupo, Obs) VALUES (1, 1, 'Sem gelo'), (2, 1, 'Com gelo')",
                                        "INSERT INTO Produtos (Id_Produto, Nome, Preco, Id_Grupo, Id_Local, Id_Un, Aliquota) VALUES (1, 'Café', 4, 1, 1, 0, 'NN'), (2, 'Chá', 3, 1, 1, 0, 'NN')"}
@@ -343,6 +344,8 @@ Public Class CadastrosATests
             confere(itens, itens.Nome_TextBox, "Cheque", "Cheques", "Desconto", "SELECT Nome FROM ItensCaixa WHERE Id = 4")
             Dim clientes As frmCadastroClientes = Abre(Of frmCadastroClientes)(principal.CadastroDeClientes_ToolStripMenuItem)
             confere(clientes, clientes.Nome, "Ana", "Ana Maria", "Bia", "SELECT Nome FROM Clientes WHERE Id_Cliente = 200001")
+            Dim contas As frmCadastroContas = Abre(Of frmCadastroContas)(principal.CadastroContas_ToolStripMenuItem)
+            confere(contas, contas.Nome, "Mesa 01", "Mesa 01A", "Mesa 02", "SELECT Nome FROM Contas WHERE Id_Conta = 1")
             Dim garcons As frmCadastroGarcons = Abre(Of frmCadastroGarcons)(principal.CadastroGarcons_ToolStripMenuItem)
             confere(garcons, garcons.Nome, "Rui", "Rui Costa", "Ana", "SELECT Nome FROM Garcons WHERE Id_Garcom = 1")
             Dim locais As frmCadastroLocais = Abre(Of frmCadastroLocais)(principal.CadastroLocais_ToolStripMenuItem)
@@ -355,7 +358,7 @@ Public Class CadastrosATests
             confere(usuarios, usuarios.Usuario, "Administrador", "Administrador Geral", CStr(Valor("SELECT Usuario FROM Usuarios WHERE Id_Usuario = 2")),
                     "SELECT Usuario FROM Usuarios WHERE Id_Usuario = 1")
             ' Each screen asked "save?" once, and nothing else.
-            Assert.Equal(7, Tela.Mensagens.Count)
+            Assert.Equal(8, Tela.Mensagens.Count)
         Finally
             Fecha()
         End Try
