@@ -117,6 +117,7 @@ Public Class frmCadastroClientes
             Select Case MessageBox.Show(My.Resources.ALL_MSG_DESEJA_SALVAR, My.Resources.ALL_TIT_SALVA_ALTERACAO, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
                 Case Windows.Forms.DialogResult.Yes
                     BindingNavigatorSaveItem_Click(BindingNavigatorSaveItem, New EventArgs())
+                    e.Cancel = DataTableHasChanges(m_DataTable, 0)
                 Case Windows.Forms.DialogResult.No
 
                 Case Else

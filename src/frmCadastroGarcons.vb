@@ -85,6 +85,7 @@ Public Class frmCadastroGarcons
 
             Case Windows.Forms.DialogResult.Yes
                 BindingNavigatorSaveItem_Click(BindingNavigatorSaveItem, New System.EventArgs())
+                e.Cancel = m_DataSet.HasChanges
 
             Case Windows.Forms.DialogResult.No
 

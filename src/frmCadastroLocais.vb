@@ -123,13 +123,13 @@ Public Class frmCadastroLocais
             If AlterarNaoPermitido() Then
                 Exit Sub
             End If
-            ' Cancel keeps the form open. Yes saves and then closes, even if the save shows an
-            ' error.
+            ' Cancel keeps the form open. Yes saves and then closes, unless the save fails.
             iResposta = MessageBox.Show(My.Resources.Resources.ALL_MSG_DESEJA_SALVAR, My.Resources.Resources.ALL_TIT_SALVA_ALTERACAO, MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
             Select Case iResposta
                 Case DialogResult.Yes
                     'O Usuário deseja salvar
                     BindingNavigatorSaveItem_Click(BindingNavigatorSaveItem, New System.EventArgs())
+                    e.Cancel = Me.dtHasChanges
                 Case DialogResult.No
                     'Sai sem salvar
                 Case Else

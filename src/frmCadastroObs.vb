@@ -110,6 +110,7 @@ Public Class frmCadastroObs
                     ' Goes through the Save handler so validation and EndEdit run as they do on
                     ' the button.
                     BindingNavigatorSaveItem_Click(BindingNavigatorSaveItem, New EventArgs())
+                    e.Cancel = m_DataSet.HasChanges
                 Case Windows.Forms.DialogResult.No
                 Case Else
                     ' Cancel keeps the form open with the changes.

@@ -115,6 +115,7 @@ Partial Public Class frmCadastroProdutos
                 Case MsgBoxResult.Yes
                     ' Usuário optou em salvar a alteração
                     Me.BindingNavigatorSaveItem_Click(Me.BindingNavigatorSaveItem, New System.EventArgs)
+                    e.Cancel = DataTableHasChanges(Me.m_DataTable, CType(0, DataRowState))
                 Case MsgBoxResult.Cancel
                     e.Cancel = True
             End Select

@@ -100,6 +100,7 @@ Public Class frmCadastroUsuarios
             Select Case ipgto_ok
                Case 6 '-- sim
                   BindingNavigatorSaveItem_Click(BindingNavigatorSaveItem, New System.EventArgs)
+                  e.Cancel = m_DataSet.HasChanges
 
                Case 2 '-- Cancel
                   e.Cancel = True
