@@ -364,6 +364,98 @@ Public Class CadastrosATests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' Yes to "save?" on closing, when the record was deleted behind the window so the save fails,
+    ''' keeps the window and the edit (clientes, garçons, itens de caixa, locais, observações,
+    ''' produtos, usuários); when the save works, Yes saves and closes.
+    ''' </summary>
+    <Fact>
+    Public Sub Sim_ao_fechar_com_a_gravacao_que_falha_mantem_a_janela_e_a_alteracao()
+        Dim principal As MDIParent1 = Inicia()
+        Sql("INSERT INTO Grupos (Id_Grupo, Grupo) VALUES (@Id, @Grupo)", "@Id", 1, "@Grupo", "Bebidas")
+        Dim fechaCom As Action(Of Form, DialogResult) = Sub(f, botao) Tela.Responde(Sub()
+                                                                                      f.Close()
+                                                                                      Application.DoEvents()
+                                                                                  End Sub, Tela.Botao(botao))
+        ' The record loaded in the screen is edited and deleted in the database; No then closes the screen.
+        Dim confere As Action(Of Form, Control, String, String) =
+            Sub(f, caixa, texto, apaga)
+                caixa.Text = texto
+                Sql(apaga)
+                fechaCom(f, DialogResult.Yes)
+                Assert.False(f.IsDisposed)
+                Assert.Equal(texto, caixa.Text)
+                fechaCom(f, DialogResult.No)
+                Assert.True(f.IsDisposed)
+            End Sub
+        Try
+            Dim clientes As frmCadastroClientes = Abre(Of frmCadastroClientes)(principal.CadastroDeClientes_ToolStripMenuItem)
+            Clica(clientes.BindingNavigatorAddNewItem)
+            clientes.Codigo.Focus()
+            clientes.Codigo.Text = "101"
+            clientes.Nome.Focus()
+            clientes.Nome.Text = "Maria"
+            Clica(clientes.BindingNavigatorSaveItem)
+            ClicaNaLista(clientes, clientes.ListView1, "Maria")
+            confere(clientes, clientes.Nome, "Maria Souza", "DELETE FROM Clientes")
+
+            Dim itens As frmCadastroItensCaixa = Abre(Of frmCadastroItensCaixa)(principal.ItensDeCaixa_ToolStripMenuItem)
+            Clica(itens.BindingNavigatorAddNewItem)
+            itens.Nome_TextBox.Text = "Ticket"
+            Clica(itens.BindingNavigatorSaveItem)
+            ClicaNaLista(itens, itens.ListView1, "Ticket")
+            confere(itens, itens.Nome_TextBox, "Vale", "DELETE FROM ItensCaixa WHERE Id = 7")
+
+            Dim locais As frmCadastroLocais = Abre(Of frmCadastroLocais)(principal.CadastroLocais_ToolStripMenuItem)
+            Clica(locais.BindingNavigatorAddNewItem)
+            locais.Nome.Text = "Bar"
+            Clica(locais.BindingNavigatorSaveItem)
+            ClicaNaLista(locais, locais.ListView1, "Bar")
+            confere(locais, locais.Nome, "Copa", "DELETE FROM Locais WHERE Nome = 'Bar'")
+
+            Dim obs As frmCadastroObs = Abre(Of frmCadastroObs)(principal.CadastroObsPedidos_ToolStripMenuItem)
+            Clica(obs.BindingNavigatorAddNewItem)
+            obs.Observacao.Text = "Sem gelo"
+            obs.Grupos_ComboBox.SelectedValue = 1
+            Clica(obs.BindingNavigatorSaveItem)
+            ClicaNaLista(obs, obs.ListView1, "Sem gelo")
+            confere(obs, obs.Observacao, "Com gelo", "DELETE FROM Obs_Pedidos")
+
+            Dim produtos As frmCadastroProdutos = Abre(Of frmCadastroProdutos)(principal.CadastroProdutos_ToolStripMenuItem)
+            Clica(produtos.BindingNavigatorAddNewItem)
+            produtos.Nome.Text = "Café"
+            Clica(produtos.BindingNavigatorSaveItem)
+            ClicaNaLista(produtos, produtos.ListView1, "Café")
+            confere(produtos, produtos.Nome, "Chá", "DELETE FROM Produtos")
+
+            Dim usuarios As frmCadastroUsuarios = Abre(Of frmCadastroUsuarios)(principal.CadastroUsuarios_ToolStripMenuItem)
+            Clica(usuarios.BindingNavigatorAddNewItem)
+            usuarios.Usuario.Text = "Maria Silva"
+            usuarios.Login.Text = "maria"
+            usuarios.Senha1.Text = "1234"
+            usuarios.Senha2.Text = "1234"
+            Clica(usuarios.BindingNavigatorSaveItem)
+            ClicaNaLista(usuarios, usuarios.ListView1, "Maria Silva")
+            confere(usuarios, usuarios.Usuario, "Maria Souza", "DELETE FROM Usuarios WHERE Login = 'maria'")
+
+            ' With the record in place, Yes saves the edit and closes.
+            Dim garcons As frmCadastroGarcons = Abre(Of frmCadastroGarcons)(principal.CadastroGarcons_ToolStripMenuItem)
+            Clica(garcons.BindingNavigatorAddNewItem)
+            garcons.Nome.Text = "Rui"
+            Clica(garcons.BindingNavigatorSaveItem)
+            ClicaNaLista(garcons, garcons.ListView1, "Rui")
+            garcons.Nome.Text = "Rui Lima"
+            fechaCom(garcons, DialogResult.Yes)
+            Assert.True(garcons.IsDisposed)
+            Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM Garcons WHERE Nome = @Nome", "@Nome", "Rui Lima")))
+            garcons = Abre(Of frmCadastroGarcons)(principal.CadastroGarcons_ToolStripMenuItem)
+            ClicaNaLista(garcons, garcons.ListView1, "Rui Lima")
+            confere(garcons, garcons.Nome, "Rui Souza", "DELETE FROM Garcons WHERE Nome = 'Rui Lima'")
+        Finally
+            Fecha()
+        End Try
+    End Sub
+
     ''' <summary>Locais and observações read their own permissions (1150, 1160), not the waiters' (1130).</summary>
     <Fact>
     Public Sub Locais_e_observacoes_seguem_suas_proprias_permissoes()
