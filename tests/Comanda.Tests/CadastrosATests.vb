@@ -315,7 +315,7 @@ Public Class CadastrosATests
 
     ''' <summary>
     ''' A record changed, then another line of the list clicked: "save?" Yes saves the change and the
-    ''' line clicked is shown (itens de caixa, clientes, garçons, locais, observações, produtos, usuários).
+    ''' line clicked is shown (itens de caixa, clientes, contas, garçons, locais, observações, produtos, usuários).
     ''' </summary>
     <Fact>
     Public Sub Clique_em_outro_registro_com_alteracao_salva_e_mostra_o_registro_clicado()
