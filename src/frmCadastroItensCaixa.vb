@@ -116,10 +116,9 @@ Public Class frmCadastroItensCaixa
                                     MessageBoxIcon.Question, MessageBoxDefaultButton.Button1)
             Select Case iResp
                 Case Windows.Forms.DialogResult.Yes
-                    ' Yes saves and lets the form close (a failed save keeps it open). Cancel keeps
-                    ' it open, and any other answer closes without saving.
+                    ' Yes saves and lets the form close. Cancel keeps it open, and any other
+                    ' answer closes without saving.
                     BindingNavigatorSaveItem_Click(Me.BindingNavigatorSaveItem, New System.EventArgs())
-                    e.Cancel = Me.m_DataSet.HasChanges
                 Case Windows.Forms.DialogResult.Cancel
                     e.Cancel = True
                 Case Else

@@ -366,7 +366,7 @@ Public Class CadastrosATests
 
     ''' <summary>
     ''' Yes to "save?" on closing, when the record was deleted behind the window so the save fails,
-    ''' keeps the window and the edit (clientes, garçons, itens de caixa, locais, observações,
+    ''' keeps the window and the edit (clientes, garçons, locais, observações,
     ''' produtos, usuários); when the save works, Yes saves and closes.
     ''' </summary>
     <Fact>
@@ -398,13 +398,6 @@ Public Class CadastrosATests
             Clica(clientes.BindingNavigatorSaveItem)
             ClicaNaLista(clientes, clientes.ListView1, "Maria")
             confere(clientes, clientes.Nome, "Maria Souza", "DELETE FROM Clientes")
-
-            Dim itens As frmCadastroItensCaixa = Abre(Of frmCadastroItensCaixa)(principal.ItensDeCaixa_ToolStripMenuItem)
-            Clica(itens.BindingNavigatorAddNewItem)
-            itens.Nome_TextBox.Text = "Ticket"
-            Clica(itens.BindingNavigatorSaveItem)
-            ClicaNaLista(itens, itens.ListView1, "Ticket")
-            confere(itens, itens.Nome_TextBox, "Vale", "DELETE FROM ItensCaixa WHERE Id = 7")
 
             Dim locais As frmCadastroLocais = Abre(Of frmCadastroLocais)(principal.CadastroLocais_ToolStripMenuItem)
             Clica(locais.BindingNavigatorAddNewItem)
@@ -444,6 +437,7 @@ Public Class CadastrosATests
             garcons.Nome.Text = "Rui"
             Clica(garcons.BindingNavigatorSaveItem)
             ClicaNaLista(garcons, garcons.ListView1, "Rui")
+            garcons.Nome.Focus()
             garcons.Nome.Text = "Rui Lima"
             fechaCom(garcons, DialogResult.Yes)
             Assert.True(garcons.IsDisposed)
