@@ -372,14 +372,21 @@ Public Class CadastrosATests
     <Fact>
     Public Sub Sim_ao_fechar_com_a_gravacao_que_falha_mantem_a_janela_e_a_alteracao()
         Dim principal As MDIParent1 = Inicia()
-        Sql("INSERT INTO Grupos (Id_Grupo, Grupo) VALUES (@Id, @Grupo)", "@Id", 1, "@Grupo", "Bebidas")
+        For Each comando As String In {"INSERT INTO Grupos (Id_Grupo, Grupo) VALUES (1, 'Bebidas')",
+                                       "INSERT INTO Clientes (Id_Cliente, Codigo, Nome) VALUES (200001, '101', 'Maria')",
+                                       "INSERT INTO Garcons (Id_Garcom, Nome, Id_Papel, Sexo) VALUES (1, 'Rui', 4, 'M')",
+                                       "INSERT INTO Obs_Pedidos (Id_Obs, Id_Grupo, Obs) VALUES (1, 1, 'Sem gelo')",
+                                       "INSERT INTO Produtos (Id_Produto, Nome, Preco, Id_Grupo, Id_Local, Id_Un, Aliquota) VALUES (1, 'Café', 4, 1, 1, 0, 'NN')"}
+            Sql(comando)
+        Next
         Dim fechaCom As Action(Of Form, DialogResult) = Sub(f, botao) Tela.Responde(Sub()
                                                                                       f.Close()
                                                                                       Application.DoEvents()
                                                                                   End Sub, Tela.Botao(botao))
-        ' The record loaded in the screen is edited and deleted in the database; No then closes the screen.
-        Dim confere As Action(Of Form, Control, String, String) =
-            Sub(f, caixa, texto, apaga)
+        ' The line clicked is edited and its record deleted in the database; No then closes the screen.
+        Dim confere As Action(Of Form, Control, String, String, String) =
+            Sub(f, caixa, linha, texto, apaga)
+                ClicaNaLista(f, Tela.Controle(Of ListView)(f, "ListView1"), linha)
                 caixa.Text = texto
                 Sql(apaga)
                 fechaCom(f, DialogResult.Yes)
@@ -390,52 +397,18 @@ Public Class CadastrosATests
             End Sub
         Try
             Dim clientes As frmCadastroClientes = Abre(Of frmCadastroClientes)(principal.CadastroDeClientes_ToolStripMenuItem)
-            Clica(clientes.BindingNavigatorAddNewItem)
-            clientes.Codigo.Focus()
-            clientes.Codigo.Text = "101"
-            clientes.Nome.Focus()
-            clientes.Nome.Text = "Maria"
-            Clica(clientes.BindingNavigatorSaveItem)
-            ClicaNaLista(clientes, clientes.ListView1, "Maria")
-            confere(clientes, clientes.Nome, "Maria Souza", "DELETE FROM Clientes")
-
+            confere(clientes, clientes.Nome, "Maria", "Maria Souza", "DELETE FROM Clientes")
             Dim locais As frmCadastroLocais = Abre(Of frmCadastroLocais)(principal.CadastroLocais_ToolStripMenuItem)
-            Clica(locais.BindingNavigatorAddNewItem)
-            locais.Nome.Text = "Bar"
-            Clica(locais.BindingNavigatorSaveItem)
-            ClicaNaLista(locais, locais.ListView1, "Bar")
-            confere(locais, locais.Nome, "Copa", "DELETE FROM Locais WHERE Nome = 'Bar'")
-
+            confere(locais, locais.Nome, "CAIXA", "Copa", "DELETE FROM Locais WHERE Nome = 'CAIXA'")
             Dim obs As frmCadastroObs = Abre(Of frmCadastroObs)(principal.CadastroObsPedidos_ToolStripMenuItem)
-            Clica(obs.BindingNavigatorAddNewItem)
-            obs.Observacao.Text = "Sem gelo"
-            obs.Grupos_ComboBox.SelectedValue = 1
-            Clica(obs.BindingNavigatorSaveItem)
-            ClicaNaLista(obs, obs.ListView1, "Sem gelo")
-            confere(obs, obs.Observacao, "Com gelo", "DELETE FROM Obs_Pedidos")
-
+            confere(obs, obs.Observacao, "Sem gelo", "Com gelo", "DELETE FROM Obs_Pedidos")
             Dim produtos As frmCadastroProdutos = Abre(Of frmCadastroProdutos)(principal.CadastroProdutos_ToolStripMenuItem)
-            Clica(produtos.BindingNavigatorAddNewItem)
-            produtos.Nome.Text = "Café"
-            Clica(produtos.BindingNavigatorSaveItem)
-            ClicaNaLista(produtos, produtos.ListView1, "Café")
-            confere(produtos, produtos.Nome, "Chá", "DELETE FROM Produtos")
-
+            confere(produtos, produtos.Nome, "Café", "Chá", "DELETE FROM Produtos")
             Dim usuarios As frmCadastroUsuarios = Abre(Of frmCadastroUsuarios)(principal.CadastroUsuarios_ToolStripMenuItem)
-            Clica(usuarios.BindingNavigatorAddNewItem)
-            usuarios.Usuario.Text = "Maria Silva"
-            usuarios.Login.Text = "maria"
-            usuarios.Senha1.Text = "1234"
-            usuarios.Senha2.Text = "1234"
-            Clica(usuarios.BindingNavigatorSaveItem)
-            ClicaNaLista(usuarios, usuarios.ListView1, "Maria Silva")
-            confere(usuarios, usuarios.Usuario, "Maria Souza", "DELETE FROM Usuarios WHERE Login = 'maria'")
+            confere(usuarios, usuarios.Usuario, CStr(Valor("SELECT Usuario FROM Usuarios WHERE Id_Usuario = 2")), "Maria Souza", "DELETE FROM Usuarios WHERE Id_Usuario = 2")
 
             ' With the record in place, Yes saves the edit and closes.
             Dim garcons As frmCadastroGarcons = Abre(Of frmCadastroGarcons)(principal.CadastroGarcons_ToolStripMenuItem)
-            Clica(garcons.BindingNavigatorAddNewItem)
-            garcons.Nome.Text = "Rui"
-            Clica(garcons.BindingNavigatorSaveItem)
             ClicaNaLista(garcons, garcons.ListView1, "Rui")
             garcons.Nome.Focus()
             garcons.Nome.Text = "Rui Lima"
@@ -443,8 +416,7 @@ Public Class CadastrosATests
             Assert.True(garcons.IsDisposed)
             Assert.Equal(1, CInt(Valor("SELECT COUNT(*) FROM Garcons WHERE Nome = @Nome", "@Nome", "Rui Lima")))
             garcons = Abre(Of frmCadastroGarcons)(principal.CadastroGarcons_ToolStripMenuItem)
-            ClicaNaLista(garcons, garcons.ListView1, "Rui Lima")
-            confere(garcons, garcons.Nome, "Rui Souza", "DELETE FROM Garcons WHERE Nome = 'Rui Lima'")
+            confere(garcons, garcons.Nome, "Rui Lima", "Rui Souza", "DELETE FROM Garcons WHERE Nome = 'Rui Lima'")
         Finally
             Fecha()
         End Try
